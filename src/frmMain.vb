@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports Interop.ComctlLib
 Imports Microsoft.VisualBasic.Compatibility
 Friend Class frmMain
 	Inherits System.Windows.Forms.Form
