@@ -1,0 +1,3 @@
+' Placeholder
+Namespace ADODB
+End Namespace
