@@ -99,7 +99,7 @@ Friend Class FrmUserPref
             DisableTooltips = False
         End If
         Debug.Print(LCase(Microsoft.VisualBasic.Right(txtLocation.Text, 18)))
-        If Trim(LCase(Microsoft.VisualBasic.Right(txtLocation.Text, 16))) <> "prirolix.mdb" Then
+        If Trim(LCase(Microsoft.VisualBasic.Right(txtLocation.Text, 12))) <> "prirolix.mdb" Then
             Call Proc_verifDatalocation()
             txtLocation.Text = ""
             Exit Sub

@@ -1742,7 +1742,7 @@ Module ModGlobal
             MDIMain.Toolbar1.Buttons(12).ToolTipText = "Quitter"
 
         Else
-            For intCompteur = 1 To 11
+            For intCompteur = 1 To 12
                 MDIMain.Toolbar1.Buttons(intCompteur).ToolTipText = ""
             Next
 
@@ -1766,7 +1766,7 @@ Module ModGlobal
             MDIMain.Toolbar1.Buttons(10).ToolTipText = "Glossary"
             MDIMain.Toolbar1.Buttons(12).ToolTipText = "Exit"
         Else
-            For intCompteur = 1 To 11
+            For intCompteur = 1 To 12
                 MDIMain.Toolbar1.Buttons(intCompteur).ToolTipText = ""
             Next
         End If
