@@ -57,7 +57,7 @@ Friend Class FrmCalcul
             Proc_ActiveHelp(frmNameSearch4)
         Else
             formOptionChart.Enabled = True
-            frmChart.Enabled = True
+            formChart.Enabled = True
             Proc_ActiveToolBar(frmChart)
             Proc_ActiveMenu(frmChart)
             Proc_ActiveHelp(frmChart)
@@ -93,7 +93,7 @@ Friend Class FrmCalcul
                 frmNameSearch4.Enabled = False
             Else
                 formOptionChart.Enabled = False
-                frmChart.Enabled = False
+                formChart.Enabled = False
             End If
 
             'For largets schreen

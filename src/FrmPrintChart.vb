@@ -78,7 +78,7 @@ Friend Class FrmPrintChart
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdCancel.Click
         formOptionChart.Enabled = True
-        frmChart.Enabled = True
+        formChart.Enabled = True
         Proc_ActiveHelp(frmChart)
         Proc_Active_desactive_FrmMain(True)
         Me.Close()
@@ -152,7 +152,7 @@ Friend Class FrmPrintChart
         frmSetCond.Close()
         frmSetFieldsChart.Close()
         formOptionChart.Enabled = True
-        frmChart.Enabled = True
+        formChart.Enabled = True
         Proc_ActiveHelp(frmChart)
         Proc_Active_desactive_FrmMain(True)
     End Sub
@@ -242,7 +242,7 @@ Friend Class FrmPrintChart
         strCondChart = ""
         StrQueryChartFirtTable_exp_imp = StrQueryChartFirtTable
         formOptionChart.Enabled = False
-        frmChart.Enabled = False
+        formChart.Enabled = False
         Proc_Active_desactive_FrmMain(False)
         If Language = "francais" Then
             Proc_LabelFrancais()
@@ -317,6 +317,40 @@ Friend Class FrmPrintChart
                 Proc_Print(TabRecChart(intcomp), "", "", "", Intcopie)
             End If
         End If
+        strCondChart = ""
+        bolChampsChoisie = False
+    End Sub
+
+    ''' <summary>
+    ''' Export's twin of Proc_Print_Chart: the rebuilt query, or else the selected tab's recordset,
+    ''' goes to Proc_export_rec_chart closed, with the table that labels its header.
+    ''' </summary>
+    Public Sub Proc_Export_chart()
+        Dim RecSet As Recordset
+        If bolChampsChoisie = True Or strCondChart <> "" Then
+            RecSet = New Recordset
+            RecSet.CursorLocation = CursorLocationEnum.adUseClient
+            If formOptionChart.tabOption.SelectedItem.Index = 1 Then
+                RecSet.Open(StrQueryChartFirtTable_exp_imp, ConnZensanix, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
+            Else
+                RecSet.Open(StrQueryChart, ConnZensanix, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
+            End If
+            If RecSet.EOF And RecSet.BOF Then
+                If Language = "francais" Then
+                    MsgBox("Pas d'enregistrement pour cette requête!", MsgBoxStyle.Information)
+                Else
+                    MsgBox("There are no data for this query!", MsgBoxStyle.Information)
+                End If
+                Exit Sub
+            End If
+            RecSet.Close()
+        ElseIf formOptionChart.tabOption.Tabs(1).Selected Then
+            RecSet = TablRec(intcomp)
+        Else
+            RecSet = TabRecChart(intcomp)
+        End If
+        frmSetFieldsChart.Close()
+        Proc_export_rec_chart(RecSet, Func_Vrif_Name(TabCas(intcomp, 0)))
         strCondChart = ""
         bolChampsChoisie = False
     End Sub

@@ -163,7 +163,7 @@ Friend Class MDIMain
         If ActiveMdiChild.Name = "frmNameSearch4" Then
             frmNameSearch4.Proc_FindAgain()
         Else
-            frmChart.Proc_FindAgain()
+            formChart.Proc_FindAgain()
         End If
 
     End Sub
@@ -365,7 +365,7 @@ Friend Class MDIMain
         ' The active child is closed before the form references are cleared. frmMain is shown only
         ' after that.
         Proc_releaseMemory()
-        frmChart = Nothing
+        formChart = Nothing
         frmSetCond = Nothing
         frmSetOrd = Nothing
         frmNameSearch1 = Nothing

@@ -256,7 +256,7 @@ Module ModChart
 		' DataTable name "Table". Table is ByRef, so the caller's string is replaced by the
 		' resolved name.
 		Dim DadFill As OleDbDataAdapter = New OleDbDataAdapter
-		frmChart.Cursor = Cursors.WaitCursor
+		formChart.Cursor = Cursors.WaitCursor
 		Table = Func_Vrif_Name(Table)
 		' Column 6 marks a table as already loaded, so it is read only once. Row 10 (DPL) is
 		' reloaded on every call; its name can resolve to dpl or dpl_p depending on the current
@@ -271,7 +271,7 @@ Module ModChart
 			' Kept without the ORDER BY used in the query just opened.
 			StrQueryChartFirtTable = "select * from  " & Table
 		End If
-		frmChart.Cursor = Cursors.Arrow
+		formChart.Cursor = Cursors.Arrow
 	End Sub
 
 	Sub Gen_table_tab(ByRef numb As Short)

@@ -126,6 +126,7 @@ Friend Class frmChart
             End If
         Next Index
 
+        formOptionChart.tabOption.Visible = formOptionChart.tabOption.Tabs.Count > 0
         If formOptionChart.tabOption.Tabs.Count > 0 Then
             formOptionChart.cmdExport.Enabled = True
         Else

@@ -81,7 +81,7 @@ Friend Class frmFind
             Proc_ActiveHelp(frmNameSearch4)
         Else
             formOptionChart.Enabled = True
-            frmChart.Enabled = True
+            formChart.Enabled = True
             Proc_ActiveHelp(formOptionChart)
         End If
         Proc_Active_desactive_FrmMain(True)
@@ -111,7 +111,7 @@ Friend Class frmFind
             frmNameSearch4.Enabled = False
         Else
             formOptionChart.Enabled = False
-            frmChart.Enabled = False
+            formChart.Enabled = False
 
             If formOptionChart.tabOption.Tabs.Count > 0 Then
                 j = formOptionChart.tabOption.SelectedItem.Index

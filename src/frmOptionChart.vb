@@ -360,6 +360,20 @@ Friend Class frmOptionChart
 
 
     End Sub
+    ''' <summary>
+    ''' Readies FrmCalcul for the selected tab: numRecorCalcul is its TabCas row, whose recordset
+    ''' FrmCalcul reads from TabRecChart (the first tab's is in TablRec), and cmbField lists the
+    ''' headers of the grid's non-text columns.
+    ''' </summary>
+    Public Sub proc_calcul()
+        numRecorCalcul = Func_det_tableName(tabOption.SelectedItem.Index)
+        If tabOption.SelectedItem.Index = 1 Then TabRecChart(numRecorCalcul) = TablRec(numRecorCalcul)
+        FrmCalcul.cmbField.Items.Clear()
+        For Each column As DataGridViewColumn In CType(Panel1.Controls.Item(numRecorCalcul), DataGridView).Columns
+            If column.ValueType IsNot GetType(String) Then FrmCalcul.cmbField.Items.Add(column.HeaderText)
+        Next
+        If FrmCalcul.cmbField.Items.Count > 0 Then FrmCalcul.cmbField.SelectedIndex = 0
+    End Sub
     Public Sub Proc_refrech_datGrd()
         Dim i As Short
         Dim j As Short
