@@ -72,6 +72,8 @@
         Me.Toolbar1.OcxState = CType(resources.GetObject("Toolbar1.OcxState"), System.Windows.Forms.AxHost.State)
         Me.Toolbar1.Size = New System.Drawing.Size(592, 32)
         Me.Toolbar1.TabIndex = 0
+        Me.Toolbar1.ImageList = Me.ImageList1.ImageList
+        Me.Toolbar1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {New System.Windows.Forms.ToolStripButton(), New System.Windows.Forms.ToolStripSeparator(), New System.Windows.Forms.ToolStripButton(), New System.Windows.Forms.ToolStripButton(), New System.Windows.Forms.ToolStripButton(), New System.Windows.Forms.ToolStripButton(), New System.Windows.Forms.ToolStripButton(), New System.Windows.Forms.ToolStripSeparator(), New System.Windows.Forms.ToolStripButton(), New System.Windows.Forms.ToolStripButton(), New System.Windows.Forms.ToolStripSeparator(), New System.Windows.Forms.ToolStripButton()})
         '
         'StatusBar1
         '
@@ -90,6 +92,7 @@
         Me.ImageList1.OcxState = CType(resources.GetObject("ImageList1.OcxState"), System.Windows.Forms.AxHost.State)
         Me.ImageList1.Size = New System.Drawing.Size(38, 38)
         Me.ImageList1.TabIndex = 2
+        Me.ImageList1.BlankImages = 18
         '
         'MainMenu1
         '

@@ -163,6 +163,7 @@
         Me.tabOption.OcxState = CType(resources.GetObject("tabOption.OcxState"), System.Windows.Forms.AxHost.State)
         Me.tabOption.Size = New System.Drawing.Size(369, 193)
         Me.tabOption.TabIndex = 14
+        Me.tabOption.TabPages.Add(New System.Windows.Forms.TabPage())
         Me.tabOption.Visible = False
         '
         'DataGridView1

@@ -71,6 +71,9 @@
 		Me.MSFlexGrid1.OcxState = CType(resources.GetObject("MSFlexGrid1.OcxState"), System.Windows.Forms.AxHost.State)
 		Me.MSFlexGrid1.Size = New System.Drawing.Size(600, 127)
 		Me.MSFlexGrid1.TabIndex = 13
+		Me.MSFlexGrid1.Cols = 6
+		Me.MSFlexGrid1.FixedRows = 1
+		Me.MSFlexGrid1.Rows = 2
 		Me.cmbAnd0r.BackColor = System.Drawing.SystemColors.Window
 		Me.cmbAnd0r.Cursor = System.Windows.Forms.Cursors.Default
 		Me.cmbAnd0r.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList

@@ -161,17 +161,26 @@
 		Me.ListSelctFields.OcxState = CType(resources.GetObject("ListSelctFields.OcxState"), System.Windows.Forms.AxHost.State)
 		Me.ListSelctFields.Size = New System.Drawing.Size(249, 161)
 		Me.ListSelctFields.TabIndex = 1
+		Me.ListSelctFields.View = System.Windows.Forms.View.Details
+		Me.ListSelctFields.SmallImageList = Me.ilSmall.ImageList
+		Me.ListSelctFields.Columns.Add("Fields", 150)
+		Me.ListSelctFields.Columns.Add("Table", 90)
 		Me.listAvaibleFields.Location = New System.Drawing.Point(8, 80)
 		Me.listAvaibleFields.Name = "listAvaibleFields"
 		Me.listAvaibleFields.OcxState = CType(resources.GetObject("listAvaibleFields.OcxState"), System.Windows.Forms.AxHost.State)
 		Me.listAvaibleFields.Size = New System.Drawing.Size(257, 161)
 		Me.listAvaibleFields.TabIndex = 2
+		Me.listAvaibleFields.View = System.Windows.Forms.View.Details
+		Me.listAvaibleFields.SmallImageList = Me.ilSmall.ImageList
+		Me.listAvaibleFields.Columns.Add("Fields", 155)
+		Me.listAvaibleFields.Columns.Add("Table", 90)
 		Me.ilSmall.Enabled = True
 		Me.ilSmall.Location = New System.Drawing.Point(0, 0)
 		Me.ilSmall.Name = "ilSmall"
 		Me.ilSmall.OcxState = CType(resources.GetObject("ilSmall.OcxState"), System.Windows.Forms.AxHost.State)
 		Me.ilSmall.Size = New System.Drawing.Size(38, 38)
 		Me.ilSmall.TabIndex = 13
+		Me.ilSmall.BlankImages = 1
 		Me.lblSorted.BackColor = System.Drawing.Color.Transparent
 		Me.lblSorted.Cursor = System.Windows.Forms.Cursors.Default
 		Me.lblSorted.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
