@@ -8,7 +8,6 @@ Friend Class FrmPrintChart
 
     Private intcomp As Short
     Private VerifNumPages As Boolean
-    Private Intcopie As Short
     Private intIndex As Short
     Private lenChamp As Short
     Private StrQueryChartFirtTable_exp_imp As String

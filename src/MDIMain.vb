@@ -192,7 +192,7 @@ Friend Class MDIMain
             ' Any exception from the print dialog is swallowed, so Print Setup never ends the
             ' program.
             cdlOnePrint.ShowDialog()
-            Dim intX As Short = cdlOnePrint.PrinterSettings.Copies
+            Intcopie = cdlOnePrint.PrinterSettings.Copies
         Catch ex As Exception
         End Try
       

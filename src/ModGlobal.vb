@@ -150,6 +150,7 @@ Module ModGlobal
     Public FirstWhere As Boolean
     Public TypeRecherche_find As Short
     Public bolTextQualifier As Boolean
+    Public Intcopie As Short = 1 ' copies set in File > Print Setup
     ''' <summary>
     ''' Every language test in this module compares only against CstFrancais. Any other value of
     ''' Language, including an unset one, therefore gives the English text.
@@ -685,6 +686,76 @@ Module ModGlobal
             RecProcedure.Close()
         End Try
 
+    End Sub
+    ''' <summary>
+    ''' Prints the rows of rs under a title made of s1, s2 and s3 and a line of field names, one
+    ''' line per row in columns, on the printer chosen in File > Print Setup, copies times. Like
+    ''' Proc_export_rec it reads a Clone, opening a closed rs for the time of the clone.
+    ''' </summary>
+    Public Sub Proc_Print(ByRef rs As ADODB.Recordset, ByVal s1 As String, ByVal s2 As String, ByVal s3 As String, ByVal copies As Short)
+        Dim rec As ADODB.Recordset
+        Dim rows As New List(Of String())
+        Dim cells() As String
+        Dim widths() As Integer
+        Dim i As Integer
+        Dim n As Integer = 0
+        Try
+            rec = rs.Clone(LockTypeEnum.adLockUnspecified)
+        Catch ex As Exception
+            rs.Open()
+            rec = rs.Clone(LockTypeEnum.adLockUnspecified)
+            rs.Close()
+        End Try
+        ReDim widths(rec.Fields.Count - 1)
+        ReDim cells(rec.Fields.Count - 1)
+        For i = 0 To rec.Fields.Count - 1
+            cells(i) = rec.Fields(i).Name
+        Next
+        rows.Add(cells)
+        If Not rec.EOF Then rec.MoveFirst()
+        Do While Not rec.EOF
+            ReDim cells(rec.Fields.Count - 1)
+            For i = 0 To rec.Fields.Count - 1
+                cells(i) = fun_GetValField(rec.Fields(i).Name, rec)
+            Next
+            rows.Add(cells)
+            rec.MoveNext()
+        Loop
+        rec.Close()
+        For Each cells In rows
+            For i = 0 To cells.Length - 1
+                widths(i) = Math.Max(widths(i), Len(cells(i)))
+            Next
+        Next
+        Dim doc As New System.Drawing.Printing.PrintDocument
+        doc.PrinterSettings = MDIMain.cdlOnePrint.PrinterSettings
+        doc.PrinterSettings.Copies = copies
+        doc.DefaultPageSettings.Landscape = True
+        doc.DocumentName = Join(New String() {s1, s2, s3}, " ").Trim()
+        AddHandler doc.PrintPage, Sub(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
+                                      Dim fnt As New Font(FontFamily.GenericMonospace, 8)
+                                      Dim y As Single = e.MarginBounds.Top
+                                      Dim strLine As String
+                                      If n = 0 Then
+                                          e.Graphics.DrawString(doc.DocumentName, New Font(fnt, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, y)
+                                          y = y + 2 * fnt.GetHeight(e.Graphics)
+                                      End If
+                                      Do While n < rows.Count And y + fnt.GetHeight(e.Graphics) <= e.MarginBounds.Bottom
+                                          strLine = ""
+                                          For j As Integer = 0 To rows(n).Length - 1
+                                              strLine = strLine & rows(n)(j).PadRight(widths(j) + 2)
+                                          Next
+                                          e.Graphics.DrawString(strLine, fnt, Brushes.Black, e.MarginBounds.Left, y)
+                                          y = y + fnt.GetHeight(e.Graphics)
+                                          n = n + 1
+                                      Loop
+                                      e.HasMorePages = n < rows.Count
+                                  End Sub
+        Try
+            doc.Print()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
     ' This function give go back the title where we find the name of table .
     Public Function Func_Find_headName(ByRef HeadName As String, ByRef tableName As String) As String

@@ -101,8 +101,9 @@ Friend Class frmFind
         Else
             Proc_LabelEnglish()
         End If
-        ' An empty StrFenCondition falls back to the saved function name, trimmed.
-        If StrFenCondition = "" Then StrFenCondition = Trim(EnrSave.strFonction)
+        ' An empty StrFenCondition, or any left over from a chart while step 4 is the caller (the
+        ' window cmdClose_Click enables again), falls back to the saved function name, trimmed.
+        If StrFenCondition = "" Or StrFenCalculer = "recherche par nom" Then StrFenCondition = Trim(EnrSave.strFonction)
         If StrFenCondition = "NameSearch" Or StrFenCondition = "CodeSearch" Then
 
             For i = 0 To frmNameSearch4.datGridResult.Columns.Count - 1
@@ -143,6 +144,20 @@ Friend Class frmFind
         cmbFields.SelectedIndex = 0
         ' Match Case stays hidden whatever the column type.
         chkMatchCase.Visible = False
+    End Sub
+
+    Private Sub cmdFind_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdFind.Click
+        ' Sets what Find Again reads; position 0 makes the search start at the first row.
+        NameField_Find = cmbFields.SelectedIndex
+        textcondition_Find = txtCond.Text
+        Search_within = (chkSearch.CheckState = CheckState.Checked)
+        intPosition_Find = 0
+        If StrFenCondition = "NameSearch" Or StrFenCondition = "CodeSearch" Then
+            frmNameSearch4.Proc_FindAgain()
+        Else
+            frmChart.Proc_FindAgain()
+        End If
+        MDIMain.mnufindAgain.Enabled = True
     End Sub
 
     Private Sub txtCond_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtCond.KeyPress

@@ -8,7 +8,6 @@ Friend Class frmNameSearch4
     Dim intcomp As Short
     Dim strname As String
     Dim strname1 As String
-    Dim Intcopie As Short
 
     Public Sub Proc_LabelEnglish()
 
