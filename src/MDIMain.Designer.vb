@@ -264,7 +264,6 @@
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.AutoSize = True
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(95, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(592, 353)
         Me.Controls.Add(Me.Toolbar1)

@@ -2,11 +2,16 @@
 ' boxes it shows (OK), keeping their texts for the tests to read.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-Public Module TestApp
+Friend Module TestApp
     Private ReadOnly Work As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private UiThread As Threading.Thread
     Private Started As Boolean
     Public ReadOnly Messages As New List(Of String)
+
+    ''' <summary>The program's default form instances (MDIMain, frmMain, …).</summary>
+    Public Function Forms() As Object
+        Return GetType(ModGlobal).Assembly.GetType("Prirolix.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+    End Function
 
     ''' <summary>Runs body on the UI thread and rethrows what it raised.</summary>
     Public Sub Run(ByVal body As Action)
@@ -68,10 +73,10 @@ Public Module TestApp
             ' Windows hands the program the screen DPI through the registry; Mono's starts empty.
             Microsoft.Win32.Registry.LocalMachine.CreateSubKey("software\microsoft\windows NT\CurrentVersion\fontDPI").SetValue("logPixels", 96)
             Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop\WindowMetrics").SetValue("AppliedDPI", 96)
-            MDIMain.Show()
+            Forms.MDIMain.Show()
             Started = True
         Else
-            For Each child As Form In MDIMain.MdiChildren
+            For Each child As Form In Forms.MDIMain.MdiChildren
                 child.Close()
             Next
             formStart = New frmStrt
