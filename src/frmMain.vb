@@ -26,6 +26,8 @@ Friend Class frmMain
 
 		Proc_ActiveToolBar(frmChart)
 		Proc_ActiveMenu(frmChart)
+		formOptionChart.MdiParent = MDIMain
+		formChart.MdiParent = MDIMain
 		formOptionChart.Show()
 		formChart.Show()
         ' The main menu closes only after the chosen windows are shown.
@@ -65,6 +67,7 @@ Friend Class frmMain
         ' of 1000 px and a form width of 400 px gives X = 300. Only X and Y are applied, so the 0,
         ' 0 size arguments are ignored.
         formLoad.SetBounds(VB6.TwipsToPixelsX((VB6.PixelsToTwipsX(MDIMain.Width) - VB6.PixelsToTwipsX(formLoad.Width)) / 2), VB6.TwipsToPixelsY((VB6.PixelsToTwipsY(MDIMain.Height) - VB6.PixelsToTwipsY(formLoad.Height)) / 2), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)
+		formLoad.MdiParent = MDIMain
 		formLoad.Show()
 
 		Proc_ActiveToolBar(frmLoad)
@@ -129,6 +132,7 @@ Friend Class frmMain
             ' This uses the same centring as the Load Query form. Only X and Y are set, and the
             ' form keeps its size.
             .SetBounds(VB6.TwipsToPixelsX((VB6.PixelsToTwipsX(MDIMain.Width) - VB6.PixelsToTwipsX(.Width)) / 2), VB6.TwipsToPixelsY((VB6.PixelsToTwipsY(MDIMain.Height) - VB6.PixelsToTwipsY(.Height)) / 2), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)
+            .MdiParent = MDIMain
             .Show()
         End With
 
