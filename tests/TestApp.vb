@@ -7,6 +7,12 @@ Friend Module TestApp
     Private UiThread As Threading.Thread
     Private Started As Boolean
     Public ReadOnly Messages As New List(Of String)
+    Private Answers As New Dictionary(Of String, Action(Of Object))
+
+    ''' <summary>When a window of that name opens (a modal one included), answer runs on it once.</summary>
+    Public Sub OnWindow(ByVal name As String, ByVal answer As Action(Of Object))
+        Answers(name) = answer
+    End Sub
 
     ''' <summary>The program's default form instances (MDIMain, frmMain, …).</summary>
     Public Function Forms() As Object
@@ -47,6 +53,11 @@ Friend Module TestApp
 
     Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.Visible AndAlso Answers.ContainsKey(f.Name) Then
+                Dim answer As Action(Of Object) = Answers(f.Name)
+                Answers.Remove(f.Name)
+                answer(f)
+            End If
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = DialogResult.OK
