@@ -5,7 +5,7 @@ Namespace Scripting
     <System.Runtime.InteropServices.ProgId("Scripting.FileSystemObject")>
     Public Class FileSystemObject
         Public Function CreateTextFile(ByVal FileName As String, Optional ByVal Overwrite As Boolean = True) As TextStream
-            Return New TextStream(New IO.StreamWriter(New IO.FileStream(FileName, If(Overwrite, IO.FileMode.Create, IO.FileMode.CreateNew)), System.Text.Encoding.Default))
+            Return New TextStream(New IO.StreamWriter(New IO.FileStream(FileName, If(Overwrite, IO.FileMode.Create, IO.FileMode.CreateNew)), New System.Text.UTF8Encoding(False)))
         End Function
 
         ' Raises for a missing file, as the Scripting Runtime does.
