@@ -97,7 +97,7 @@ Partial Class frmNameSearch1
         Me.cmdSelectCMA.Cursor = System.Windows.Forms.Cursors.Default
         Me.cmdSelectCMA.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdSelectCMA.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdSelectCMA.Location = New System.Drawing.Point(8, 387)
+        Me.cmdSelectCMA.Location = New System.Drawing.Point(8, 355)
         Me.cmdSelectCMA.Name = "cmdSelectCMA"
         Me.cmdSelectCMA.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdSelectCMA.Size = New System.Drawing.Size(145, 25)
@@ -113,7 +113,7 @@ Partial Class frmNameSearch1
         Me.cmdAllCMA.Enabled = False
         Me.cmdAllCMA.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdAllCMA.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdAllCMA.Location = New System.Drawing.Point(168, 387)
+        Me.cmdAllCMA.Location = New System.Drawing.Point(168, 355)
         Me.cmdAllCMA.Name = "cmdAllCMA"
         Me.cmdAllCMA.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdAllCMA.Size = New System.Drawing.Size(145, 25)
@@ -129,7 +129,7 @@ Partial Class frmNameSearch1
         Me.cmdNext.Enabled = False
         Me.cmdNext.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdNext.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdNext.Location = New System.Drawing.Point(528, 387)
+        Me.cmdNext.Location = New System.Drawing.Point(528, 355)
         Me.cmdNext.Name = "cmdNext"
         Me.cmdNext.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdNext.Size = New System.Drawing.Size(97, 25)
@@ -146,14 +146,14 @@ Partial Class frmNameSearch1
         Me.lblDetail.Location = New System.Drawing.Point(336, 136)
         Me.lblDetail.Name = "lblDetail"
         Me.lblDetail.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblDetail.Size = New System.Drawing.Size(281, 233)
+        Me.lblDetail.Size = New System.Drawing.Size(281, 201)
         Me.lblDetail.TabIndex = 9
         '
         'tabOption
         '
         Me.tabOption.Location = New System.Drawing.Point(328, 104)
         Me.tabOption.Name = "tabOption"
-        Me.tabOption.Size = New System.Drawing.Size(297, 273)
+        Me.tabOption.Size = New System.Drawing.Size(297, 241)
         Me.tabOption.TabIndex = 6
         '
         'lblName
@@ -194,7 +194,7 @@ Partial Class frmNameSearch1
         Me.DataGridView1.ReadOnly = True
         Me.DataGridView1.RowHeadersVisible = False
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DataGridView1.Size = New System.Drawing.Size(305, 273)
+        Me.DataGridView1.Size = New System.Drawing.Size(305, 241)
         Me.DataGridView1.TabIndex = 3
         Me.DataGridView1.Visible = False
         '

@@ -8,12 +8,13 @@ Friend Class frmNameSearch1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Level index (Func_ChangeOrdreIndex) of the rows in DataGridView1, and the table and code
-    ''' column of that level.
+    ''' Level index (Func_ChangeOrdreIndex) of the rows in DataGridView1, and the table, code
+    ''' column and name column of that level.
     ''' </summary>
     Dim intLevel As Short
     Dim strTable As String
     Dim strUid As String
+    Dim strNameCol As String
     ''' <summary>
     ''' The geography of the selected row: its name, code, province and row of its table.
     ''' </summary>
@@ -21,7 +22,6 @@ Friend Class frmNameSearch1
     Dim strCode As String
     Dim strProv As String
     Dim RecDetail As ADODB.Recordset
-    Dim Intcopie As Short
 
     Public Sub Proc_LabelEnglish()
 
@@ -131,10 +131,12 @@ Friend Class frmNameSearch1
     End Sub
 
     ''' <summary>
-    ''' Table and code column of level intIndex. The code is the column step 4 cuts by level
-    ''' (frmNameSearch4.gen_sql_code_NS), the first column of each table.
+    ''' Table, code column and name column of level intIndex. The code is the column step 4 cuts
+    ''' by level (frmNameSearch4.gen_sql_code_NS), the first column of each table; an area (da)
+    ''' has no name but its code.
     ''' </summary>
     Sub Proc_TableLevel(ByVal intIndex As Short)
+        strNameCol = "offname"
         Select Case intIndex
             Case 1 : strTable = "can" : strUid = "cancode"
             Case 2 : strTable = "ccs" : strUid = "ccs_uid"
@@ -150,7 +152,7 @@ Friend Class frmNameSearch1
             Case 12 : strTable = Table_Pr : strUid = "prcode"
             Case 13 : strTable = "popctr" : strUid = "popctr_ra_code"
             Case 14 : strTable = Table_POPCTRRA : strUid = "popctr_ra_code"
-            Case 15 : strTable = "da" : strUid = "da_uid"
+            Case 15 : strTable = "da" : strUid = "da_uid" : strNameCol = "da_uid"
         End Select
     End Sub
 
@@ -195,9 +197,9 @@ Friend Class frmNameSearch1
 
         Proc_TableLevel(intLevel)
         If ChoixMenu = "NameSearch" Then
-            strSql = "select offname, " & strUid & " from " & strTable & " where offname like '%" & strText & "%' order by offname"
+            strSql = "select " & strNameCol & " as offname, " & strUid & " from " & strTable & " where " & strNameCol & " like '%" & strText & "%' order by 1"
         Else
-            strSql = "select " & strUid & ", offname from " & strTable & " where " & strUid & " like '" & strText & "%' order by " & strUid
+            strSql = "select " & strUid & ", " & strNameCol & " as offname from " & strTable & " where " & strUid & " like '" & strText & "%' order by 1"
         End If
 
         Proc_AfficheMessage_Wait()
@@ -206,7 +208,8 @@ Friend Class frmNameSearch1
         Proc_Disp_query_grd(strSql, DataGridView1, intLevel)
         MDIMain.StatusBar1.Panels(1).Text = ""
 
-        If TabRecordset(intLevel).EOF And TabRecordset(intLevel).BOF Then
+        ' The flag is set only when the slot found rows.
+        If VerifTabRecordeset(intLevel) = False Then
             Proc_messageNotFound()
             Exit Sub
         End If
@@ -221,6 +224,7 @@ Friend Class frmNameSearch1
     ''' </summary>
     Public Sub Proc_Affiche_DataGrid(ByVal intIndex As Short)
         intLevel = intIndex
+        DataGridView1.Visible = True
         If ChoixMenu = "NameSearch" Then
             DataGridView1.Columns(0).HeaderText = Label_NAME
             DataGridView1.Columns(1).HeaderText = Label_UID
@@ -228,7 +232,6 @@ Friend Class frmNameSearch1
             DataGridView1.Columns(0).HeaderText = Label_UID
             DataGridView1.Columns(1).HeaderText = Label_NAME
         End If
-        DataGridView1.Visible = True
     End Sub
 
     Private Sub cmdSelectCMA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSelectCMA.Click
@@ -251,6 +254,7 @@ Friend Class frmNameSearch1
     End Sub
 
     Sub Proc_ActiveOption()
+        ' The grid also reports a change while the form is disposed, once its tabs are gone.
         If tabOption.Tabs.Count < 3 Then Exit Sub
         If tabOption.Tabs.Item(1).Selected = True Then
             Proc_option01()
