@@ -59,7 +59,7 @@ Namespace CrystalDecisions.Windows.Forms
     Public Class CrystalReportViewer
         Inherits UserControl
 
-        Private ReadOnly lblHeader As New Label With {.Dock = DockStyle.Top, .AutoSize = True, .Padding = New Padding(6), .BackColor = Color.White}
+        Private ReadOnly lblHeader As New Label With {.Dock = DockStyle.Top, .AutoSize = True, .Padding = New Padding(6)}
         Private ReadOnly grdRows As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False, .BackgroundColor = Color.White}
         Private source As Object
 
@@ -75,6 +75,7 @@ Namespace CrystalDecisions.Windows.Forms
         Public Property ViewTimeSelectionFormula As String
 
         Public Sub New()
+            BackColor = Color.White
             Controls.Add(grdRows)
             Controls.Add(lblHeader)
         End Sub
