@@ -67,8 +67,8 @@ Friend Class frmMain
         formLoad.SetBounds(VB6.TwipsToPixelsX((VB6.PixelsToTwipsX(MDIMain.Width) - VB6.PixelsToTwipsX(formLoad.Width)) / 2), VB6.TwipsToPixelsY((VB6.PixelsToTwipsY(MDIMain.Height) - VB6.PixelsToTwipsY(formLoad.Height)) / 2), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)
 		formLoad.Show()
 
-		Proc_ActiveToolBar(frmLoad)
-		Proc_ActiveMenu(frmLoad)
+		Proc_ActiveToolBar(formLoad)
+		Proc_ActiveMenu(formLoad)
 		Me.Close()
 		
 	End Sub
