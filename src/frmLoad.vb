@@ -161,6 +161,7 @@ Friend Class frmLoad
         QueriesSave = CType(objFFormat.Deserialize(objStream), Enregistrement1)
 
         objStream.Close()
+        ListView2.BeginUpdate()
         For i = 0 To UBound(QueriesSave.TabQueries) - 1
 
             If Not QueriesSave.TabQueries(i, 0) = "" And System.IO.File.Exists(QueriesSave.TabQueries(i, 2)) Then
@@ -178,6 +179,8 @@ Friend Class frmLoad
         CndRecall.Enabled = False
         cmdOk.Enabled = False
         Me.Visible = True
+        ' Ended once the form shows: Mono lays the list out again then, else its column headers stay hidden.
+        ListView2.EndUpdate()
 
     End Sub
 

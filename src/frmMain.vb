@@ -61,6 +61,7 @@ Friend Class frmMain
 	Private Sub cmdLoadQuery_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLoadQuery.Click
 
         formLoad = New frmLoad
+        formLoad.MdiParent = MDIMain
         ' This centres the form inside MDIMain by working through twips. For example, an MDI width
         ' of 1000 px and a form width of 400 px gives X = 300. Only X and Y are applied, so the 0,
         ' 0 size arguments are ignored.

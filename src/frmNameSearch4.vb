@@ -578,7 +578,7 @@ Friend Class frmNameSearch4
         resultat = ""
 
         For intcomp = Len(strChemin) To 1 Step -1
-            If Mid(strChemin, intcomp, 1) <> "\" Then
+            If Mid(strChemin, intcomp, 1) <> "\" And Mid(strChemin, intcomp, 1) <> "/" Then
                 resultat = Mid(strChemin, intcomp, 1) + resultat
             Else
                 intcomp = 1
