@@ -63,6 +63,7 @@ Friend Class frmMain
 	Private Sub cmdLoadQuery_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLoadQuery.Click
 
         formLoad = New frmLoad
+        formLoad.MdiParent = MDIMain
         ' This centres the form inside MDIMain by working through twips. For example, an MDI width
         ' of 1000 px and a form width of 400 px gives X = 300. Only X and Y are applied, so the 0,
         ' 0 size arguments are ignored.
@@ -70,8 +71,8 @@ Friend Class frmMain
 		formLoad.MdiParent = MDIMain
 		formLoad.Show()
 
-		Proc_ActiveToolBar(frmLoad)
-		Proc_ActiveMenu(frmLoad)
+		Proc_ActiveToolBar(formLoad)
+		Proc_ActiveMenu(formLoad)
 		Me.Close()
 		
 	End Sub
