@@ -3,7 +3,6 @@
 # `xvfb-run -a ./start.sh`.
 set -e
 cd "$(dirname "$0")"
-export FONTCONFIG_FILE="$PWD/fonts.conf"
 dotnet build src/Prirolix.vbproj -nologo -v q
 # The program reads the screen DPI that Windows keeps in the registry (MDIMain_Load); Mono's
 # registry starts empty, so 96 DPI is written where the value is absent.

@@ -2,6 +2,5 @@
 # Builds the program and runs its tests under Mono on a virtual display.
 set -e
 cd "$(dirname "$0")"
-export FONTCONFIG_FILE="$PWD/fonts.conf"
 export MONO_IOMAP=all
 xvfb-run -a dotnet test tests/Prirolix.Tests.vbproj -nologo
