@@ -328,6 +328,8 @@ Friend Class MDIMain
 
             FrmSelectType.SetBounds(VB6.TwipsToPixelsX((VB6.PixelsToTwipsX(Me.Width) - VB6.PixelsToTwipsX(FrmSelectType.Width)) / 2), VB6.TwipsToPixelsY((VB6.PixelsToTwipsY(Me.Height) - VB6.PixelsToTwipsY(FrmSelectType.Height)) / 2), 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
            
+            ' An MDI child before it is created: set later, Mono creates the window again.
+            FrmSelectType.MdiParent = Me
             FrmSelectType.Show()
       
         ElseIf ActiveMdiChild.Name = "frmChart" Or ActiveMdiChild.Name = "frmOptionChart" Then

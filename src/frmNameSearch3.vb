@@ -822,9 +822,9 @@ Friend Class frmNameSearch3
 				nd.SubItems(1) = listselctfields2.Items(intcomp).SubItems(1).Text
 			End If
 		Next 
-		' frmSetOrd is shown as a child control inside MDIMain rather than as its own window.
-		frmSetOrd.TopLevel = False
-		frmSetOrd.Parent = MDIMain
+		' frmSetOrd is shown inside MDIMain, as an MDI child: Mono draws a child control's caption
+		' over its lower edge, where the OK and Cancel buttons are.
+		frmSetOrd.MdiParent = MDIMain
 		If frmSetOrd.ListSelctFields.ListItems.Count > 0 Then
 			' Snapshot of the current sort fields, taken before frmSetOrd opens. Rows start at 1,
 			' so with 3 sort fields the indices run 0 to 3 and row 0 stays empty.

@@ -734,7 +734,7 @@ Friend Class frmNameSearch4
             intPosition_Find = RecFmNS4.AbsolutePosition
             If intPosition_Find < 0 Then
 
-                If NumBookmark < 0 Then NumBookmark = 1
+                If NumBookmark < 1 Then NumBookmark = 1
                 Call Proc_messageNotFound()
                 RecFmNS4.AbsolutePosition = NumBookmark
                 RecFmNS4.Close()

@@ -787,6 +787,8 @@ Friend Class frmSetCond
 		End If
 		FrmSelectFromList.DataGridView1.Refresh()
 		FrmSelectFromList.SetBounds(CInt(VB6.TwipsToPixelsX((VB6.PixelsToTwipsX(MDIMain.Width) - VB6.PixelsToTwipsX(FrmSelectFromList.Width)) / 2)), CInt(VB6.TwipsToPixelsY((VB6.PixelsToTwipsY(MDIMain.Height) - VB6.PixelsToTwipsY(FrmSelectFromList.Height)) / 2)), 0, 0, BoundsSpecified.Location)
+		' An MDI child before it is created: set later, Mono creates the window again.
+		FrmSelectFromList.MdiParent = MDIMain
 		FrmSelectFromList.Show()
 	End Sub
 	
