@@ -696,6 +696,7 @@ Module ModGlobal
         Dim rec As ADODB.Recordset
         Dim rows As New List(Of String())
         Dim cells() As String
+        Dim lines As New List(Of String)
         Dim widths() As Integer
         Dim i As Integer
         Dim n As Integer = 0
@@ -712,7 +713,6 @@ Module ModGlobal
             cells(i) = rec.Fields(i).Name
         Next
         rows.Add(cells)
-        If Not rec.EOF Then rec.MoveFirst()
         Do While Not rec.EOF
             ReDim cells(rec.Fields.Count - 1)
             For i = 0 To rec.Fields.Count - 1
@@ -722,10 +722,14 @@ Module ModGlobal
             rec.MoveNext()
         Loop
         rec.Close()
+        ' Each column is as wide as its widest text, so every line has the same length.
         For Each cells In rows
             For i = 0 To cells.Length - 1
                 widths(i) = Math.Max(widths(i), Len(cells(i)))
             Next
+        Next
+        For Each cells In rows
+            lines.Add(String.Join("  ", cells.Select(Function(c, j) c.PadRight(widths(j)))))
         Next
         Dim doc As New System.Drawing.Printing.PrintDocument
         doc.PrinterSettings = MDIMain.cdlOnePrint.PrinterSettings
@@ -733,23 +737,25 @@ Module ModGlobal
         doc.DefaultPageSettings.Landscape = True
         doc.DocumentName = Join(New String() {s1, s2, s3}, " ").Trim()
         AddHandler doc.PrintPage, Sub(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
+                                      ' Drawn in points (Mono prints text in points whatever the unit); the margins
+                                      ' come in hundredths of an inch. The font shrinks from 8 points until a line
+                                      ' fits between them.
+                                      e.Graphics.PageUnit = GraphicsUnit.Point
                                       Dim fnt As New Font(FontFamily.GenericMonospace, 8)
-                                      Dim y As Single = e.MarginBounds.Top
-                                      Dim strLine As String
+                                      Do While e.Graphics.MeasureString(New String("0"c, lines(0).Length), fnt).Width > e.MarginBounds.Width * 0.72F And fnt.Size > 1
+                                          fnt = New Font(fnt.FontFamily, fnt.Size - 0.5F)
+                                      Loop
+                                      Dim y As Single = e.MarginBounds.Top * 0.72F
                                       If n = 0 Then
-                                          e.Graphics.DrawString(doc.DocumentName, New Font(fnt, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, y)
+                                          e.Graphics.DrawString(doc.DocumentName, New Font(fnt, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left * 0.72F, y)
                                           y = y + 2 * fnt.GetHeight(e.Graphics)
                                       End If
-                                      Do While n < rows.Count And y + fnt.GetHeight(e.Graphics) <= e.MarginBounds.Bottom
-                                          strLine = ""
-                                          For j As Integer = 0 To rows(n).Length - 1
-                                              strLine = strLine & rows(n)(j).PadRight(widths(j) + 2)
-                                          Next
-                                          e.Graphics.DrawString(strLine, fnt, Brushes.Black, e.MarginBounds.Left, y)
+                                      Do While n < lines.Count And y + fnt.GetHeight(e.Graphics) <= e.MarginBounds.Bottom * 0.72F
+                                          e.Graphics.DrawString(lines(n), fnt, Brushes.Black, e.MarginBounds.Left * 0.72F, y)
                                           y = y + fnt.GetHeight(e.Graphics)
                                           n = n + 1
                                       Loop
-                                      e.HasMorePages = n < rows.Count
+                                      e.HasMorePages = n < lines.Count
                                   End Sub
         Try
             doc.Print()
