@@ -236,4 +236,62 @@ Public Class ResultsTests
                 Assert.Matches("3511015 .*Loyalist", printed)
             End Sub)
     End Sub
+
+    ''' <summary>A recordset of the program's connection over sql, as the program opens them.</summary>
+    Private Shared Function Query(ByVal sql As String) As ADODB.Recordset
+        Dim rs As New ADODB.Recordset
+        rs.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        rs.Open(sql, ConnZensanix)
+        Return rs
+    End Function
+
+    <Fact>
+    Public Sub StatisticsCountNoNullsAndDivideByTheCount()
+        Run(Sub()
+                StartIn(CstEnglish)
+                StrFenCalculer = "recherche par nom"
+                strFenetre = ""
+                Dim calc As New FrmCalcul
+                calc.cmbField.Items.Add("V")
+                calc.cmbField.SelectedIndex = 0
+                calc.Proc_calculate(Query("select 2 as V union all select 4 union all select null union all select 6"))
+                Assert.Equal({"3", "12", "2", "4.00", "6", "1.63"}, {calc.txtCount.Text, calc.txtSum.Text, calc.txtMin.Text, calc.txtAve.Text, calc.txtMax.Text, calc.txtStdDiv.Text})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExportQuotesTextWithTheQualifierAndWritesNullAsTwoQuotes()
+        Run(Sub()
+                StartIn(CstEnglish)
+                Dim path As String = IO.Path.GetTempFileName()
+                StrExportSeparateur = ","
+                bolTextQualifier = True
+                SaveAs(path)
+                Proc_export_rec(Query("select 'Lennox, Addington' as Name, null as Type, 1128 as Pop, '' as Note, 9.99 as Area"))
+                Assert.Equal({"""Name"",""Type"",""Pop"",""Note"",""Area""", """Lennox, Addington"","""",1128,,9.99"}, IO.File.ReadAllLines(path))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConditionsQuoteTextValuesAndLeaveNumbersBare()
+        Run(Sub()
+                Dim step3 As frmNameSearch3 = StepThree(CstEnglish)
+                step3.CmdSetCondi.PerformClick()
+                Pump()
+                Condition("Name", "Contains", "fronten")
+                Messages.Clear()
+                Forms.frmSetCond.cmdAdd.PerformClick()
+                Condition("Pop2011", ">=", "")
+                Forms.frmSetCond.cmbAnd0r.SelectedIndex = Forms.frmSetCond.cmbAnd0r.Items.IndexOf("Or")
+                Forms.frmSetCond.cmdOK.PerformClick()
+                Assert.Equal({"Please add a Value ! "}, Messages.ToArray())
+                Forms.frmSetCond.txtValue.Text = "3148"
+                Forms.frmSetCond.cmdOK.PerformClick()
+                Pump()
+                Assert.Matches("CSD\.OFFNAME +like ""%fronten%"" +or +CSD\.POP2011 +>= 3148\)", strCondition)
+                step3.cmdNext.PerformClick()
+                Pump()
+                Assert.Equal("3510010,3510020,3510045", Rows(CType(Forms.frmNameSearch4, frmNameSearch4).datGridResult, "CSD_UID"))
+            End Sub)
+    End Sub
 End Class
