@@ -350,6 +350,8 @@ Friend Class MDIMain
         End If
 
         EnrSave.Initialize()
+        ' With no table saved, step 2 of the next search clears the conditions and sort order.
+        EnrSave.frmNM2_strSelectTableName = ""
 
         ' Clears all 51 rows and 6 columns of the saved conditions before the search forms are
         ' dropped.

@@ -12,18 +12,14 @@ Public Class ResultsTests
 
     ''' <summary>Name search of Ontario, its subdivisions (CSD) with every field: step 3 showing.</summary>
     Private Shared Function StepThree(ByVal language As String) As frmNameSearch3
+        If Forms.MDIMain.mnuMainMenu.Enabled Then Forms.MDIMain.mnuMainMenu.PerformClick()
         StartIn(language)
         Forms.frmMain.cmdNameSearch.PerformClick()
         Pump()
         formNameSearch1.cmbLevel.SelectedIndex = Func_ChangeOrdreIndex(Label_PR) - 1
         formNameSearch1.txtName.Text = "Ontario"
-        Try
-            formNameSearch1.cmdSearch.PerformClick()
-        Catch ex As Exception
-            Console.WriteLine("STEP1 " & ex.Message)
-        End Try
+        formNameSearch1.cmdSearch.PerformClick()
         Pump()
-        formNameSearch1.Proc_ActiveOption()
         formNameSearch1.cmdNext.PerformClick()
         Pump()
         Forms.frmNameSearch2.optLevel.Item(Forms.frmNameSearch2.func_indexOptLevel(Label_CSD)).Checked = True
