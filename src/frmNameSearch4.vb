@@ -112,7 +112,9 @@ Friend Class frmNameSearch4
                 Else
                     MsgBox("There are no data for this query!", MsgBoxStyle.Information)
                 End If
-                proc_back()
+                ' Closed inside its own Load, the form takes Mono's main window with it: back
+                ' to step 3 once Load is over.
+                BeginInvoke(New MethodInvoker(AddressOf proc_back))
                 Exit Sub
             End If
         Catch ex As Exception

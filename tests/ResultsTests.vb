@@ -1,15 +1,6 @@
 ' Step 4 of the name search (frmNameSearch4) and its jobs: conditions and sort order, export,
 ' calculate, find, find again and print, each run as a user runs it; then the rules they rest on.
 Public Class ResultsTests
-    Private Shared Sub Shot(ByVal name As String)
-        CType(Forms.MDIMain, Form).Bounds = New Rectangle(0, 0, 1280, 1000)
-        Pump(800)
-        Dim p As Process = Process.Start("import", "-window root /tmp/shots/" & name & ".png")
-        Do Until p.HasExited
-            Pump(100)
-        Loop
-    End Sub
-
     ''' <summary>Name search of Ontario, its subdivisions (CSD) with every field: step 3 showing.</summary>
     Private Shared Function StepThree(ByVal language As String) As frmNameSearch3
         If Forms.MDIMain.mnuMainMenu.Enabled Then Forms.MDIMain.mnuMainMenu.PerformClick()
@@ -110,9 +101,26 @@ Public Class ResultsTests
     Public Sub ConditionsAndSortOrderGiveTheMatchingRowsInThatOrder()
         Run(Sub()
                 Dim step4 As frmNameSearch4 = StepFour()
-                Shot("step4")
                 Assert.Equal("South Frontenac,Loyalist", Rows(step4.datGridResult, "Name"))
                 Assert.Equal("798,1128", Rows(step4.datGridResult, "Pop2011"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConditionsThatMatchNothingSaySoAndGoBackToStepThree()
+        Run(Sub()
+                Dim step3 As frmNameSearch3 = StepThree(CstEnglish)
+                step3.CmdSetCondi.PerformClick()
+                Pump()
+                Condition("Pop2011", ">", "999999")
+                Forms.frmSetCond.cmdOK.PerformClick()
+                Pump()
+                Messages.Clear()
+                step3.cmdNext.PerformClick()
+                Pump()
+                Assert.Equal({"There are no data for this query!"}, Messages.ToArray())
+                Assert.Same(step3, CType(Forms.MDIMain, Form).ActiveMdiChild)
+                Assert.True(Forms.MDIMain.mnuMainMenu.Enabled)
             End Sub)
     End Sub
 
@@ -147,7 +155,6 @@ Public Class ResultsTests
                 Dim calc As FrmCalcul = Forms.frmCalcul
                 calc.cmbField.SelectedIndex = calc.cmbField.Items.IndexOf("Pop2011")
                 Pump()
-                Shot("calculate")
                 Assert.Equal({"2", "1926", "798", "963.00", "1128", "165.00"}, {calc.txtCount.Text, calc.txtSum.Text, calc.txtMin.Text, calc.txtAve.Text, calc.txtMax.Text, calc.txtStdDiv.Text})
                 calc.cmdDone.PerformClick()
             End Sub)
@@ -170,7 +177,6 @@ Public Class ResultsTests
         Run(Sub()
                 Dim step4 As frmNameSearch4 = StepFour()
                 Find("Name", "lo", False)
-                Shot("find")
                 Assert.Equal(1, step4.datGridResult.CurrentCell.RowIndex)
                 Messages.Clear()
                 Forms.frmFind.txtCond.Text = "Kingston"
