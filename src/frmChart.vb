@@ -357,10 +357,10 @@ Friend Class frmChart
 					TablRec(Comp).Find(TablRec(Comp).Fields(NameField_Find).Name & " like '" & textcondition_Find & "%'", Lenpos, , intPosition_Find)
 				End If
 				intPosition_Find = TablRec(Comp).AbsolutePosition
-				' ADO reports BOF or EOF as a negative AbsolutePosition. A negative saved position
-				' is clamped to 1 before it is restored.
+				' ADO reports BOF or EOF as a negative AbsolutePosition. A saved position below 1
+				' (negative, or 0 before any match) is clamped to 1 before it is restored.
 				If intPosition_Find < 0 Then
-					If Lenpos < 0 Then
+					If Lenpos < 1 Then
 						Lenpos = 1
 					End If
 					Call Proc_messageNotFound()
@@ -387,7 +387,7 @@ Friend Class frmChart
                 End If
                 intPosition_Find = TabRecChart(Comp).AbsolutePosition
                 If intPosition_Find < 0 Then
-                    If Lenpos < 0 Then
+                    If Lenpos < 1 Then
                         Lenpos = 1
                     End If
                     Call Proc_messageNotFound()
