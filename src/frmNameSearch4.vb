@@ -112,7 +112,9 @@ Friend Class frmNameSearch4
                 Else
                     MsgBox("There are no data for this query!", MsgBoxStyle.Information)
                 End If
-                proc_back()
+                ' Closed inside its own Load, the form takes Mono's main window with it: back
+                ' to step 3 once Load is over.
+                BeginInvoke(New MethodInvoker(AddressOf proc_back))
                 Exit Sub
             End If
         Catch ex As Exception
@@ -734,7 +736,7 @@ Friend Class frmNameSearch4
             intPosition_Find = RecFmNS4.AbsolutePosition
             If intPosition_Find < 0 Then
 
-                If NumBookmark < 0 Then NumBookmark = 1
+                If NumBookmark < 1 Then NumBookmark = 1
                 Call Proc_messageNotFound()
                 RecFmNS4.AbsolutePosition = NumBookmark
                 RecFmNS4.Close()
