@@ -17,6 +17,15 @@ Friend Class MDIMain
 
     Private Sub MDImain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
+        ' Under Mono a child window keeps the size it had before it got its caption, so the caption
+        ' covers its bottom row of buttons: each child grows once to hold its controls.
+        For Each client As MdiClient In Controls.OfType(Of MdiClient)()
+            AddHandler client.ControlAdded, Sub(sender As Object, e As ControlEventArgs)
+                                                Dim bottom As Integer = e.Control.Controls.Cast(Of Control)().Where(Function(c) c.Dock = DockStyle.None).Select(Function(c) c.Bottom + 8).DefaultIfEmpty(0).Max()
+                                                If bottom > e.Control.ClientSize.Height Then e.Control.Height += bottom - e.Control.ClientSize.Height
+                                            End Sub
+        Next
+
         Dim KeyDPI As RegistryKey
         KeyDPI = Registry.LocalMachine.OpenSubKey("software\microsoft\windows NT\CurrentVersion\fontDPI", False)
 
