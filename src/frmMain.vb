@@ -26,6 +26,9 @@ Friend Class frmMain
 
 		Proc_ActiveToolBar(frmChart)
 		Proc_ActiveMenu(frmChart)
+		' Children of MDIMain before they are shown: Mono loads a form again when its Load makes it one.
+		formOptionChart.MdiParent = MDIMain
+		formChart.MdiParent = MDIMain
 		formOptionChart.Show()
 		formChart.Show()
         ' The main menu closes only after the chosen windows are shown.

@@ -80,6 +80,10 @@ Friend Class frmOptionChart
 
         ' The TabStrip collection is 1-based, so this removes the first tab.
         tabOption.Tabs.Remove(1)
+        ' Mono makes a bound grid's columns again, losing their headers, when its window is made.
+        For Each grid As DataGridView In Panel1.Controls
+            grid.Handle.ToInt32()
+        Next
 
 
         Me.Top = 32
