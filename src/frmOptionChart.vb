@@ -80,7 +80,9 @@ Friend Class frmOptionChart
 
         ' The TabStrip collection is 1-based, so this removes the first tab.
         tabOption.Tabs.Remove(1)
-        ' Mono makes a bound grid's columns again, losing their headers, when its window is made.
+        ' Mono makes a bound grid's columns again, losing their headers, when its window is made:
+        ' the windows are made now, the panel's first.
+        Panel1.Handle.ToInt32()
         For Each grid As DataGridView In Panel1.Controls
             grid.Handle.ToInt32()
         Next
