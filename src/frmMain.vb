@@ -26,7 +26,6 @@ Friend Class frmMain
 
 		Proc_ActiveToolBar(frmChart)
 		Proc_ActiveMenu(frmChart)
-		' Children of MDIMain before they are shown: Mono loads a form again when its Load makes it one.
 		formOptionChart.MdiParent = MDIMain
 		formChart.MdiParent = MDIMain
 		formOptionChart.Show()
@@ -64,14 +63,16 @@ Friend Class frmMain
 	Private Sub cmdLoadQuery_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLoadQuery.Click
 
         formLoad = New frmLoad
+        formLoad.MdiParent = MDIMain
         ' This centres the form inside MDIMain by working through twips. For example, an MDI width
         ' of 1000 px and a form width of 400 px gives X = 300. Only X and Y are applied, so the 0,
         ' 0 size arguments are ignored.
         formLoad.SetBounds(VB6.TwipsToPixelsX((VB6.PixelsToTwipsX(MDIMain.Width) - VB6.PixelsToTwipsX(formLoad.Width)) / 2), VB6.TwipsToPixelsY((VB6.PixelsToTwipsY(MDIMain.Height) - VB6.PixelsToTwipsY(formLoad.Height)) / 2), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)
+		formLoad.MdiParent = MDIMain
 		formLoad.Show()
 
-		Proc_ActiveToolBar(frmLoad)
-		Proc_ActiveMenu(frmLoad)
+		Proc_ActiveToolBar(formLoad)
+		Proc_ActiveMenu(formLoad)
 		Me.Close()
 		
 	End Sub
@@ -132,6 +133,7 @@ Friend Class frmMain
             ' This uses the same centring as the Load Query form. Only X and Y are set, and the
             ' form keeps its size.
             .SetBounds(VB6.TwipsToPixelsX((VB6.PixelsToTwipsX(MDIMain.Width) - VB6.PixelsToTwipsX(.Width)) / 2), VB6.TwipsToPixelsY((VB6.PixelsToTwipsY(MDIMain.Height) - VB6.PixelsToTwipsY(.Height)) / 2), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)
+            .MdiParent = MDIMain
             .Show()
         End With
 
