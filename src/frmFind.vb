@@ -155,7 +155,7 @@ Friend Class frmFind
         If StrFenCondition = "NameSearch" Or StrFenCondition = "CodeSearch" Then
             frmNameSearch4.Proc_FindAgain()
         Else
-            frmChart.Proc_FindAgain()
+            formChart.Proc_FindAgain()
         End If
         MDIMain.mnufindAgain.Enabled = True
     End Sub
