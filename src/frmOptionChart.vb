@@ -183,8 +183,8 @@ Friend Class frmOptionChart
 
         ' Each control in Panel1 is cast to DataGridView, so Panel1 must hold only the fifteen
         ' grids. Unbinding all of them releases their data sources before the main window is shown
-        ' again.
-        For intcomp = 0 To 14
+        ' again. Mono has already disposed an MDI child, and emptied the panel, when this runs.
+        For intcomp = 0 To Panel1.Controls.Count - 1
 
             DataGridView = Panel1.Controls.Item(intcomp)
             DataGridView.DataSource = Nothing
