@@ -366,7 +366,7 @@ Friend Class MDIMain
         ' The active child is closed before the form references are cleared. frmMain is shown only
         ' after that.
         Proc_releaseMemory()
-        formChart = Nothing
+        frmChart = Nothing
         frmSetCond = Nothing
         frmSetOrd = Nothing
         frmNameSearch1 = Nothing
