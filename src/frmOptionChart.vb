@@ -80,6 +80,12 @@ Friend Class frmOptionChart
 
         ' The TabStrip collection is 1-based, so this removes the first tab.
         tabOption.Tabs.Remove(1)
+        ' Mono makes a bound grid's columns again, losing their headers, when its window is made:
+        ' the windows are made now, the panel's first.
+        Panel1.Handle.ToInt32()
+        For Each grid As DataGridView In Panel1.Controls
+            grid.Handle.ToInt32()
+        Next
 
 
         Me.Top = 32
@@ -177,8 +183,8 @@ Friend Class frmOptionChart
 
         ' Each control in Panel1 is cast to DataGridView, so Panel1 must hold only the fifteen
         ' grids. Unbinding all of them releases their data sources before the main window is shown
-        ' again.
-        For intcomp = 0 To 14
+        ' again. Mono has already disposed an MDI child, and emptied the panel, when this runs.
+        For intcomp = 0 To Panel1.Controls.Count - 1
 
             DataGridView = Panel1.Controls.Item(intcomp)
             DataGridView.DataSource = Nothing
