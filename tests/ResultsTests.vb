@@ -5,19 +5,7 @@ Public Class ResultsTests
     Private Shared Function StepThree(ByVal language As String) As frmNameSearch3
         If Forms.MDIMain.mnuMainMenu.Enabled Then Forms.MDIMain.mnuMainMenu.PerformClick()
         StartIn(language)
-        Forms.frmMain.cmdNameSearch.PerformClick()
-        Pump()
-        formNameSearch1.cmbLevel.SelectedIndex = Func_ChangeOrdreIndex(Label_PR) - 1
-        formNameSearch1.txtName.Text = "Ontario"
-        formNameSearch1.cmdSearch.PerformClick()
-        Pump()
-        formNameSearch1.cmdNext.PerformClick()
-        Pump()
-        Forms.frmNameSearch2.optLevel.Item(Forms.frmNameSearch2.func_indexOptLevel(Label_CSD)).Checked = True
-        Forms.frmNameSearch2.cmdNext.PerformClick()
-        Pump()
-        Forms.frmNameSearch3.cmdSelectAll.PerformClick()
-        Return Forms.frmNameSearch3
+        Return SearchToStepThree(Function() Label_PR, "Ontario", Function() Label_CSD)
     End Function
 
     ''' <summary>Adds a condition row in Set Conditions: field, criterion and value.</summary>

@@ -13,19 +13,7 @@ Public Class SaveLoadTests
         StartIn(CstEnglish)
         formLoad = New frmLoad
         Proc_updateTabQueries()
-        Forms.frmMain.cmdNameSearch.PerformClick()
-        Pump()
-        formNameSearch1.cmbLevel.SelectedIndex = Func_ChangeOrdreIndex(Label_CSD) - 1
-        formNameSearch1.txtName.Text = "Kingston"
-        formNameSearch1.cmdSearch.PerformClick()
-        Pump()
-        formNameSearch1.cmdNext.PerformClick()
-        Pump()
-        Forms.frmNameSearch2.optLevel.Item(Forms.frmNameSearch2.func_indexOptLevel(Label_DA)).Checked = True
-        Forms.frmNameSearch2.cmdNext.PerformClick()
-        Pump()
-        Forms.frmNameSearch3.cmdSelectAll.PerformClick()
-        Forms.frmNameSearch3.cmdNext.PerformClick()
+        SearchToStepThree(Function() Label_CSD, "Kingston", Function() Label_DA).cmdNext.PerformClick()
         Pump()
         Return Forms.frmNameSearch4
     End Function

@@ -97,4 +97,24 @@ Friend Module TestApp
         If language = CstFrancais Then formStart.cmdFrancais.PerformClick() Else formStart.CmdEnglish.PerformClick()
         Pump()
     End Sub
+
+    ''' <summary>
+    ''' From the main menu, a name search of name at level, then its lower level with every field
+    ''' chosen: step 3 is showing. The level labels are read once step 1 has set them in its language.
+    ''' </summary>
+    Public Function SearchToStepThree(ByVal level As Func(Of String), ByVal name As String, ByVal lower As Func(Of String)) As frmNameSearch3
+        Forms.frmMain.cmdNameSearch.PerformClick()
+        Pump()
+        formNameSearch1.cmbLevel.SelectedIndex = Func_ChangeOrdreIndex(level()) - 1
+        formNameSearch1.txtName.Text = name
+        formNameSearch1.cmdSearch.PerformClick()
+        Pump()
+        formNameSearch1.cmdNext.PerformClick()
+        Pump()
+        Forms.frmNameSearch2.optLevel.Item(Forms.frmNameSearch2.func_indexOptLevel(lower())).Checked = True
+        Forms.frmNameSearch2.cmdNext.PerformClick()
+        Pump()
+        Forms.frmNameSearch3.cmdSelectAll.PerformClick()
+        Return Forms.frmNameSearch3
+    End Function
 End Module
