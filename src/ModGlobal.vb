@@ -1861,9 +1861,9 @@ Module ModGlobal
             ' The form is hidden while it is moved and while the toolbar, menus and help topic are
             ' set for it.
             frm.Visible = False
-            ' The windows that make themselves MDI children on Load are made so before they are
-            ' created: set on a created window, MdiParent makes Mono create it again.
-            If frm.Name <> "frmSetOrd" Then frm.MdiParent = MDIMain
+            ' The windows make themselves MDI children on Load; they are made so before they are
+            ' created, because set on a created window MdiParent makes Mono create it again.
+            frm.MdiParent = MDIMain
             ' BoundsSpecified X Or Y applies only the position, so the zero width and height are
             ' ignored.
             frm.SetBounds(VB6.TwipsToPixelsX((VB6.PixelsToTwipsX(MDIMain.Width) - VB6.PixelsToTwipsX(frm.Width)) / 2), VB6.TwipsToPixelsY((VB6.PixelsToTwipsY(MDIMain.Height) - 1750 - VB6.PixelsToTwipsY(frm.Height)) / 2), 0, 0, System.Windows.Forms.BoundsSpecified.X Or System.Windows.Forms.BoundsSpecified.Y)
