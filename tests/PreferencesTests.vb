@@ -34,7 +34,7 @@ Public Class PreferencesTests
     End Sub
 
     <Fact>
-    Public Sub OkTakesTheDatabaseAndRefusesAnotherFile()
+    Public Sub OkTakesTheDatabaseAndLanguageAndRefusesAnotherFile()
         Dim saved As String = IO.File.ReadAllText(LocationFile)
         Try
             Run(Sub()
@@ -50,10 +50,13 @@ Public Class PreferencesTests
 
                     Dim good As String = IO.Path.Combine(ProgramDir, "Data", "Prirolix.mdb")
                     pref.txtLocation.Text = good
+                    pref.OptFrancais.Checked = True
                     pref.cmdOk.PerformClick()
                     Pump()
                     Assert.Equal(good, IO.File.ReadAllText(LocationFile))
                     Assert.True(Forms.frmMain.Visible)
+                    Assert.Equal("Menu principal", Forms.frmMain.Text)
+                    Assert.Equal("&Fichier", Forms.MDIMain.mnuFile.Text)
                 End Sub)
         Finally
             IO.File.WriteAllText(LocationFile, saved)
