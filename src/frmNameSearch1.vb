@@ -178,14 +178,16 @@ Friend Class frmNameSearch1
     End Sub
 
     ''' <summary>
-    ''' Lists in the level's slot the geographies whose name holds the text (name search) or whose
+    ''' Lists the geographies whose name holds the text (name search) or whose
     ''' code starts with it (code search).
     ''' </summary>
     Sub proc_Search()
         Dim strSql As String
         Dim strText As String
+        Dim rs As ADODB.Recordset
+        Dim dt As New DataTable
 
-        strText = Replace(Trim(txtName.Text), "'", "''")
+        strText = Trim(txtName.Text)
         DataGridView1.DataSource = Nothing
         DataGridView1.Visible = False
         cmdAllCMA.Enabled = False
@@ -197,22 +199,24 @@ Friend Class frmNameSearch1
 
         Proc_TableLevel(intLevel)
         If ChoixMenu = "NameSearch" Then
-            strSql = "select " & strNameCol & " as offname, " & strUid & " from " & strTable & " where " & strNameCol & " like '%" & strText & "%' order by 1"
+            strSql = "select " & strNameCol & " as offname, " & strUid & " from " & strTable & " where " & strNameCol & " like ? order by 1"
+            strText = "%" & strText & "%"
         Else
-            strSql = "select " & strUid & ", " & strNameCol & " as offname from " & strTable & " where " & strUid & " like '" & strText & "%' order by 1"
+            strSql = "select " & strUid & ", " & strNameCol & " as offname from " & strTable & " where " & strUid & " like ? order by 1"
+            strText = strText & "%"
         End If
 
         Proc_AfficheMessage_Wait()
-        ' The slot keeps its rows until its flag is cleared, so each search runs anew.
-        VerifTabRecordeset(intLevel) = False
-        Proc_Disp_query_grd(strSql, DataGridView1, intLevel)
+        rs = Func_OpenRec(strSql, strText)
         MDIMain.StatusBar1.Panels(1).Text = ""
-
-        ' The flag is set only when the slot found rows.
-        If VerifTabRecordeset(intLevel) = False Then
+        If rs.EOF Then
+            rs.Close()
             Proc_messageNotFound()
             Exit Sub
         End If
+        Call New System.Data.OleDb.OleDbDataAdapter().Fill(dt, rs)
+        rs.Close()
+        DataGridView1.DataSource = dt
         Proc_Affiche_DataGrid(intLevel)
         Proc_ActiveOption()
 
