@@ -36,6 +36,7 @@ Partial Class frmYesNo
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmYesNo"
+        Me.Text = "Prirolix"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.ResumeLayout(False)
