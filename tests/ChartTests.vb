@@ -47,7 +47,7 @@ Public Class ChartTests
 
     <Fact>
     Public Sub ExportWithAConditionWritesTheChosenFieldsOfTheMatchingRows()
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "prirolix-chart-export.txt")
+        Dim path As String = IO.Path.Combine(Scratch, "chart-export.txt")
         If IO.File.Exists(path) Then IO.File.Delete(path)
         Run(Sub()
                 ChartOnOntario()

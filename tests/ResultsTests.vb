@@ -116,7 +116,7 @@ Public Class ResultsTests
     Public Sub ExportWritesAHeaderAndTheGridRows()
         Run(Sub()
                 StepFour()
-                Dim path As String = IO.Path.GetTempFileName()
+                Dim path As String = IO.Path.Combine(Scratch, IO.Path.GetRandomFileName())
                 Forms.MDIMain.mnuExport.PerformClick()
                 Pump()
                 Dim type As FrmSelectType = Forms.FrmSelectType
@@ -253,7 +253,7 @@ Public Class ResultsTests
     Public Sub ExportQuotesTextWithTheQualifierAndWritesNullAsTwoQuotes()
         Run(Sub()
                 StartIn(CstEnglish)
-                Dim path As String = IO.Path.GetTempFileName()
+                Dim path As String = IO.Path.Combine(Scratch, IO.Path.GetRandomFileName())
                 StrExportSeparateur = ","
                 bolTextQualifier = True
                 SaveAs(path)

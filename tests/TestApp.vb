@@ -7,6 +7,8 @@ Friend Module TestApp
     Private UiThread As Threading.Thread
     Private Started As Boolean
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>The folder the tests have the program's save dialogs write to.</summary>
+    Public ReadOnly Scratch As String = IO.Path.Combine(IO.Path.GetTempPath(), "prirolix-tests")
     Private Answers As New Dictionary(Of String, Action(Of Object))
 
     ''' <summary>When a window of that name opens (a modal one included), answer runs on it once.</summary>
@@ -84,6 +86,10 @@ Friend Module TestApp
             ' Windows hands the program the screen DPI through the registry; Mono's starts empty.
             Microsoft.Win32.Registry.LocalMachine.CreateSubKey("software\microsoft\windows NT\CurrentVersion\fontDPI").SetValue("logPixels", 96)
             Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop\WindowMetrics").SetValue("AppliedDPI", 96)
+            ' Mono's file dialogs open in the folder they last used (~/.mono/mwf_config), which may
+            ' be gone or hold pipes that a dialog blocks on: they start afresh.
+            IO.File.Delete(IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".mono", "mwf_config"))
+            IO.Directory.CreateDirectory(Scratch)
             Forms.MDIMain.Show()
             Started = True
         Else
