@@ -284,47 +284,39 @@ Friend Class FrmPrintChart
 
     Public Sub Proc_Print_Chart()
 
+        Dim RecSet As Recordset = Func_RecChart()
+        If RecSet Is Nothing Then Exit Sub
         If bolChampsChoisie = True Or strCondChart <> "" Then
-
-            Dim RecSet As New Recordset
-            RecSet.CursorLocation = CursorLocationEnum.adUseClient
-            If formOptionChart.tabOption.SelectedItem.Index = 1 Then
-                RecSet.Open(StrQueryChartFirtTable_exp_imp, ConnZensanix, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
-            Else
-                RecSet.Open(StrQueryChart, ConnZensanix, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
-            End If
-            If RecSet.EOF And RecSet.BOF Then
-                If Language = "francais" Then
-                    MsgBox("Pas d'enregistrement pour cette requête!", MsgBoxStyle.Information)
-                Else
-                    MsgBox("There are no data for this query!", MsgBoxStyle.Information)
-                End If
-                Exit Sub
-            End If
-            frmSetFieldsChart.Close()
             Dim StrOrderNumber As String = ""
             Dim StrOrderAlpha As String = ""
             Dim strOrder As String = ""
             Proc_Print(RecSet, strOrder, StrOrderNumber, StrOrderAlpha, Intcopie)
             RecSet.Close()
         Else
-            frmSetFieldsChart.Close()
-
-            If formOptionChart.tabOption.Tabs(1).Selected Then
-                Proc_Print(TablRec(intcomp), "", "", "", Intcopie)
-            Else
-                Proc_Print(TabRecChart(intcomp), "", "", "", Intcopie)
-            End If
+            Proc_Print(RecSet, "", "", "", Intcopie)
         End If
         strCondChart = ""
         bolChampsChoisie = False
     End Sub
 
     ''' <summary>
-    ''' Export's twin of Proc_Print_Chart: the rebuilt query, or else the selected tab's recordset,
-    ''' goes to Proc_export_rec_chart closed, with the table that labels its header.
+    ''' Export's twin of Proc_Print_Chart: the same rows go to Proc_export_rec_chart closed, with
+    ''' the table that labels its header.
     ''' </summary>
     Public Sub Proc_Export_chart()
+        Dim RecSet As Recordset = Func_RecChart()
+        If RecSet Is Nothing Then Exit Sub
+        If bolChampsChoisie = True Or strCondChart <> "" Then RecSet.Close()
+        Proc_export_rec_chart(RecSet, Func_Vrif_Name(TabCas(intcomp, 0)))
+        strCondChart = ""
+        bolChampsChoisie = False
+    End Sub
+
+    ''' <summary>
+    ''' The rows to print or export: the query rebuilt with the chosen fields or condition, opened
+    ''' (Nothing, after saying so, when it finds no row), or else the selected tab's recordset.
+    ''' </summary>
+    Private Function Func_RecChart() As Recordset
         Dim RecSet As Recordset
         If bolChampsChoisie = True Or strCondChart <> "" Then
             RecSet = New Recordset
@@ -340,18 +332,15 @@ Friend Class FrmPrintChart
                 Else
                     MsgBox("There are no data for this query!", MsgBoxStyle.Information)
                 End If
-                Exit Sub
+                Return Nothing
             End If
-            RecSet.Close()
         ElseIf formOptionChart.tabOption.Tabs(1).Selected Then
             RecSet = TablRec(intcomp)
         Else
             RecSet = TabRecChart(intcomp)
         End If
         frmSetFieldsChart.Close()
-        Proc_export_rec_chart(RecSet, Func_Vrif_Name(TabCas(intcomp, 0)))
-        strCondChart = ""
-        bolChampsChoisie = False
-    End Sub
+        Return RecSet
+    End Function
 
 End Class
