@@ -538,7 +538,7 @@ Module ModChart
 		Dim rstTemp As New ADODB.Recordset
 		Dim strSql As String
 		strSql = "select TYPE from columnname_labels where "
-		strSql = strSql & IIf(Language = "francais", "FRENCHLABEL", "ENGLISHLABEL") & " = '" & Replace(HeadName, "'", "''") & "'"
+		strSql = strSql & IIf(Language = "francais", "FRENCHLABEL", "ENGLISHLABEL") & " = '" & Replace(Replace(HeadName, Chr(185), ""), "'", "''") & "'"
 		rstTemp.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 		rstTemp.Open(strSql, ConnZensanix)
 		Func_find_Type_column = rstTemp.Fields(0).Value

@@ -114,6 +114,7 @@ Module ModGlobal
     Public strOrder As String
 
     Public strSqlCondiCancel As String
+    Public tabNameCondCancel(25) As String
     Public strCondiCancel As String
 
     Public textcondition_Find As String

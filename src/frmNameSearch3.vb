@@ -796,6 +796,7 @@ Friend Class frmNameSearch3
 		' back.
 		strCondiCancel = TxtCondition.Text
 		strSqlCondiCancel = strCondition
+		tabNameCondCancel = tabNameCond.Clone()
 		MDIMain.StatusBar1.Panels(1).Text = ""
 	End Sub
 	Private Sub cmdSetOrder_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSetOrder.Click

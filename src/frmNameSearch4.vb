@@ -140,6 +140,7 @@ Friend Class frmNameSearch4
         strFrom = ""
         strSelect = ""
         strwhere = ""
+        FirstWhere = False
         Try
             RecFmNS4 = New ADODB.Recordset
             RecFmNS4.CursorLocation = ADODB.CursorLocationEnum.adUseClient

@@ -250,6 +250,7 @@ Friend Class frmSetCond
 		If StrFenCondition = "NameSearch" Then
 			frmNameSearch3.TxtCondition.Text = strCondiCancel
 			strCondition = strSqlCondiCancel
+			tabNameCond = tabNameCondCancel.Clone()
 			Proc_ActiveMenu(frmNameSearch3)
 			Proc_ActiveHelp(frmNameSearch3)
 			frmNameSearch3.Show()

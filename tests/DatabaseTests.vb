@@ -32,4 +32,18 @@ Public Class DatabaseTests
             End Sub)
         Assert.Equal({"North Frontenac", "South Frontenac"}, names)
     End Sub
+
+    <Fact>
+    Public Sub LandAreasComeBackAsTheDoublesTheDatabaseHolds()
+        Dim area As Object = Nothing
+        Run(Sub()
+                StartIn(CstEnglish)
+                Dim grid As New DataGridView
+                Forms.frmMain.Controls.Add(grid)
+                Proc_Disp_query_grd("select landarea from csd where offname = 'Kingston'", grid, 1000)
+                area = grid.Item(0, 0).Value
+                Forms.frmMain.Controls.Remove(grid)
+            End Sub)
+        Assert.Equal(2.87, CDbl(area))
+    End Sub
 End Class

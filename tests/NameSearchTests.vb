@@ -50,4 +50,25 @@ Public Class NameSearchTests
                 Assert.Equal("35100006", step4.datGridResult.Item(0, 1).Value)
             End Sub)
     End Sub
+
+    ''' <summary>Step 4 of a search from the Canada level, run twice: the second query is the first's.</summary>
+    <Fact>
+    Public Sub ASecondSearchFromCanadaShowsTheRowsOfTheFirst()
+        Dim shown As New List(Of String)
+        Run(Sub()
+                For Each time As Integer In {1, 2}
+                    If Forms.MDIMain.mnuMainMenu.Enabled Then Forms.MDIMain.mnuMainMenu.PerformClick()
+                    StartIn(CstEnglish)
+                    ' Fields of the CDs and of their province: the query joins two tables.
+                    Dim step3 As frmNameSearch3 = SearchToStepThree(Function() Label_CAN, "Canada", Function() Label_CD)
+                    step3.cmbLevel1.SelectedIndex = step3.cmbLevel1.Items.IndexOf(Label_PR)
+                    step3.cmdSelectAll.PerformClick()
+                    step3.cmdNext.PerformClick()
+                    Pump()
+                    Dim grid As DataGridView = CType(Forms.frmNameSearch4, frmNameSearch4).datGridResult
+                    shown.Add(String.Join(",", Enumerable.Range(0, grid.RowCount).Select(Function(r) CStr(grid.Item(0, r).Value))))
+                Next
+            End Sub)
+        Assert.Equal({"2466,3510,3511", "2466,3510,3511"}, shown)
+    End Sub
 End Class

@@ -284,4 +284,49 @@ Public Class ResultsTests
                 Assert.Equal("3510010,3510020,3510045", Rows(CType(Forms.frmNameSearch4, frmNameSearch4).datGridResult, "CSD_UID"))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub RemoveThenCancelLeavesTheConditionInForce()
+        Run(Sub()
+                Dim step3 As frmNameSearch3 = StepThree(CstEnglish)
+                step3.CmdSetCondi.PerformClick()
+                Pump()
+                Dim cond As frmSetCond = Forms.frmSetCond
+                ' The CD's Name, listed after the CSD's.
+                Dim fields As List(Of String) = cond.cmbFields.Items.Cast(Of String)().ToList()
+                cond.cmbFields.SelectedIndex = fields.IndexOf("Name", fields.IndexOf("CD_UID"))
+                cond.cmbCriter.SelectedIndex = cond.cmbCriter.Items.IndexOf("Equals")
+                cond.txtValue.Text = "Frontenac"
+                cond.cmdOK.PerformClick()
+                Pump()
+                step3.CmdSetCondi.PerformClick()
+                Pump()
+                Forms.frmSetCond.MSFlexGrid1.Row = 1
+                Forms.frmSetCond.cmdClear.PerformClick()
+                Forms.frmSetCond.cmdCancel.PerformClick()
+                Pump()
+                Assert.Equal("Name Equals Frontenac", Trim(step3.TxtCondition.Text))
+                step3.cmdNext.PerformClick()
+                Pump()
+                Assert.Equal("3510010,3510020,3510045", Rows(CType(Forms.frmNameSearch4, frmNameSearch4).datGridResult, "CSD_UID"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FindAndFindAgainWorkOnARepeatedFieldLabel()
+        Run(Sub()
+                Dim step3 As frmNameSearch3 = StepThree(CstEnglish)
+                step3.cmdSelectAll.PerformClick()
+                step3.cmdNext.PerformClick()
+                Pump()
+                Dim step4 As frmNameSearch4 = Forms.frmNameSearch4
+                Find("Name" & Chr(185), "fronten", True)
+                Forms.frmFind.cmdClose.PerformClick()
+                Pump()
+                Assert.Equal(1, step4.datGridResult.CurrentCell.RowIndex)
+                Forms.MDIMain.mnufindAgain.PerformClick()
+                Pump()
+                Assert.Equal(2, step4.datGridResult.CurrentCell.RowIndex)
+            End Sub)
+    End Sub
 End Class
