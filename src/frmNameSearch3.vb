@@ -792,8 +792,8 @@ Friend Class frmNameSearch3
 			frmSetCond.MSFlexGrid1.Text = "»"
 		End If
 		
-		' The condition text and SQL condition are saved so a cancel in frmSetCond can put them
-		' back.
+		' The condition text, the SQL condition and its tables are saved so a cancel in frmSetCond
+		' can put them back.
 		strCondiCancel = TxtCondition.Text
 		strSqlCondiCancel = strCondition
 		tabNameCondCancel = tabNameCond.Clone()
