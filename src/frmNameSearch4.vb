@@ -697,7 +697,6 @@ Friend Class frmNameSearch4
 
         frmNameSearch3.txtOrder.Text = Trim(EnrSave.frmNM3_txtOrder)
         frmNameSearch3.TxtCondition.Text = Trim(EnrSave.frmNM3_txtCond)
-        FirstWhere = False
         Me.Visible = False
         Me.Close()
         RecFmNS4 = Nothing
