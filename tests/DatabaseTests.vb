@@ -15,35 +15,31 @@ Public Class DatabaseTests
             End Sub)
     End Sub
 
-    <Fact>
-    Public Sub AQueryGridShowsTheRowsOfTheProgramsJetSql()
-        Dim names As New List(Of String)
+    ''' <summary>The first column of the rows that Proc_Disp_query_grd shows for sql.</summary>
+    Private Shared Function GridColumn(ByVal sql As String) As List(Of Object)
+        Dim values As New List(Of Object)
         Run(Sub()
                 StartIn(CstEnglish)
                 Dim grid As New DataGridView
                 Forms.frmMain.Controls.Add(grid)
-                ' A join on codes joined by +, and a condition as frmSetCond writes it: double
-                ' quotes, another letter case and a trailing blank.
-                Proc_Disp_query_grd("select csd.offname from csd, cd where csd.prcode + csd.cdcode = cd.cd_uid and cd.offname = 'Frontenac' and csd.offname <> ""kingston "" order by 1", grid, 1000)
+                Proc_Disp_query_grd(sql, grid, 1000)
                 For Each row As DataGridViewRow In grid.Rows
-                    If Not row.IsNewRow Then names.Add(CStr(row.Cells(0).Value))
+                    If Not row.IsNewRow Then values.Add(row.Cells(0).Value)
                 Next
                 Forms.frmMain.Controls.Remove(grid)
             End Sub)
-        Assert.Equal({"North Frontenac", "South Frontenac"}, names)
+        Return values
+    End Function
+
+    <Fact>
+    Public Sub AQueryGridShowsTheRowsOfTheProgramsJetSql()
+        ' A join on codes joined by +, and a condition as frmSetCond writes it: double quotes,
+        ' another letter case and a trailing blank.
+        Assert.Equal({"North Frontenac", "South Frontenac"}, GridColumn("select csd.offname from csd, cd where csd.prcode + csd.cdcode = cd.cd_uid and cd.offname = 'Frontenac' and csd.offname <> ""kingston "" order by 1"))
     End Sub
 
     <Fact>
     Public Sub LandAreasComeBackAsTheDoublesTheDatabaseHolds()
-        Dim area As Object = Nothing
-        Run(Sub()
-                StartIn(CstEnglish)
-                Dim grid As New DataGridView
-                Forms.frmMain.Controls.Add(grid)
-                Proc_Disp_query_grd("select landarea from csd where offname = 'Kingston'", grid, 1000)
-                area = grid.Item(0, 0).Value
-                Forms.frmMain.Controls.Remove(grid)
-            End Sub)
-        Assert.Equal(2.87, CDbl(area))
+        Assert.Equal(2.87, CDbl(GridColumn("select landarea from csd where offname = 'Kingston'")(0)))
     End Sub
 End Class

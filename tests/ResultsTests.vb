@@ -8,10 +8,14 @@ Public Class ResultsTests
         Return SearchToStepThree(Function() Label_PR, "Ontario", Function() Label_CSD)
     End Function
 
-    ''' <summary>Adds a condition row in Set Conditions: field, criterion and value.</summary>
-    Private Shared Sub Condition(ByVal field As String, ByVal criterion As String, ByVal value As String)
+    ''' <summary>
+    ''' Adds a condition row in Set Conditions: field (the first of that label, or the first after
+    ''' the label after), criterion and value.
+    ''' </summary>
+    Private Shared Sub Condition(ByVal field As String, ByVal criterion As String, ByVal value As String, Optional ByVal after As String = Nothing)
         Dim cond As frmSetCond = Forms.frmSetCond
-        cond.cmbFields.SelectedIndex = cond.cmbFields.Items.IndexOf(field)
+        Dim fields As List(Of String) = cond.cmbFields.Items.Cast(Of String)().ToList()
+        cond.cmbFields.SelectedIndex = fields.IndexOf(field, Math.Max(0, fields.IndexOf(after)))
         cond.cmbCriter.SelectedIndex = cond.cmbCriter.Items.IndexOf(criterion)
         If value IsNot Nothing Then cond.txtValue.Text = value
     End Sub
@@ -291,13 +295,9 @@ Public Class ResultsTests
                 Dim step3 As frmNameSearch3 = StepThree(CstEnglish)
                 step3.CmdSetCondi.PerformClick()
                 Pump()
-                Dim cond As frmSetCond = Forms.frmSetCond
                 ' The CD's Name, listed after the CSD's.
-                Dim fields As List(Of String) = cond.cmbFields.Items.Cast(Of String)().ToList()
-                cond.cmbFields.SelectedIndex = fields.IndexOf("Name", fields.IndexOf("CD_UID"))
-                cond.cmbCriter.SelectedIndex = cond.cmbCriter.Items.IndexOf("Equals")
-                cond.txtValue.Text = "Frontenac"
-                cond.cmdOK.PerformClick()
+                Condition("Name", "Equals", "Frontenac", "CD_UID")
+                Forms.frmSetCond.cmdOK.PerformClick()
                 Pump()
                 step3.CmdSetCondi.PerformClick()
                 Pump()
