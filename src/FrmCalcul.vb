@@ -145,6 +145,7 @@ Friend Class FrmCalcul
         ' keep their earlier values.
         If recordset1.RecordCount > 0 Then
             count1 = recordset1.RecordCount
+            maxi = Double.MinValue
             recordset1.MoveFirst()
             ' A read error in the first pass blanks every box and leaves without computing.
             Try
@@ -157,7 +158,7 @@ Friend Class FrmCalcul
                     If IsDBNull(mValue) Then
                         curValue = 0
                     Else
-                        If Not mValue Then
+                        If Not IsDBNull(mValue) Then
                             curValue = mValue
                         Else
                             curValue = 0
@@ -199,7 +200,7 @@ Friend Class FrmCalcul
                     curValue = maxi
                     count1 = count1 - 1
                 Else
-                    If Not mValue Then
+                    If Not IsDBNull(mValue) Then
                         curValue = mValue
                     Else
                         curValue = maxi
@@ -220,7 +221,7 @@ Friend Class FrmCalcul
                 mValue = recordset1.Fields(field1).Value
                 ' Only non-null rows add to the deviation, measured from the average of the first
                 ' pass.
-                If Not IsDBNull(mValue) AndAlso CBool(Not mValue) Then
+                If Not IsDBNull(mValue) Then
                     curValue = mValue
                     standardDeviation = standardDeviation + (curValue - AVERAGE) * (curValue - AVERAGE)
                 End If

@@ -55,8 +55,8 @@ Friend Class FrmPrintChart
             Check1.Visible = False
         Else
             Me.Text = "Exporter"
-            Label2.Text = "Les enregistrements dans la fenêtre courante vont être exportés."
-            Label1.Text = ""
+            Label1.Text = "Les enregistrements dans la fenêtre courante vont être exportés."
+            Label2.Text = ""
             LblChoose.Visible = True
             Combo1.Visible = True
             LblChoose.Text = "Choisir un séparateur: "
@@ -332,6 +332,7 @@ Friend Class FrmPrintChart
                 Else
                     MsgBox("There are no data for this query!", MsgBoxStyle.Information)
                 End If
+                RecSet.Close()
                 Return Nothing
             End If
         ElseIf formOptionChart.tabOption.Tabs(1).Selected Then

@@ -42,6 +42,7 @@ Friend Class FrmSelectCMA
             StrPrcodeCMA = CStr(varRS.Fields("prcode").Value)
             SelectCMA = True
             formNameSearch1.DataGridView1.Visible = False
+            varRS.Close()
 
             varRS = New ADODB.Recordset
             varRS.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -133,6 +134,7 @@ Friend Class FrmSelectCMA
 
     Private Sub FrmSelectCMA_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         DataGridView1.DataSource = Nothing
+        RecSelctField.Close()
     End Sub
 
     ''' <summary>

@@ -75,7 +75,7 @@ Friend Class FrmSelectFromList
         'Search for text into column 1 of the grid
         If strTem <> "" Then
             For J = 0 To DataGridView1.Rows.Count - 1
-                If DataGridView1.Item(0, J).Value.ToString.ToLower.StartsWith(strTem.ToLower) Then
+                If DataGridView1.Item(0, J).Value.ToString.ToLower.StartsWith(strLook4.ToLower) Then
                     lngIndex = J
                     Exit For
                 ElseIf J = DataGridView1.Rows.Count - 1 Then

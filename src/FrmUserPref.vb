@@ -80,6 +80,7 @@ Friend Class FrmUserPref
 
         Catch ex As Exception
             ' Any failure to read DataLocation.txt or to open the database lands here.
+            FileClose(FileNumber)
             Proc_afficheFenêtre(frmCheckData)
         End Try
 
@@ -171,9 +172,12 @@ Friend Class FrmUserPref
             ActuelLanguageEng = True
         End If
 
+        If DisableTooltips Then
+            ChkDisable.CheckState = System.Windows.Forms.CheckState.Checked
+        End If
         FileNumber = FreeFile()
-        ' If DataLocation.txt is missing, the location stays empty, and the tooltip box and
-        ' Proc_ActiveHelp are skipped.
+        ' If DataLocation.txt is missing or empty, the location stays empty and Proc_ActiveHelp
+        ' is skipped.
         Try
             FileOpen(FileNumber, My.Application.Info.DirectoryPath & "\" & "DataLocation.txt", OpenMode.Input)
             strChemin = LineInput(FileNumber)
@@ -181,11 +185,9 @@ Friend Class FrmUserPref
             txtLocation.Text = strChemin
 
 
-            If DisableTooltips Then
-                ChkDisable.CheckState = System.Windows.Forms.CheckState.Checked
-            End If
             Proc_ActiveHelp(Me)
         Catch ex As Exception
+            FileClose(FileNumber)
         End Try
 
     End Sub

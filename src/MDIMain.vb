@@ -38,6 +38,8 @@ Friend Class MDIMain
         strDPIdisplay = KeyDPI2.GetValue("AppliedDPI")
 
         If strDPIdisplay = Nothing Then strDPIdisplay = KeyDPI.GetValue("logPixels")
+        KeyDPI.Close()
+        KeyDPI2.Close()
 
         strOS_version = Func_GetOSVersion()
         ' The XP flag needs both the XP version string and a DPI above 96. BoolLargTxt ignores the
@@ -121,9 +123,10 @@ Friend Class MDIMain
 
     Private Sub MDImain_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
-        ' The active child is closed and recordsets released before the connection reference is
-        ' dropped.
+        ' The active child is closed and recordsets released before the connection is closed and
+        ' its reference dropped.
         Proc_releaseMemory()
+        If Not ConnZensanix Is Nothing AndAlso ConnZensanix.State = 1 Then ConnZensanix.Close()
         ConnZensanix = Nothing
 
     End Sub

@@ -167,7 +167,7 @@ Module ModChart
 				strTab(0) = Left(id, 2)
 				strTab(1) = Mid(id, 3, 2)
 				strTab(2) = Mid(id, 5, 4)
-				gen_sql_code = "prcode = '" & strTab(0) & "' and cdcode = '" & strTab(1) & " ' and dacode = '" & strTab(2) & "'"
+				gen_sql_code = "prcode = '" & strTab(0) & "' and cdcode = '" & strTab(1) & "' and dacode = '" & strTab(2) & "'"
 				Exit Function
 			Case "met"
 				' The province part is sliced but not used: "35535" matches on MET_NMET_CODE '535'
@@ -308,9 +308,8 @@ Module ModChart
 				table_grid = FuncCurrentDataGrid(comp)
 				Call Proc_replace_headName_Grid(table_grid, strGeoname)
 				' With a client-side cursor the record count is known right after Open.
-				' EtatTable(numb) is set here only when rows came back; an empty result leaves it
-				' at its earlier value.
-				If TabRecChart(comp).RecordCount Then EtatTable(numb) = True
+				' EtatTable(numb) is True only when rows came back.
+				EtatTable(numb) = TabRecChart(comp).RecordCount > 0
 				' This recordset was opened by proc_disp_grid_chart and handed back through its
 				' ByRef argument. It is closed here once the count has been read, including when
 				' that routine returned early on an empty result.
@@ -321,6 +320,7 @@ Module ModChart
 			End If
 
 		Catch ex As Exception
+			MsgBox(ex.Message, MsgBoxStyle.Critical)
 		End Try
 	End Sub
 

@@ -77,6 +77,17 @@ Module ModGlobal
             ReDim frmSetCond_Tabcond(MAX_condition, 5)
         End Sub
     End Structure
+    ''' <summary>
+    ''' Lets the binary formatter make a saved query's structure and nothing else, so a file
+    ''' holding any other type fails to load before any of its code can run.
+    ''' </summary>
+    Public Class QueryFileBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            If typeName = GetType(Enregistrement).FullName Then Return GetType(Enregistrement)
+            Throw New System.Runtime.Serialization.SerializationException(typeName)
+        End Function
+    End Class
     '/=============================================================
     Public VerifTabRecordeset(25) As Boolean ' will be used to cheak the datagrid filed .
     Public TabDataSet(25) As DataSet
@@ -567,6 +578,7 @@ Module ModGlobal
             RecProcedure.MoveFirst()
             Call Proc_messageSuccess()
         Catch
+            FileClose(2)
             RecProcedure.Close()
         End Try
 
@@ -684,6 +696,7 @@ Module ModGlobal
             RecProcedure.MoveFirst()
             Call Proc_messageSuccess()
         Catch ex As Exception
+            FileClose(2)
             RecProcedure.Close()
         End Try
 
@@ -1424,16 +1437,14 @@ Module ModGlobal
 
             ' Each ListView2 item fills one TabQueries row and must have at least two subitems.
             ' More than 501 items, or an item with fewer columns, raises before the file is
-            ' opened. The Catch then only hides formLoad, so nothing is saved and no message is
-            ' shown.
+            ' opened. The Catch then shows the error and hides formLoad, so nothing is saved.
             For TabQueries1 = 0 To formLoad.ListView2.Items.Count() - 1
                 QueriesSave.TabQueries(TabQueries1, 0) = formLoad.ListView2.Items(TabQueries1).Text
                 QueriesSave.TabQueries(TabQueries1, 1) = formLoad.ListView2.Items(TabQueries1).SubItems(1).Text
                 QueriesSave.TabQueries(TabQueries1, 2) = formLoad.ListView2.Items(TabQueries1).SubItems(2).Text
             Next TabQueries1
 
-            ' OpenOrCreate writes from the start of an existing file and does not shorten it.
-            Dim MyStream As System.IO.FileStream = New System.IO.FileStream(My.Application.Info.DirectoryPath & PathQuery, System.IO.FileMode.OpenOrCreate)
+            Dim MyStream As System.IO.FileStream = New System.IO.FileStream(My.Application.Info.DirectoryPath & PathQuery, System.IO.FileMode.Create)
 
             Dim myFormatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
             ' The whole structure is serialized, so the field layout of Enregistrement1 is the
@@ -1441,7 +1452,7 @@ Module ModGlobal
             myFormatter.Serialize(MyStream, QueriesSave)
             MyStream.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             formLoad.Visible = False
 
         End Try

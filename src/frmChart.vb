@@ -370,20 +370,22 @@ Friend Class frmChart
 				End If
 				TablRec(Comp).Close()
             Else
-                fieldName = TabRecChart(Comp).Fields(NameField_Find).Name
-                fieldName = Func_Find_headName(fieldName, Func_Vrif_Name(TabCas(Comp, 0)))
 				Try
                     TabRecChart(Comp).Open()
 				Catch ex As Exception
 					
 				End Try
+                fieldName = TabRecChart(Comp).Fields(NameField_Find).Name
+                fieldName = Func_Find_headName(fieldName, Func_Vrif_Name(TabCas(Comp, 0)))
                 Lenpos = intPosition_Find
                 intPosition_Find = TabRecChart(Comp).AbsolutePosition
                 If Func_find_Type_column(fieldName) = "N" Then
                     TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, Lenpos, , intPosition_Find)
                     TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, Lenpos, , intPosition_Find)
-                Else
+                ElseIf Search_within = True Then
                     TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " like '%" & textcondition_Find & "%'", Lenpos, , intPosition_Find)
+                Else
+                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " like '" & textcondition_Find & "%'", Lenpos, , intPosition_Find)
                 End If
                 intPosition_Find = TabRecChart(Comp).AbsolutePosition
                 If intPosition_Find < 0 Then

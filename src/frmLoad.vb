@@ -66,12 +66,14 @@ Friend Class frmLoad
                     objFile = CreateObject("Scripting.FileSystemObject")
                     objFile = objFileSystem.GetFile(ListRecall(i, 2))
                     objFile.Delete()
+                    ListRecall(i, 2) = ""
                     blnDelete = True
                     CndRecall.Enabled = False
                 Else
                     Exit For
                 End If
             Next i
+            intLigne = 0
             If blnDelete = True Then Proc_updateTabQueries()
 
 
@@ -96,7 +98,7 @@ Friend Class frmLoad
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub CndRecall_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CndRecall.Click
@@ -169,7 +171,7 @@ Friend Class frmLoad
                 lView.SubItems.Add(QueriesSave.TabQueries(i, 1))
                 lView.SubItems.Add(QueriesSave.TabQueries(i, 2))
 
-            Else
+            ElseIf QueriesSave.TabQueries(i, 0) = "" Then
 
                 Exit For
 
@@ -234,6 +236,7 @@ Friend Class frmLoad
         Try
             objStream = New System.IO.FileStream(file_name, System.IO.FileMode.Open)
             objFFormat = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            objFFormat.Binder = New QueryFileBinder
             EnrSave = CType(objFFormat.Deserialize(objStream), Enregistrement)
 
             objStream.Close()
@@ -278,7 +281,7 @@ Friend Class frmLoad
             End If
 
         Catch ex As Exception
-
+            If Not objStream Is Nothing Then objStream.Close()
             Proc_error_fatal()
             Exit Sub
         End Try

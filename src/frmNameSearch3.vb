@@ -687,7 +687,7 @@ Friend Class frmNameSearch3
 		CmdDeSelectAll.Enabled = True
 		cmdDeSelect.Enabled = True
 		
-		listselctfields2.Items.Item(0).Selected = True
+		If listselctfields2.Items.Count > 0 Then listselctfields2.Items.Item(0).Selected = True
 		
 	End Sub
 	'Set Conditions
@@ -1015,9 +1015,9 @@ Friend Class frmNameSearch3
 	End Sub
 	Sub proc_DesSelect()
 		Try
-			' Removal is by index during the loop. Any exception lands in the Catch below, which
-			' discards the whole sort order.
-			For intcomp = 0 To listselctfields2.Items.Count - 1
+			' Removal is by index, from the last item back, so no item shifts before its turn. Any
+			' exception lands in the Catch below, which discards the whole sort order.
+			For intcomp = listselctfields2.Items.Count - 1 To 0 Step -1
 				If intcomp <= listselctfields2.Items.Count Then
 					If listselctfields2.Items.Item(intcomp).Selected Then
 						If InStr(1, txtOrder.Text, listselctfields2.Items.Item(intcomp).Text, CompareMethod.Text) = 1 Then
@@ -1046,7 +1046,7 @@ Friend Class frmNameSearch3
 			
 			
 			' Empties the TabCancelSetOrder entries that cmdSetOrder_Click filled from frmSetOrd.
-			For intcomp = 0 To frmSetOrd.ListSelctFields.ListItems.Count - 1
+			For intcomp = 1 To frmSetOrd.ListSelctFields.ListItems.Count
 				TabCancelSetOrder(intcomp, 0) = ""
 				TabCancelSetOrder(intcomp, 1) = ""
 			Next 

@@ -270,6 +270,7 @@ Friend Class frmNameSearch4
             frmNameSearch3.Hide()
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
 
@@ -631,8 +632,8 @@ Friend Class frmNameSearch4
         InStre.Close()
 
         For intcomp = 0 To UBound(QueriesSave.TabQueries) - 1
-            If QueriesSave.TabQueries(intcomp, 0) <> "" And System.IO.File.Exists(QueriesSave.TabQueries(intcomp, 2)) Then
-                If QueriesSave.TabQueries(intcomp, 2) <> strChemin Then
+            If QueriesSave.TabQueries(intcomp, 0) <> "" Then
+                If QueriesSave.TabQueries(intcomp, 2) <> strChemin And System.IO.File.Exists(QueriesSave.TabQueries(intcomp, 2)) Then
 
                     item1 = formLoad.ListView2.Items.Add(QueriesSave.TabQueries(intcomp, 0))
                     item1.SubItems.Add(QueriesSave.TabQueries(intcomp, 1))
@@ -779,7 +780,7 @@ Friend Class frmNameSearch4
             End If
 
             ' Create a new file by using the FileStream class.
-            OutFile = New System.IO.FileStream(path, IO.FileMode.OpenOrCreate)
+            OutFile = New System.IO.FileStream(path, IO.FileMode.Create)
 
             ' Format and Serialize the object
             BinSave = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter

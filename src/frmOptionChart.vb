@@ -321,15 +321,14 @@ Friend Class frmOptionChart
         End If
     End Sub
 
-    ''' <summary>
-    ''' The Help and Export captions come from the designer, which sets them in English.
-    ''' </summary>
     Sub Proc_LabelEnglish()
 
         Me.Text = "Geography Data"
 
 
         Me.cmdMain.Text = "Main Menu"
+        Me.cmdHelp.Text = "Help"
+        Me.cmdExport.Text = "Export"
         TxtLblCount = "Record counts Total:  "
         txtLblRel = "Relative: "
     End Sub

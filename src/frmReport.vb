@@ -266,12 +266,12 @@ Friend Class frmReport
         rec00 = New ADODB.Recordset
         rec00.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         rec00.Open(strsql5, ConnZensanix)
-        rec00.MoveFirst()
 
         intnumret = rec00.RecordCount
         If rec00.RecordCount = 0 Then
             Proc_messageNoCT()
         Else
+            rec00.MoveFirst()
 
             ' ReDim gives intnumret + 1 rows of 9 columns. Only rows 0 to intnumret - 1 are filled
             ' and copied to RecCsd. intnumret is Short, so the count must stay within 32767.
@@ -300,7 +300,7 @@ Friend Class frmReport
 
                 If intRow = 0 Then
                     ' strTabCode is taken from the first row only. It is reused as the PRCODE
-                    ' prefix of column 6 on every row and in the report header.
+                    ' in the report header.
                     strTabCode = rec00.Fields("PRCODE").Value
                     TabValRep(intRow, 0) = rec00.Fields("ctname").Value
                     TabValRep(intRow, 1) = strcsdName
@@ -344,7 +344,7 @@ Friend Class frmReport
                 End If
                 ' Column 6 joins codes with no separator, e.g. "12" & "34" & "5678" gives
                 ' "12345678". Column 3 uses single spaces instead, "12 34 567".
-                TabValRep(intRow, 6) = strTabCode & rec00.Fields("CDCODE").Value & rec00.Fields("DACODE").Value
+                TabValRep(intRow, 6) = rec00.Fields("PRCODE").Value & rec00.Fields("CDCODE").Value & rec00.Fields("DACODE").Value
                 rec1.Close()
                 rec = New ADODB.Recordset
                 rec.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -527,10 +527,6 @@ Friend Class frmReport
         rec00 = New ADODB.Recordset
         rec00.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         rec00.Open(strsql5, ConnZensanix)
-        ' The header PRCODE is read straight after Open, because a non-empty recordset is already
-        ' positioned on its first row.
-        strTabCode = rec00.Fields("PRCODE").Value
-        rec00.MoveFirst()
         Dim intnumret As Short
         Dim intnumCb As Short
 
@@ -538,6 +534,9 @@ Friend Class frmReport
         If rec00.RecordCount = 0 Then
             Proc_messageNoCT()
         Else
+            ' The header PRCODE is read from the first row.
+            strTabCode = rec00.Fields("PRCODE").Value
+            rec00.MoveFirst()
 
             ReDim TabValRep(intnumret, 8)
             Dim strcsdName As String
@@ -826,11 +825,11 @@ Friend Class frmReport
         rec00 = New ADODB.Recordset
         rec00.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         rec00.Open(strsql5, ConnZensanix)
-        rec00.MoveFirst()
         intnumret = rec00.RecordCount
         If rec00.RecordCount = 0 Then
             Proc_messageNoCT()
         Else
+            rec00.MoveFirst()
 
             ReDim TabValRep(intnumret, 8)
             Dim strcsdName As String
@@ -1121,7 +1120,7 @@ Friend Class frmReport
         rec00 = New ADODB.Recordset
         rec00.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         rec00.Open(strsql5, ConnZensanix)
-        rec00.MoveFirst()
+        If Not rec00.EOF Then rec00.MoveFirst()
         ' One row per distinct CSD in the electoral district. The spare last row is not copied.
         ReDim TabValRep(rec00.RecordCount, 7)
         intRow = 0
@@ -1291,10 +1290,12 @@ Friend Class frmReport
                 If rec4.RecordCount > MaxCtBimpl Then
                     MaxCtBimpl = rec4.RecordCount
                 End If
+                rec4.Close()
                 rec00.MoveNext()
             End While
-            ' strtabCTCsd gets at most one entry per tract, so intnumret + 1 rows hold them all.
-            Dim strtabCTCsd(intnumret + 1, 2), strTabCTSDR(MaxCtBimpl + 1, 2), strTabCtBimplWithCsdOthe(MaxCtBimpl + 1, 2) As String
+            ' strtabCTCsd and strTabCTSDR get at most one entry per tract, so intnumret + 1 rows
+            ' hold them all; each tract adds at most MaxCtBimpl - 1 rows of other CSDs.
+            Dim strtabCTCsd(intnumret + 1, 2), strTabCTSDR(intnumret + 1, 2), strTabCtBimplWithCsdOthe(intnumret * MaxCtBimpl, 2) As String
 
             NumCTBimpl = 0
             NumCTTotCSD = 0

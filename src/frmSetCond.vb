@@ -464,7 +464,7 @@ Friend Class frmSetCond
 				rsFieldFind.Close()
 				Exit Sub
 			End If
-			strSqlValue = Replace(CStr(strFieldValue), Chr(34), Chr(34) & Chr(34))
+			strSqlValue = Replace(MSFlexGrid1.Text, Chr(34), Chr(34) & Chr(34))
 			strNumValue = Func_NumericLiteral(CStr(strFieldValue))
 			'Get the and~or
 			MSFlexGrid1.Col = 1
@@ -698,6 +698,7 @@ Friend Class frmSetCond
 			End If
 			rsSelectlist.MoveNext()
 		End While
+		rsSelectlist.Close()
 		
 		RecSelctField = New ADODB.Recordset
 		RecSelctField.CursorLocation = ADODB.CursorLocationEnum.adUseClient

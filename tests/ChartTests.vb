@@ -46,6 +46,29 @@ Public Class ChartTests
     End Sub
 
     <Fact>
+    Public Sub FindOnALowerLevelMatchesTheStartOfTheTextUnlessAskedToLookWithin()
+        Run(Sub()
+                ChartOnOntario()
+                formOptionChart.tabOption.Tabs(3).Selected = True
+                Pump()
+                Forms.MDIMain.mnufind.PerformClick()
+                Pump()
+                Dim find As frmFind = Forms.frmFind
+                find.cmbFields.SelectedIndex = find.cmbFields.Items.IndexOf("Name")
+                find.txtCond.Text = "Front"
+                Messages.Clear()
+                find.cmdFind.PerformClick()
+                Pump()
+                Assert.Equal({"Record not found!"}, Messages.ToArray())
+                find.chkSearch.Checked = True
+                find.cmdFind.PerformClick()
+                Pump()
+                Assert.Equal(1, CType(formOptionChart.Panel1.Controls(9), DataGridView).CurrentCell.RowIndex)
+                find.cmdClose.PerformClick()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExportWithAConditionWritesTheChosenFieldsOfTheMatchingRows()
         Dim path As String = IO.Path.Combine(Scratch, "chart-export.txt")
         If IO.File.Exists(path) Then IO.File.Delete(path)

@@ -94,4 +94,14 @@ Public Class ReportTests
         Assert.Empty(ViewReport(5, "North"))
         Assert.Contains("There are no Census Tracts for this selection!", Messages)
     End Sub
+
+    <Fact>
+    Public Sub AnAreaWithNoBlocksSaysSoOrShowsNoRows()
+        For Each n As Integer In {1, 2}
+            Messages.Clear()
+            Assert.Empty(ViewReport(n, "Sherbrooke"))
+            Assert.Contains("There are no Census Tracts for this selection!", Messages)
+        Next
+        Assert.Equal({"24067        Sherbrooke"}, ViewReport(4, "Sherbrooke"))
+    End Sub
 End Class

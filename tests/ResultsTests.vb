@@ -250,6 +250,9 @@ Public Class ResultsTests
                 calc.cmbField.SelectedIndex = 0
                 calc.Proc_calculate(Query("select 2 as V union all select 4 union all select null union all select 6"))
                 Assert.Equal({"3", "12", "2", "4.00", "6", "1.63"}, {calc.txtCount.Text, calc.txtSum.Text, calc.txtMin.Text, calc.txtAve.Text, calc.txtMax.Text, calc.txtStdDiv.Text})
+                ' Every value below 0, one of them -1.
+                calc.Proc_calculate(Query("select -2 as V union all select -1 union all select -6"))
+                Assert.Equal({"3", "-9", "-6", "-3.00", "-1", "2.16"}, {calc.txtCount.Text, calc.txtSum.Text, calc.txtMin.Text, calc.txtAve.Text, calc.txtMax.Text, calc.txtStdDiv.Text})
             End Sub)
     End Sub
 
@@ -309,6 +312,23 @@ Public Class ResultsTests
                 step3.cmdNext.PerformClick()
                 Pump()
                 Assert.Equal("3510010,3510020,3510045", Rows(CType(Forms.frmNameSearch4, frmNameSearch4).datGridResult, "CSD_UID"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeselectRemovesEveryChosenFieldAndKeepsTheOthers()
+        Run(Sub()
+                Dim step3 As frmNameSearch3 = StepThree(CstEnglish)
+                Dim fields As ListView = step3.listselctfields2
+                Dim kept As List(Of String) = fields.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToList()
+                fields.SelectedItems.Clear()
+                For Each i As Integer In {1, 2, kept.Count - 1}
+                    fields.Items(i).Selected = True
+                    kept(i) = Nothing
+                Next
+                step3.cmdDeSelect.PerformClick()
+                Pump()
+                Assert.Equal(kept.Where(Function(t) t IsNot Nothing), fields.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
             End Sub)
     End Sub
 

@@ -100,8 +100,30 @@ Public Class SaveLoadTests
                 formLoad.cmdOk.PerformClick()
                 Pump()
                 Assert.False(IO.File.Exists(IO.Path.Combine(Folder, "drop.dat")))
+                ' OK with nothing selected leaves the list; the query chosen next opens.
+                ClickQuery("keep", "OnClick")
+                formLoad.cmdOk.PerformClick()
+                Pump()
+                Assert.True(CType(Forms.frmNameSearch4, frmNameSearch4).Visible)
                 Assert.Equal({"keep | kept | " & IO.Path.Combine(Folder, "keep.dat")}, LoadQueryList())
                 Assert.Equal({"keep", ""}, {QueriesSave.TabQueries(0, 0), QueriesSave.TabQueries(1, 0)})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AQueryWhoseFileIsGoneHidesNoQueryListedAfterIt()
+        Run(Sub()
+                Dim step4 As frmNameSearch4 = StepFour()
+                Save(step4, "gone", "moved away")
+                Save(step4, "keep", "kept")
+                IO.File.Delete(IO.Path.Combine(Folder, "gone.dat"))
+                Dim keep As String = "keep | kept | " & IO.Path.Combine(Folder, "keep.dat")
+                Assert.Equal({keep}, LoadQueryList())
+                StartIn(CstEnglish)
+                SearchToStepThree(Function() Label_CSD, "Kingston", Function() Label_DA).cmdNext.PerformClick()
+                Pump()
+                Save(Forms.frmNameSearch4, "new", "saved after")
+                Assert.Equal({keep, "new | saved after | " & IO.Path.Combine(Folder, "new.dat")}, LoadQueryList())
             End Sub)
     End Sub
 End Class

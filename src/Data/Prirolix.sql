@@ -75,7 +75,7 @@ INSERT INTO csd VALUES
  ('3510020', '35', '10', '020', '020', '15', '521', 'South Frontenac', 'TP', 'TP', '1', NULL, NULL, NULL),
  ('3510045', '35', '10', '045', '045', '15', '997', 'North Frontenac', 'TP', 'TP', '6', NULL, NULL, NULL),
  ('3511015', '35', '11', '015', '015', '15', '521', 'Loyalist', 'TP', 'TP', '1', NULL, NULL, NULL);
-INSERT INTO met VALUES ('24462', '24', '462', 'Montréal', NULL, NULL, NULL), ('35521', '35', '521', 'Kingston', NULL, NULL, NULL);
+INSERT INTO met VALUES ('24433', '24', '433', 'Sherbrooke', NULL, NULL, NULL), ('24462', '24', '462', 'Montréal', NULL, NULL, NULL), ('35521', '35', '521', 'Kingston', NULL, NULL, NULL);
 INSERT INTO met_p SELECT * FROM met;
 INSERT INTO met_nmet SELECT MET_NMET_UID, PRCODE, MET_NMET_CODE, OFFNAME, OFFNAME, NULL, NULL, NULL FROM met;
 INSERT INTO met_nmet VALUES ('35997', '35', '997', 'Ontario (non CMA/CA)', 'Ontario, outside CMAs and CAs', NULL, NULL, NULL);
@@ -86,7 +86,7 @@ INSERT INTO met_nmet_p_f SELECT MET_NMET_UID, PRCODE, MET_NMET_CODE, OFFNAME, NU
 INSERT INTO ct_pct SELECT DISTINCT MET_NMET_CODE||CTNAME, PRCODE, MET_NMET_CODE, CTNAME, CT_PCT_CODE, CTNAME, NULL, NULL, NULL FROM db WHERE CT_PCT_CODE <> '0000';
 INSERT INTO dpl VALUES ('350045', '35', '0045', 'Sydenham', '1', NULL, NULL, NULL), ('350118', '35', '0118', 'Harrowsmith', '1', NULL, NULL, NULL);
 INSERT INTO dpl_p VALUES ('35100200045', '35', '10', '020', '0045', 'Sydenham', '1', NULL, NULL, NULL), ('35100200118', '35', '10', '020', '0118', 'Harrowsmith', '1', NULL, NULL, NULL);
-INSERT INTO fed VALUES ('24022', '24', '022', 'La Pointe-de-l''Île', NULL, NULL, NULL), ('24043', '24', '043', 'Laurier--Sainte-Marie', NULL, NULL, NULL),
+INSERT INTO fed VALUES ('24022', '24', '022', 'La Pointe-de-l''Île', NULL, NULL, NULL), ('24043', '24', '043', 'Laurier--Sainte-Marie', NULL, NULL, NULL), ('24067', '24', '067', 'Sherbrooke', NULL, NULL, NULL),
  ('35044', '35', '044', 'Kingston and the Islands', NULL, NULL, NULL), ('35046', '35', '046', 'Lanark--Frontenac--Lennox and Addington', NULL, NULL, NULL);
 INSERT INTO popctr VALUES ('0010', '35', '521', 'Amherstview', '1', NULL, NULL, NULL), ('0428', '35', '521', 'Kingston', '4', NULL, NULL, NULL), ('0547', '24', '462', 'Montréal', '4', NULL, NULL, NULL);
 INSERT INTO popctr_p SELECT PRCODE||POPCTR_RA_CODE, PRCODE, POPCTR_RA_CODE, MET_NMET_CODE, OFFNAME, POPCTR_RA_TYPE, NULL, NULL, NULL FROM popctr;
