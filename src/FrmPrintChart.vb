@@ -333,6 +333,8 @@ Friend Class FrmPrintChart
                     MsgBox("There are no data for this query!", MsgBoxStyle.Information)
                 End If
                 RecSet.Close()
+                strCondChart = ""
+                bolChampsChoisie = False
                 Return Nothing
             End If
         ElseIf formOptionChart.tabOption.Tabs(1).Selected Then

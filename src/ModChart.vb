@@ -320,7 +320,6 @@ Module ModChart
 			End If
 
 		Catch ex As Exception
-			MsgBox(ex.Message, MsgBoxStyle.Critical)
 		End Try
 	End Sub
 
