@@ -158,11 +158,7 @@ Friend Class FrmCalcul
                     If IsDBNull(mValue) Then
                         curValue = 0
                     Else
-                        If Not IsDBNull(mValue) Then
-                            curValue = mValue
-                        Else
-                            curValue = 0
-                        End If
+                        curValue = mValue
                     End If
                     If curValue > maxi Then
                         maxi = curValue
@@ -200,12 +196,7 @@ Friend Class FrmCalcul
                     curValue = maxi
                     count1 = count1 - 1
                 Else
-                    If Not IsDBNull(mValue) Then
-                        curValue = mValue
-                    Else
-                        curValue = maxi
-                        count1 = count1 - 1
-                    End If
+                    curValue = mValue
                 End If
                 If curValue < min1 Then
                     min1 = curValue

@@ -62,6 +62,13 @@ Public Class ResultsTests
         Return String.Join(",", Enumerable.Range(0, grid.RowCount).Select(Function(r) CStr(grid.Item(column, r).Value)))
     End Function
 
+    ''' <summary>Next on step 3: the CSD_UIDs step 4 shows.</summary>
+    Private Shared Function NextShowsCsds(ByVal step3 As frmNameSearch3) As String
+        step3.cmdNext.PerformClick()
+        Pump()
+        Return Rows(CType(Forms.frmNameSearch4, frmNameSearch4).datGridResult, "CSD_UID")
+    End Function
+
     ''' <summary>
     ''' Answers the next file or print dialog the program opens (Mono's own form): answer gets a
     ''' reader of the dialog's private controls (declaring type, field name).
@@ -286,9 +293,7 @@ Public Class ResultsTests
                 Forms.frmSetCond.cmdOK.PerformClick()
                 Pump()
                 Assert.Matches("CSD\.OFFNAME +like ""%fronten%"" +or +CSD\.POP2011 +>= 3148\)", strCondition)
-                step3.cmdNext.PerformClick()
-                Pump()
-                Assert.Equal("3510010,3510020,3510045", Rows(CType(Forms.frmNameSearch4, frmNameSearch4).datGridResult, "CSD_UID"))
+                Assert.Equal("3510010,3510020,3510045", NextShowsCsds(step3))
             End Sub)
     End Sub
 
@@ -309,9 +314,7 @@ Public Class ResultsTests
                 Forms.frmSetCond.cmdCancel.PerformClick()
                 Pump()
                 Assert.Equal("Name Equals Frontenac", Trim(step3.TxtCondition.Text))
-                step3.cmdNext.PerformClick()
-                Pump()
-                Assert.Equal("3510010,3510020,3510045", Rows(CType(Forms.frmNameSearch4, frmNameSearch4).datGridResult, "CSD_UID"))
+                Assert.Equal("3510010,3510020,3510045", NextShowsCsds(step3))
             End Sub)
     End Sub
 
