@@ -38,11 +38,11 @@
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPrintSetup = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPrint = New System.Windows.Forms.ToolStripMenuItem()
-        Me.munv = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuFileSep = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuTools = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuMainMenu = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuvid = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuToolsSep = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuCalculate = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuExport = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnufind = New System.Windows.Forms.ToolStripMenuItem()
@@ -54,7 +54,7 @@
         Me.mnuSearch = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSampleSession = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuGlossary = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuv = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuHelpSep = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuaboutZensaNix = New System.Windows.Forms.ToolStripMenuItem()
         Me.cdlOneSave = New System.Windows.Forms.SaveFileDialog()
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
@@ -105,7 +105,7 @@
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPrintSetup, Me.mnuPrint, Me.munv, Me.mnuExit})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPrintSetup, Me.mnuPrint, Me.mnuFileSep, Me.mnuExit})
         Me.mnuFile.MergeAction = System.Windows.Forms.MergeAction.Remove
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Padding = New System.Windows.Forms.Padding(4, 8, 4, 0)
@@ -127,10 +127,10 @@
         Me.mnuPrint.Size = New System.Drawing.Size(141, 22)
         Me.mnuPrint.Text = "&Print"
         '
-        'munv
+        'mnuFileSep
         '
-        Me.munv.Name = "munv"
-        Me.munv.Size = New System.Drawing.Size(138, 6)
+        Me.mnuFileSep.Name = "mnuFileSep"
+        Me.mnuFileSep.Size = New System.Drawing.Size(138, 6)
         '
         'mnuExit
         '
@@ -140,7 +140,7 @@
         '
         'mnuTools
         '
-        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuMainMenu, Me.mnuvid, Me.mnuCalculate, Me.mnuExport, Me.mnufind, Me.mnufindAgain, Me.mnuToggleWindow, Me.mnuUsePerference})
+        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuMainMenu, Me.mnuToolsSep, Me.mnuCalculate, Me.mnuExport, Me.mnufind, Me.mnufindAgain, Me.mnuToggleWindow, Me.mnuUsePerference})
         Me.mnuTools.MergeAction = System.Windows.Forms.MergeAction.Remove
         Me.mnuTools.Name = "mnuTools"
         Me.mnuTools.Padding = New System.Windows.Forms.Padding(4, 8, 4, 0)
@@ -155,10 +155,10 @@
         Me.mnuMainMenu.Size = New System.Drawing.Size(209, 22)
         Me.mnuMainMenu.Text = "&Main Menu..."
         '
-        'mnuvid
+        'mnuToolsSep
         '
-        Me.mnuvid.Name = "mnuvid"
-        Me.mnuvid.Size = New System.Drawing.Size(206, 6)
+        Me.mnuToolsSep.Name = "mnuToolsSep"
+        Me.mnuToolsSep.Size = New System.Drawing.Size(206, 6)
         '
         'mnuCalculate
         '
@@ -206,7 +206,7 @@
         '
         'mnuHelp
         '
-        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuContents, Me.mnuSearch, Me.mnuSampleSession, Me.mnuGlossary, Me.mnuv, Me.mnuaboutZensaNix})
+        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuContents, Me.mnuSearch, Me.mnuSampleSession, Me.mnuGlossary, Me.mnuHelpSep, Me.mnuaboutZensaNix})
         Me.mnuHelp.ForeColor = System.Drawing.SystemColors.ControlText
         Me.mnuHelp.MergeAction = System.Windows.Forms.MergeAction.Remove
         Me.mnuHelp.Name = "mnuHelp"
@@ -247,10 +247,10 @@
         Me.mnuGlossary.Size = New System.Drawing.Size(185, 22)
         Me.mnuGlossary.Text = "&Glossary"
         '
-        'mnuv
+        'mnuHelpSep
         '
-        Me.mnuv.Name = "mnuv"
-        Me.mnuv.Size = New System.Drawing.Size(182, 6)
+        Me.mnuHelpSep.Name = "mnuHelpSep"
+        Me.mnuHelpSep.Size = New System.Drawing.Size(182, 6)
         '
         'mnuaboutZensaNix
         '
@@ -293,11 +293,11 @@
     Public WithEvents ImageList1 As AxComctlLib.AxImageList
     Public WithEvents mnuPrintSetup As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents munv As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuFileSep As System.Windows.Forms.ToolStripSeparator
     Public WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuMainMenu As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents mnuvid As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuToolsSep As System.Windows.Forms.ToolStripSeparator
     Public WithEvents mnuCalculate As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuExport As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnufind As System.Windows.Forms.ToolStripMenuItem
@@ -309,7 +309,7 @@
     Public WithEvents mnuSearch As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuSampleSession As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuGlossary As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents mnuv As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuHelpSep As System.Windows.Forms.ToolStripSeparator
     Public WithEvents mnuaboutZensaNix As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip

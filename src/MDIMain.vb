@@ -26,20 +26,20 @@ Friend Class MDIMain
                                             End Sub
         Next
 
-        Dim KeyDPI As RegistryKey
-        KeyDPI = Registry.LocalMachine.OpenSubKey("software\microsoft\windows NT\CurrentVersion\fontDPI", False)
+        Dim keyFontDpi As RegistryKey
+        keyFontDpi = Registry.LocalMachine.OpenSubKey("software\microsoft\windows NT\CurrentVersion\fontDPI", False)
 
-        Dim KeyDPI2 As RegistryKey
-        KeyDPI2 = Registry.CurrentUser.OpenSubKey("Control Panel\Desktop\WindowMetrics", True)
+        Dim keyWindowMetrics As RegistryKey
+        keyWindowMetrics = Registry.CurrentUser.OpenSubKey("Control Panel\Desktop\WindowMetrics", True)
 
         ' AppliedDPI overwrites logPixels. When AppliedDPI is absent the next line falls back to
         ' the machine-wide logPixels value.
-        strDPIdisplay = KeyDPI.GetValue("logPixels")
-        strDPIdisplay = KeyDPI2.GetValue("AppliedDPI")
+        strDPIdisplay = keyFontDpi.GetValue("logPixels")
+        strDPIdisplay = keyWindowMetrics.GetValue("AppliedDPI")
 
-        If strDPIdisplay = Nothing Then strDPIdisplay = KeyDPI.GetValue("logPixels")
-        KeyDPI.Close()
-        KeyDPI2.Close()
+        If strDPIdisplay = Nothing Then strDPIdisplay = keyFontDpi.GetValue("logPixels")
+        keyFontDpi.Close()
+        keyWindowMetrics.Close()
 
         strOS_version = Func_GetOSVersion()
         ' The XP flag needs both the XP version string and a DPI above 96. BoolLargTxt ignores the

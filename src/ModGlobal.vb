@@ -354,7 +354,7 @@ Module ModGlobal
     ''' one slot of TabRecordset, TabDataSet and VerifTabRecordeset.
     ''' </summary>
     Public Sub Proc_Disp_query_grd(ByRef strSql As String, ByRef datgrd As DataGridView, ByRef strIndex As Short)
-        Dim sdadocu As New System.Data.OleDb.OleDbDataAdapter
+        Dim adapter As New System.Data.OleDb.OleDbDataAdapter
         Dim dt As New DataTable
         If strIndex = 1000 Then
             RecReport = New ADODB.Recordset
@@ -365,7 +365,7 @@ Module ModGlobal
             If RecReport.EOF And RecReport.BOF Then
                 Exit Sub
             Else
-                sdadocu.Fill(dt, RecReport)
+                adapter.Fill(dt, RecReport)
                 datgrd.DataSource = dt
             End If
         Else
@@ -382,7 +382,7 @@ Module ModGlobal
                 If TabRecordset(strIndex).EOF And TabRecordset(strIndex).BOF Then
                     Exit Sub
                 Else
-                    sdadocu.Fill(TabDataSet(strIndex), TabRecordset(strIndex), "Table")
+                    adapter.Fill(TabDataSet(strIndex), TabRecordset(strIndex), "Table")
                     datgrd.DataSource = TabDataSet(strIndex).Tables.Item("Table")
                     datgrd.Refresh()
                     ' From here on, calls for this slot return without querying, even with a
@@ -1423,26 +1423,26 @@ Module ModGlobal
     End Sub
     Public Sub Proc_updateTabQueries()
         Try
-            Dim TabQueries1 As Short
+            Dim intRow As Short
             ' Initialize re-creates TabQueries as 501 rows by 3 columns (0 to 500, 0 to 2),
             ' dropping whatever the structure held.
             QueriesSave.Initialize()
             ' ReDim leaves Nothing in every cell. Each cell is set to "" so that unused rows
             ' serialize as empty strings.
-            For TabQueries1 = 0 To UBound(QueriesSave.TabQueries)
-                QueriesSave.TabQueries(TabQueries1, 0) = ""
-                QueriesSave.TabQueries(TabQueries1, 1) = ""
-                QueriesSave.TabQueries(TabQueries1, 2) = ""
-            Next TabQueries1
+            For intRow = 0 To UBound(QueriesSave.TabQueries)
+                QueriesSave.TabQueries(intRow, 0) = ""
+                QueriesSave.TabQueries(intRow, 1) = ""
+                QueriesSave.TabQueries(intRow, 2) = ""
+            Next intRow
 
             ' Each ListView2 item fills one TabQueries row and must have at least two subitems.
             ' More than 501 items, or an item with fewer columns, raises before the file is
             ' opened. The Catch then shows the error and hides formLoad, so nothing is saved.
-            For TabQueries1 = 0 To formLoad.ListView2.Items.Count() - 1
-                QueriesSave.TabQueries(TabQueries1, 0) = formLoad.ListView2.Items(TabQueries1).Text
-                QueriesSave.TabQueries(TabQueries1, 1) = formLoad.ListView2.Items(TabQueries1).SubItems(1).Text
-                QueriesSave.TabQueries(TabQueries1, 2) = formLoad.ListView2.Items(TabQueries1).SubItems(2).Text
-            Next TabQueries1
+            For intRow = 0 To formLoad.ListView2.Items.Count() - 1
+                QueriesSave.TabQueries(intRow, 0) = formLoad.ListView2.Items(intRow).Text
+                QueriesSave.TabQueries(intRow, 1) = formLoad.ListView2.Items(intRow).SubItems(1).Text
+                QueriesSave.TabQueries(intRow, 2) = formLoad.ListView2.Items(intRow).SubItems(2).Text
+            Next intRow
 
             Dim MyStream As System.IO.FileStream = New System.IO.FileStream(My.Application.Info.DirectoryPath & PathQuery, System.IO.FileMode.Create)
 
@@ -1970,19 +1970,19 @@ Module ModGlobal
     ''' chosen by Language and is expected beside the executable.
     ''' </summary>
     Public Sub Proc_ShowHelp(ByRef NumHelp As Short)
-        Dim String1 As String
-        String1 = NumHelp.ToString
+        Dim strTopicId As String
+        strTopicId = NumHelp.ToString
         If Language = CstFrancais Then
             If NumHelp = 1 Then
                 Help.ShowHelp(Nothing, My.Application.Info.DirectoryPath & "\GEOHLF.chm", HelpNavigator.Index, "") 'Ok
             Else
-                Help.ShowHelp(Nothing, My.Application.Info.DirectoryPath & "\GEOHLF.chm", HelpNavigator.TopicId, String1)
+                Help.ShowHelp(Nothing, My.Application.Info.DirectoryPath & "\GEOHLF.chm", HelpNavigator.TopicId, strTopicId)
             End If
         Else
             If NumHelp = 1 Then
                 Help.ShowHelp(Nothing, My.Application.Info.DirectoryPath & "\GEOHLE.chm", HelpNavigator.Index, "") 'Ok
             Else
-                Help.ShowHelp(Nothing, My.Application.Info.DirectoryPath & "\GEOHLE.chm", HelpNavigator.TopicId, String1)
+                Help.ShowHelp(Nothing, My.Application.Info.DirectoryPath & "\GEOHLE.chm", HelpNavigator.TopicId, strTopicId)
             End If
         End If
     End Sub
@@ -2011,15 +2011,15 @@ Module ModGlobal
         End If
     End Sub
     Public Sub ProcRefGuide()
-        Dim path1 As String
+        Dim strGuidePath As String
         If Language = CstFrancais Then
-            path1 = My.Application.Info.DirectoryPath & "\freguide.pdf"
+            strGuidePath = My.Application.Info.DirectoryPath & "\freguide.pdf"
         Else
-            path1 = My.Application.Info.DirectoryPath & "\engguide.pdf"
+            strGuidePath = My.Application.Info.DirectoryPath & "\engguide.pdf"
         End If
         ' Opens the PDF with its associated program. A missing file or a missing association
         ' raises to the caller.
-        Process.Start(path1)
+        Process.Start(strGuidePath)
     End Sub
 
     Public Sub Proc_messageNoCT()

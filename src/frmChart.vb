@@ -286,9 +286,9 @@ Friend Class frmChart
 		End If
 	End Sub
 	
-	Sub Proc_applyCheck(ByRef Val_Renamed As Short, ByRef Numbr As Short)
+	Sub Proc_applyCheck(ByRef CheckValue As Short, ByRef Numbr As Short)
 		bolChampsChoisie = False
-		If Val_Renamed = 1 Then
+		If CheckValue = 1 Then
 			Proc_check_bouton()
 			Proc_Displ_Checked(Numbr, 1)
 		Else

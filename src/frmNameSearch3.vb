@@ -749,18 +749,18 @@ Friend Class frmNameSearch3
 			frmSetCond.MSFlexGrid1.Col = 4
 			frmSetCond.txtValue.Text = frmSetCond.MSFlexGrid1.Text
 			frmSetCond.MSFlexGrid1.Col = 1
-			' Only conditions after the first carry an And/Or connector, so cmbAnd0r is enabled
+			' Only conditions after the first carry an And/Or connector, so cmbAndOr is enabled
 			' only when two or more rows exist.
 			If Ligne > 1 Then
-				frmSetCond.cmbAnd0r.Enabled = True
-				For intcomp = 0 To frmSetCond.cmbAnd0r.Items.Count - 1
-					If GetItemString(frmSetCond.cmbAnd0r, intcomp) = frmSetCond.MSFlexGrid1.Text Then
-						frmSetCond.cmbAnd0r.SelectedIndex = intcomp
+				frmSetCond.cmbAndOr.Enabled = True
+				For intcomp = 0 To frmSetCond.cmbAndOr.Items.Count - 1
+					If GetItemString(frmSetCond.cmbAndOr, intcomp) = frmSetCond.MSFlexGrid1.Text Then
+						frmSetCond.cmbAndOr.SelectedIndex = intcomp
 						Exit For
 					End If
 				Next 
 			Else
-				frmSetCond.cmbAnd0r.Enabled = False
+				frmSetCond.cmbAndOr.Enabled = False
 			End If
 			
 			frmSetCond.MSFlexGrid1.Col = 2

@@ -196,7 +196,7 @@ Friend Class frmReport
 	''' </summary>
 	Sub Proc_GenReport01()
 		
-		Dim Rptcount_Renamed As CrystalReport1
+		Dim rptReport As CrystalReport1
 		
 		Dim strcsdName As String
 		Dim strCsdtype As String
@@ -452,15 +452,15 @@ Friend Class frmReport
             ' below must use that same name.
             adapter.Fill(DataRep, RecCsd, "DataTable0")
 
-            Rptcount_Renamed = New CrystalReport1
-            Rptcount_Renamed.SetDataSource(DataRep.Tables("DataTable0"))
-            Dim txtoobjtxt As CrystalDecisions.CrystalReports.Engine.TextObject
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("lblCodeOffname")
+            rptReport = New CrystalReport1
+            rptReport.SetDataSource(DataRep.Tables("DataTable0"))
+            Dim txtObject As CrystalDecisions.CrystalReports.Engine.TextObject
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("lblCodeOffname")
             ' The header reads PRCODE, the met code, eight spaces and the name, e.g. "12" & "345"
             ' gives "12345        Name".
-            txtoobjtxt.Text = strTabCode & strMetcode & "        " & strMetName
+            txtObject.Text = strTabCode & strMetcode & "        " & strMetName
 
-            FrmRepViewer.CrystalRepViewer.ReportSource = Rptcount_Renamed
+            FrmRepViewer.CrystalRepViewer.ReportSource = rptReport
             FrmRepViewer.Text = strMetName
             FrmRepViewer.Show()
             proc_stop()
@@ -477,7 +477,7 @@ Friend Class frmReport
 		
 		Proc_AfficheMessage_WaitMinutes()
 
-        Dim Rptcount_Renamed As CrystalReport2
+        Dim rptReport As CrystalReport2
 		Dim strTabCode As String
 		Dim tabCb1() As String
 		
@@ -698,13 +698,13 @@ Friend Class frmReport
             Next
 
             adapter.Fill(DataRep, RecCsd, "Table")
-            Rptcount_Renamed = New CrystalReport2
-            Rptcount_Renamed.SetDataSource(DataRep.Tables("Table"))
-            Dim txtoobjtxt As CrystalDecisions.CrystalReports.Engine.TextObject
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("lblCodeOffname")
-            txtoobjtxt.Text = strTabCode & strMetcode & "        " & strMetName
+            rptReport = New CrystalReport2
+            rptReport.SetDataSource(DataRep.Tables("Table"))
+            Dim txtObject As CrystalDecisions.CrystalReports.Engine.TextObject
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("lblCodeOffname")
+            txtObject.Text = strTabCode & strMetcode & "        " & strMetName
 
-            FrmRepViewer.CrystalRepViewer.ReportSource = Rptcount_Renamed
+            FrmRepViewer.CrystalRepViewer.ReportSource = rptReport
             FrmRepViewer.Text = strMetName
             FrmRepViewer.Show()
             proc_stop()
@@ -718,7 +718,7 @@ Friend Class frmReport
     ''' </summary>
     Sub Proc_GenReport03()
 
-        Dim Rptcount_Renamed As CrystalReport3
+        Dim rptReport As CrystalReport3
         ' Parallel arrays. The PRCODE at an index of intTabLangue selects the English and French
         ' rural-area names at the same index of strcdranname and strcdfranname. All three must
         ' keep the same order and 13 entries.
@@ -1010,13 +1010,13 @@ Friend Class frmReport
             Next
 
             adapter.Fill(DataRep, RecCsd, "Table")
-            Rptcount_Renamed = New CrystalReport3
-            Rptcount_Renamed.SetDataSource(DataRep.Tables("Table"))
-            Dim txtoobjtxt As CrystalDecisions.CrystalReports.Engine.TextObject
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("lblCodeOffname")
-            txtoobjtxt.Text = strPrv & strMetcode & "        " & strMetName
+            rptReport = New CrystalReport3
+            rptReport.SetDataSource(DataRep.Tables("Table"))
+            Dim txtObject As CrystalDecisions.CrystalReports.Engine.TextObject
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("lblCodeOffname")
+            txtObject.Text = strPrv & strMetcode & "        " & strMetName
 
-            FrmRepViewer.CrystalRepViewer.ReportSource = Rptcount_Renamed
+            FrmRepViewer.CrystalRepViewer.ReportSource = rptReport
             FrmRepViewer.Text = strMetName
             FrmRepViewer.Show()
             proc_stop()
@@ -1065,7 +1065,7 @@ Friend Class frmReport
         proc_play()
         Proc_AfficheMessage_WaitMinutes()
 
-        Dim Rptcount_Renamed As CrystalReport4
+        Dim rptReport As CrystalReport4
 
         Dim rec As ADODB.Recordset
 
@@ -1171,13 +1171,13 @@ Friend Class frmReport
         adapter = New System.Data.OleDb.OleDbDataAdapter
 
         adapter.Fill(DataRep, RecCsd, "Table")
-        Rptcount_Renamed = New CrystalReport4
-        Rptcount_Renamed.SetDataSource(DataRep.Tables("Table"))
-        Dim txtoobjtxt As CrystalDecisions.CrystalReports.Engine.TextObject
-        txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("lblCodeOffname")
-        txtoobjtxt.Text = strPrcode1 & strFedCode & "        " & strFedName
+        rptReport = New CrystalReport4
+        rptReport.SetDataSource(DataRep.Tables("Table"))
+        Dim txtObject As CrystalDecisions.CrystalReports.Engine.TextObject
+        txtObject = rptReport.ReportDefinition.ReportObjects.Item("lblCodeOffname")
+        txtObject.Text = strPrcode1 & strFedCode & "        " & strFedName
 
-        FrmRepViewer.CrystalRepViewer.ReportSource = Rptcount_Renamed
+        FrmRepViewer.CrystalRepViewer.ReportSource = rptReport
         FrmRepViewer.Text = strFedName
         FrmRepViewer.Show()
         proc_stop()
@@ -1192,7 +1192,7 @@ Friend Class frmReport
     ''' </summary>
     Sub Proc_GenReport05()
 
-        Dim Rptcount_Renamed As CrystalReport5
+        Dim rptReport As CrystalReport5
         Dim intnumret As Short
 
         Dim strsql5 As String
@@ -1490,29 +1490,29 @@ Friend Class frmReport
             adapter = New System.Data.OleDb.OleDbDataAdapter
 
             adapter.Fill(DataRep, RecCsd, "Table")
-            Rptcount_Renamed = New CrystalReport5
-            Rptcount_Renamed.SetDataSource(DataRep.Tables("Table"))
-            Dim txtoobjtxt As CrystalDecisions.CrystalReports.Engine.TextObject
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("lblCodeOffname")
+            rptReport = New CrystalReport5
+            rptReport.SetDataSource(DataRep.Tables("Table"))
+            Dim txtObject As CrystalDecisions.CrystalReports.Engine.TextObject
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("lblCodeOffname")
             ' These text objects are looked up by name in CrystalReport5. Label16, Label17 and
             ' Label18 receive the tract total, the complete count and the partial count.
-            txtoobjtxt.Text = strcsdcode & "        " & strCsdName
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("Label8")
-            txtoobjtxt.Text = strcsduid
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("Label9")
-            txtoobjtxt.Text = strpop
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("Label12")
-            txtoobjtxt.Text = strnmet
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("Label11")
-            txtoobjtxt.Text = strsdtype
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("Label16")
-            txtoobjtxt.Text = intnumret
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("Label17")
-            txtoobjtxt.Text = NumCTBimpl
-            txtoobjtxt = Rptcount_Renamed.ReportDefinition.ReportObjects.Item("Label18")
-            txtoobjtxt.Text = NumCTTotCSD
+            txtObject.Text = strcsdcode & "        " & strCsdName
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label8")
+            txtObject.Text = strcsduid
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label9")
+            txtObject.Text = strpop
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label12")
+            txtObject.Text = strnmet
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label11")
+            txtObject.Text = strsdtype
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label16")
+            txtObject.Text = intnumret
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label17")
+            txtObject.Text = NumCTBimpl
+            txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label18")
+            txtObject.Text = NumCTTotCSD
 
-            FrmRepViewer.CrystalRepViewer.ReportSource = Rptcount_Renamed
+            FrmRepViewer.CrystalRepViewer.ReportSource = rptReport
             FrmRepViewer.Text = strCsdName
             FrmRepViewer.Show()
             proc_stop()

@@ -19,7 +19,7 @@
 	Public ToolTip1 As System.Windows.Forms.ToolTip
 	Public WithEvents cmdAdd As System.Windows.Forms.Button
 	Public WithEvents MSFlexGrid1 As AxMSFlexGridLib.AxMSFlexGrid
-	Public WithEvents cmbAnd0r As System.Windows.Forms.ComboBox
+	Public WithEvents cmbAndOr As System.Windows.Forms.ComboBox
 	Public WithEvents cmdClear As System.Windows.Forms.Button
 	Public WithEvents cmdOK As System.Windows.Forms.Button
 	Public WithEvents cmdCancel As System.Windows.Forms.Button
@@ -41,7 +41,7 @@
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
 		Me.cmdAdd = New System.Windows.Forms.Button
 		Me.MSFlexGrid1 = New AxMSFlexGridLib.AxMSFlexGrid
-		Me.cmbAnd0r = New System.Windows.Forms.ComboBox
+		Me.cmbAndOr = New System.Windows.Forms.ComboBox
 		Me.cmdClear = New System.Windows.Forms.Button
 		Me.cmdOK = New System.Windows.Forms.Button
 		Me.cmdCancel = New System.Windows.Forms.Button
@@ -74,17 +74,17 @@
 		Me.MSFlexGrid1.Cols = 6
 		Me.MSFlexGrid1.FixedRows = 1
 		Me.MSFlexGrid1.Rows = 2
-		Me.cmbAnd0r.BackColor = System.Drawing.SystemColors.Window
-		Me.cmbAnd0r.Cursor = System.Windows.Forms.Cursors.Default
-		Me.cmbAnd0r.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-		Me.cmbAnd0r.Enabled = False
-		Me.cmbAnd0r.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.cmbAnd0r.ForeColor = System.Drawing.SystemColors.WindowText
-		Me.cmbAnd0r.Location = New System.Drawing.Point(16, 46)
-		Me.cmbAnd0r.Name = "cmbAnd0r"
-		Me.cmbAnd0r.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.cmbAnd0r.Size = New System.Drawing.Size(81, 21)
-		Me.cmbAnd0r.TabIndex = 11
+		Me.cmbAndOr.BackColor = System.Drawing.SystemColors.Window
+		Me.cmbAndOr.Cursor = System.Windows.Forms.Cursors.Default
+		Me.cmbAndOr.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+		Me.cmbAndOr.Enabled = False
+		Me.cmbAndOr.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.cmbAndOr.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.cmbAndOr.Location = New System.Drawing.Point(16, 46)
+		Me.cmbAndOr.Name = "cmbAndOr"
+		Me.cmbAndOr.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.cmbAndOr.Size = New System.Drawing.Size(81, 21)
+		Me.cmbAndOr.TabIndex = 11
 		Me.cmdClear.BackColor = System.Drawing.SystemColors.Control
 		Me.cmdClear.Cursor = System.Windows.Forms.Cursors.Default
 		Me.cmdClear.ForeColor = System.Drawing.SystemColors.ControlText
@@ -209,7 +209,7 @@
 		Me.ControlBox = False
 		Me.Controls.Add(Me.cmdAdd)
 		Me.Controls.Add(Me.MSFlexGrid1)
-		Me.Controls.Add(Me.cmbAnd0r)
+		Me.Controls.Add(Me.cmbAndOr)
 		Me.Controls.Add(Me.cmdClear)
 		Me.Controls.Add(Me.cmdOK)
 		Me.Controls.Add(Me.cmdCancel)

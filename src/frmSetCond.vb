@@ -116,11 +116,11 @@ Friend Class frmSetCond
 		strOr = "Ou"
 	End Sub
 	
-	Private Sub cmbAnd0r_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAnd0r.SelectedIndexChanged
+	Private Sub cmbAnd0r_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAndOr.SelectedIndexChanged
 		If MSFlexGrid1.RowSel > 1 Then
 			MSFlexGrid1.Col = 1
 			MSFlexGrid1.Row = MSFlexGrid1.RowSel
-			MSFlexGrid1.Text = cmbAnd0r.Text
+			MSFlexGrid1.Text = cmbAndOr.Text
 		End If
 	End Sub
 	
@@ -220,10 +220,10 @@ Friend Class frmSetCond
 		Next intcomp
 		MSFlexGrid1.HighLight = MSFlexGridLib.HighLightSettings.flexHighlightWithFocus
 		MSFlexGrid1.Rows = MSFlexGrid1.Rows + 1
-		cmbAnd0r.Enabled = True
+		cmbAndOr.Enabled = True
 		MSFlexGrid1.Col = 1
 		MSFlexGrid1.Row = MSFlexGrid1.Rows - 1
-		MSFlexGrid1.Text = cmbAnd0r.Text
+		MSFlexGrid1.Text = cmbAndOr.Text
 		MSFlexGrid1.Col = 0
 		MSFlexGrid1.Text = "»"
 		txtValue.Text = ""
@@ -314,15 +314,15 @@ Friend Class frmSetCond
 		End If
 		MSFlexGrid1.Col = 1
 		If y > 1 Then
-			cmbAnd0r.Enabled = True
-			For intcomp = 0 To cmbAnd0r.Items.Count - 1
-				If VB6.GetItemString(cmbAnd0r, intcomp) = MSFlexGrid1.Text Then
-					cmbAnd0r.SelectedIndex = intcomp
+			cmbAndOr.Enabled = True
+			For intcomp = 0 To cmbAndOr.Items.Count - 1
+				If VB6.GetItemString(cmbAndOr, intcomp) = MSFlexGrid1.Text Then
+					cmbAndOr.SelectedIndex = intcomp
 					Exit For
 				End If
 			Next intcomp
 		Else
-			cmbAnd0r.Enabled = False
+			cmbAndOr.Enabled = False
 		End If
 		MSFlexGrid1.Col = 2
 		For intcomp = 0 To cmbFields.Items.Count - 1
@@ -827,7 +827,7 @@ Friend Class frmSetCond
 			.Items.Add(strNull)
 			.SelectedIndex = 0
 		End With
-		With cmbAnd0r
+		With cmbAndOr
 			.Items.Add(strAnd)
 			.Items.Add(strOr)
 			.SelectedIndex = 0
@@ -1056,15 +1056,15 @@ Friend Class frmSetCond
 		End If
 		MSFlexGrid1.Col = 1
 		If tmpRow > 1 Then
-			cmbAnd0r.Enabled = True
-			For intcomp = 0 To cmbAnd0r.Items.Count - 1
-				If VB6.GetItemString(cmbAnd0r, intcomp) = MSFlexGrid1.Text Then
-					cmbAnd0r.SelectedIndex = intcomp
+			cmbAndOr.Enabled = True
+			For intcomp = 0 To cmbAndOr.Items.Count - 1
+				If VB6.GetItemString(cmbAndOr, intcomp) = MSFlexGrid1.Text Then
+					cmbAndOr.SelectedIndex = intcomp
 					Exit For
 				End If
 			Next intcomp
 		Else
-			cmbAnd0r.Enabled = False
+			cmbAndOr.Enabled = False
 		End If
 		MSFlexGrid1.Col = 2
 		For intcomp = 0 To cmbFields.Items.Count - 1

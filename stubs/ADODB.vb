@@ -73,8 +73,8 @@ Namespace ADODB
     Public Class Parameters
         Friend ReadOnly List As New List(Of Parameter)
 
-        Public Sub Append(ByVal Object1 As Object)
-            List.Add(CType(Object1, Parameter))
+        Public Sub Append(ByVal [Object] As Object)
+            List.Add(CType([Object], Parameter))
         End Sub
     End Class
 

@@ -226,8 +226,8 @@ Public Class ResultsTests
                 For i As Integer = 1 To 100
                     Pump(300)
                     For Each pdf As String In If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, "*.pdf"), {}).Where(Function(f) Not before.Contains(f))
-                        Dim text As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.RedirectStandardOutput = True, .UseShellExecute = False})
-                        Dim output As String = text.StandardOutput.ReadToEnd()
+                        Dim pdfToText As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.RedirectStandardOutput = True, .UseShellExecute = False})
+                        Dim output As String = pdfToText.StandardOutput.ReadToEnd()
                         If output.Contains("Ontario") Then printed = output
                     Next
                     If printed <> "" Then Exit For
@@ -286,7 +286,7 @@ Public Class ResultsTests
                 Messages.Clear()
                 Forms.frmSetCond.cmdAdd.PerformClick()
                 Condition("Pop2011", ">=", "")
-                Forms.frmSetCond.cmbAnd0r.SelectedIndex = Forms.frmSetCond.cmbAnd0r.Items.IndexOf("Or")
+                Forms.frmSetCond.cmbAndOr.SelectedIndex = Forms.frmSetCond.cmbAndOr.Items.IndexOf("Or")
                 Forms.frmSetCond.cmdOK.PerformClick()
                 Assert.Equal({"Please add a Value ! "}, Messages.ToArray())
                 Forms.frmSetCond.txtValue.Text = "3148"
