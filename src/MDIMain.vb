@@ -34,24 +34,24 @@ Friend Class MDIMain
 
         ' AppliedDPI overwrites logPixels. When AppliedDPI is absent the next line falls back to
         ' the machine-wide logPixels value.
-        strDPIdisplay = keyFontDpi.GetValue("logPixels")
-        strDPIdisplay = keyWindowMetrics.GetValue("AppliedDPI")
+        intDPIdisplay = keyFontDpi.GetValue("logPixels")
+        intDPIdisplay = keyWindowMetrics.GetValue("AppliedDPI")
 
-        If strDPIdisplay = Nothing Then strDPIdisplay = keyFontDpi.GetValue("logPixels")
+        If intDPIdisplay = Nothing Then intDPIdisplay = keyFontDpi.GetValue("logPixels")
         keyFontDpi.Close()
         keyWindowMetrics.Close()
 
         strOS_version = Func_GetOSVersion()
         ' The XP flag needs both the XP version string and a DPI above 96. BoolLargTxt ignores the
         ' OS.
-        If strOS_version = "WinXP" And strDPIdisplay > 96 Then
+        If strOS_version = "WinXP" And intDPIdisplay > 96 Then
             BoolXPLargTxt = True
         Else : BoolXPLargTxt = False
         End If
 
         ' 96 DPI is the standard 100% Windows scale, so any higher setting turns on the large menu
         ' fonts below.
-        If strDPIdisplay > 96 Then
+        If intDPIdisplay > 96 Then
             BoolLargTxt = True
         Else
             BoolLargTxt = False

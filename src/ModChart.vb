@@ -275,9 +275,9 @@ Module ModChart
 	End Sub
 
 	Sub Gen_table_tab(ByRef numb As Short)
-		Dim strid, geoname, strGeoname, strQuery As String
+		Dim strid, strPrevTable, strTable, strQuery As String
 		Dim comp, compPrec As Short
-		Dim id As Integer
+		Dim intRow As Integer
 		Dim table_grid As DataGridView
 
 		Try
@@ -290,23 +290,23 @@ Module ModChart
 			' marked as having none, and when Init_GenTable walks the tabs in order, every later
 			' level then stops too.
 			If (EtatTable(numb - 1) = True) Then
-				strGeoname = LCase(TabCas(comp, 0))
-				geoname = LCase(TabCas(compPrec, 0))
+				strTable = LCase(TabCas(comp, 0))
+				strPrevTable = LCase(TabCas(compPrec, 0))
 
-				strGeoname = Func_Vrif_Name(strGeoname)
-				geoname = Func_Vrif_Name(geoname)
-				id = formOptionChart.GetRow(compPrec)
-				strid = formOptionChart.getIdCode(compPrec, id)
+				strTable = Func_Vrif_Name(strTable)
+				strPrevTable = Func_Vrif_Name(strPrevTable)
+				intRow = formOptionChart.GetRow(compPrec)
+				strid = formOptionChart.getIdCode(compPrec, intRow)
 
 				' The condition comes from the row selected at the previous level, so this grid
 				' lists only rows under that choice. The previous table's name goes through LCase
 				' and Func_Vrif_Name so it matches the case labels in gen_sql_code.
-				strQuery = "Select * from " & strGeoname & "  where " & gen_sql_code(geoname, strid)
+				strQuery = "Select * from " & strTable & "  where " & gen_sql_code(strPrevTable, strid)
 				' Column 7 keeps the query without the ORDER BY that is added for display.
 				TabCas(comp, 7) = strQuery
 				Call proc_disp_grid_chart(strQuery & "  order by 1 ", comp, TabRecChart(comp))
 				table_grid = FuncCurrentDataGrid(comp)
-				Call Proc_replace_headName_Grid(table_grid, strGeoname)
+				Call Proc_replace_headName_Grid(table_grid, strTable)
 				' With a client-side cursor the record count is known right after Open.
 				' EtatTable(numb) is True only when rows came back.
 				EtatTable(numb) = TabRecChart(comp).RecordCount > 0

@@ -147,8 +147,8 @@ Module ModGlobal
 
     Public strSelectedName_niv2 As String 'Used to find the name of the level Upper (If find More Field)
     Public strSelctedCode As String
-    Public strSelectedLevel As Short
-    Public strSelectedLowerLevel As Short
+    Public intSelectedLevel As Short
+    Public intSelectedLowerLevel As Short
 
     Public strSelectedProv As String
 
@@ -271,19 +271,19 @@ Module ModGlobal
     Public BolBack As Boolean
     Public BoolXPLargTxt As Boolean = False
     Public BoolLargTxt As Boolean = False
-    Public strDPIdisplay As Integer = 0
+    Public intDPIdisplay As Integer = 0
 
     ''' <summary>
     ''' Works the reverse way from Func_Find_LabelName_Table: it maps a short label in the current
     ''' language back to its TABLENAME. The label is upper-cased and its apostrophes are doubled, so
     ''' labels containing quotes stay one SQL literal.
     ''' </summary>
-    Public Function Func_Find_Name_Table(ByRef tableName As String) As Object
+    Public Function Func_Find_Name_Table(ByRef tableLabel As String) As Object
         Dim strSql As String
         Dim recloc As ADODB.Recordset
         recloc = New ADODB.Recordset
         strSql = "select TABLENAME from TABLENAME_LABELS where "
-        strSql = strSql & IIf(Language = CstFrancais, "FRENCHLABEL_SHORT", "ENGLISHLABEL_SHORT") & " = '" & Replace(UCase(tableName), "'", "''") & "'"
+        strSql = strSql & IIf(Language = CstFrancais, "FRENCHLABEL_SHORT", "ENGLISHLABEL_SHORT") & " = '" & Replace(UCase(tableLabel), "'", "''") & "'"
         recloc.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         recloc.Open(strSql, ConnZensanix)
         ' There is no handler here. A label that matches no row makes Fields(0) raise at EOF, and
@@ -349,14 +349,14 @@ Module ModGlobal
 
     End Function
     ''' <summary>
-    ''' strIndex 1000 takes a separate path: the query fills RecReport and a new DataTable with no
+    ''' intIndex 1000 takes a separate path: the query fills RecReport and a new DataTable with no
     ''' row limit, and it runs on every call. Any other value must be 0 to 25, because it selects
     ''' one slot of TabRecordset, TabDataSet and VerifTabRecordeset.
     ''' </summary>
-    Public Sub Proc_Disp_query_grd(ByRef strSql As String, ByRef datgrd As DataGridView, ByRef strIndex As Short)
+    Public Sub Proc_Disp_query_grd(ByRef strSql As String, ByRef datgrd As DataGridView, ByRef intIndex As Short)
         Dim adapter As New System.Data.OleDb.OleDbDataAdapter
         Dim dt As New DataTable
-        If strIndex = 1000 Then
+        If intIndex = 1000 Then
             RecReport = New ADODB.Recordset
             RecReport.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             RecReport.Open(strSql, ConnZensanix, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
@@ -369,25 +369,25 @@ Module ModGlobal
                 datgrd.DataSource = dt
             End If
         Else
-            If VerifTabRecordeset(strIndex) = False Then
-                TabRecordset(strIndex) = New ADODB.Recordset
-                TabRecordset(strIndex).CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            If VerifTabRecordeset(intIndex) = False Then
+                TabRecordset(intIndex) = New ADODB.Recordset
+                TabRecordset(intIndex).CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' Slot grids fetch only their first 10 rows.
-                TabRecordset(strIndex).MaxRecords = 10 'MAX_RECORD
-                TabRecordset(strIndex).Open(strSql, ConnZensanix, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
-                TabDataSet(strIndex) = New DataSet
+                TabRecordset(intIndex).MaxRecords = 10 'MAX_RECORD
+                TabRecordset(intIndex).Open(strSql, ConnZensanix, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
+                TabDataSet(intIndex) = New DataSet
                 ' An empty result leaves the flag False, so the next call runs the query again.
-                ' TabDataSet(strIndex) has already been replaced by an empty DataSet at this
+                ' TabDataSet(intIndex) has already been replaced by an empty DataSet at this
                 ' point.
-                If TabRecordset(strIndex).EOF And TabRecordset(strIndex).BOF Then
+                If TabRecordset(intIndex).EOF And TabRecordset(intIndex).BOF Then
                     Exit Sub
                 Else
-                    adapter.Fill(TabDataSet(strIndex), TabRecordset(strIndex), "Table")
-                    datgrd.DataSource = TabDataSet(strIndex).Tables.Item("Table")
+                    adapter.Fill(TabDataSet(intIndex), TabRecordset(intIndex), "Table")
+                    datgrd.DataSource = TabDataSet(intIndex).Tables.Item("Table")
                     datgrd.Refresh()
                     ' From here on, calls for this slot return without querying, even with a
                     ' different strSql, until the flag is set back to False elsewhere.
-                    VerifTabRecordeset(strIndex) = True
+                    VerifTabRecordeset(intIndex) = True
                 End If
 
             Else 'charge DataSet
@@ -451,7 +451,7 @@ Module ModGlobal
         Dim t As String
         Dim StrExp As String
         Dim StrJoin As Object
-        Dim strSep As Object
+        Dim strCell As Object
 
         StrExp = ""
         Try
@@ -490,24 +490,24 @@ Module ModGlobal
             ' bolTextQualifier each name is wrapped in double quotes. Example: fields A, B and C
             ' with separator "," and the qualifier on give "A","B","C".
             For i = 0 To RecProcedure.Fields.Count - 1
-                strSep = " "
+                strCell = " "
 
                 StrJoin = StrExportSeparateur
-                strSep = RecProcedure.Fields(i).Name
+                strCell = RecProcedure.Fields(i).Name
                 ' A blank field name leaves StrJoin as the bare separator, so the column count is
                 ' kept.
-                If strSep <> "" Then
+                If strCell <> "" Then
                     If i = RecProcedure.Fields.Count - 1 Then
                         If bolTextQualifier = True Then
-                            StrJoin = Chr(34) & strSep & Chr(34)
+                            StrJoin = Chr(34) & strCell & Chr(34)
                         Else
-                            StrJoin = strSep
+                            StrJoin = strCell
                         End If
                     Else
                         If bolTextQualifier = True Then
-                            StrJoin = Chr(34) & strSep & Chr(34) & StrJoin
+                            StrJoin = Chr(34) & strCell & Chr(34) & StrJoin
                         Else
-                            StrJoin = strSep & StrJoin
+                            StrJoin = strCell & StrJoin
                         End If
                     End If
                 End If
@@ -520,13 +520,13 @@ Module ModGlobal
             Do While Not RecProcedure.EOF
                 StrExp = ""
                 For i = 0 To RecProcedure.Fields.Count - 1
-                    strSep = ""
+                    strCell = ""
                     StrJoin = StrExportSeparateur
-                    strSep = RecProcedure.Fields(i).Value
+                    strCell = RecProcedure.Fields(i).Value
 
                     ' A database Null is written as two double quotes, whether or not
                     ' bolTextQualifier is set.
-                    If strSep.GetType.ToString = "System.DBNull" Then
+                    If strCell.GetType.ToString = "System.DBNull" Then
                         If i = RecProcedure.Fields.Count - 1 Then
                             StrJoin = Chr(34) & Chr(34)
                         Else
@@ -536,31 +536,31 @@ Module ModGlobal
                     Else
                         ' An empty value that is not Null leaves StrJoin as the separator alone,
                         ' which keeps the later columns in place.
-                        If strSep.ToString <> "" Then
+                        If strCell.ToString <> "" Then
                             If i = RecProcedure.Fields.Count - 1 Then
                                 If bolTextQualifier Then
                                     ' Only adVarWChar fields are quoted. Numbers and other types
                                     ' are written bare even with bolTextQualifier on.
                                     If RecProcedure.Fields(i).Type = DataTypeEnum.adVarWChar Then
-                                        StrJoin = Chr(34) & strSep & Chr(34)
+                                        StrJoin = Chr(34) & strCell & Chr(34)
                                     Else
-                                        StrJoin = strSep
+                                        StrJoin = strCell
                                     End If
                                 Else
-                                    StrJoin = strSep
+                                    StrJoin = strCell
 
                                 End If
 
                             Else
                                 If bolTextQualifier Then
                                     If RecProcedure.Fields(i).Type = DataTypeEnum.adVarWChar Then
-                                        StrJoin = Chr(34) & strSep & Chr(34) & StrJoin
+                                        StrJoin = Chr(34) & strCell & Chr(34) & StrJoin
                                     Else
-                                        StrJoin = strSep & StrJoin
+                                        StrJoin = strCell & StrJoin
                                     End If
 
                                 Else
-                                    StrJoin = strSep & StrJoin
+                                    StrJoin = strCell & StrJoin
                                 End If
 
                             End If
@@ -594,7 +594,7 @@ Module ModGlobal
         Dim ch As Object
         Dim ch1 As Object
 
-        Dim strSep As Object
+        Dim strCell As Object
         Dim StrJoin As Object
         Dim StrExp As String = ""
         rec.Open()
@@ -613,26 +613,26 @@ Module ModGlobal
             FileOpen(2, t, OpenMode.Output)
 
             For i = 0 To RecProcedure.Fields.Count - 1
-                strSep = " "
+                strCell = " "
 
                 StrJoin = StrExportSeparateur
-                strSep = RecProcedure.Fields(i).Name
+                strCell = RecProcedure.Fields(i).Name
                 ' Both arguments are ByRef and Func_Find_headName upper-cases them in place. This
                 ' call therefore turns NameTab to upper case, and with it the variable the caller
                 ' passed for NameTab.
-                strSep = Func_Find_headName(strSep, NameTab)
-                If strSep <> "" Then
+                strCell = Func_Find_headName(strCell, NameTab)
+                If strCell <> "" Then
                     If i = RecProcedure.Fields.Count - 1 Then
                         If bolTextQualifier = True Then
-                            StrJoin = Chr(34) & strSep & Chr(34)
+                            StrJoin = Chr(34) & strCell & Chr(34)
                         Else
-                            StrJoin = strSep
+                            StrJoin = strCell
                         End If
                     Else
                         If bolTextQualifier = True Then
-                            StrJoin = Chr(34) & strSep & Chr(34) & StrJoin
+                            StrJoin = Chr(34) & strCell & Chr(34) & StrJoin
                         Else
-                            StrJoin = strSep & StrJoin
+                            StrJoin = strCell & StrJoin
                         End If
                     End If
                 End If
@@ -644,12 +644,12 @@ Module ModGlobal
             Do While Not RecProcedure.EOF
                 StrExp = ""
                 For i = 0 To RecProcedure.Fields.Count - 1
-                    strSep = Nothing
+                    strCell = Nothing
 
                     StrJoin = StrExportSeparateur
-                    strSep = RecProcedure.Fields(i).Value
+                    strCell = RecProcedure.Fields(i).Value
 
-                    If strSep.GetType.ToString = "System.DBNull" Then
+                    If strCell.GetType.ToString = "System.DBNull" Then
                         If i = RecProcedure.Fields.Count - 1 Then
                             StrJoin = Chr(34) & Chr(34)
                         Else
@@ -657,29 +657,29 @@ Module ModGlobal
                         End If
 
                     Else
-                        If strSep.ToString <> "" Then
+                        If strCell.ToString <> "" Then
                             If i = RecProcedure.Fields.Count - 1 Then
                                 If bolTextQualifier Then
                                     If RecProcedure.Fields(i).Type = DataTypeEnum.adVarWChar Then
-                                        StrJoin = Chr(34) & strSep & Chr(34)
+                                        StrJoin = Chr(34) & strCell & Chr(34)
                                     Else
-                                        StrJoin = strSep
+                                        StrJoin = strCell
                                     End If
                                 Else
-                                    StrJoin = strSep
+                                    StrJoin = strCell
 
                                 End If
 
                             Else
                                 If bolTextQualifier Then
                                     If RecProcedure.Fields(i).Type = DataTypeEnum.adVarWChar Then
-                                        StrJoin = Chr(34) & strSep & Chr(34) & StrJoin
+                                        StrJoin = Chr(34) & strCell & Chr(34) & StrJoin
                                     Else
-                                        StrJoin = strSep & StrJoin
+                                        StrJoin = strCell & StrJoin
                                     End If
 
                                 Else
-                                    StrJoin = strSep & StrJoin
+                                    StrJoin = strCell & StrJoin
                                 End If
 
                             End If
@@ -1462,9 +1462,9 @@ Module ModGlobal
     ''' already be set for that language by Proc_labelTable_Eng or Proc_labelTable_Fra and by
     ''' Proc_ChangeNameTable. Labels with no case, such as Label_ALL and Label_CAN, return Nothing.
     ''' </summary>
-    Public Function func_FindNameTable(ByVal srtName1 As String) As String
+    Public Function func_FindNameTable(ByVal levelLabel As String) As String
 
-        Select Case srtName1
+        Select Case levelLabel
             Case Label_CD
                 func_FindNameTable = "cd"
 
@@ -1472,7 +1472,7 @@ Module ModGlobal
 
                 ' 12 is the index Func_ChangeOrdreIndex returns for Label_PR. With that level
                 ' selected, the _p tables are used.
-                If strSelectedLevel = 12 Then
+                If intSelectedLevel = 12 Then
                     func_FindNameTable = "met_p"
                 Else
                     func_FindNameTable = "met"
@@ -1480,7 +1480,7 @@ Module ModGlobal
 
             Case Label_NMET
 
-                If strSelectedLevel = 12 Then
+                If intSelectedLevel = 12 Then
                     func_FindNameTable = Table_Nmet_p
                 Else
                     func_FindNameTable = Table_Nmet
@@ -1496,7 +1496,7 @@ Module ModGlobal
             Case Label_DPL
                 func_FindNameTable = "dpl"
             Case Label_NMET
-                If strSelectedLevel = 12 Then
+                If intSelectedLevel = 12 Then
                     func_FindNameTable = Table_Nmet_p
                 Else
                     func_FindNameTable = Table_Nmet
@@ -1507,14 +1507,14 @@ Module ModGlobal
                 func_FindNameTable = "refmaps"
             Case Label_POPCTR
 
-                If strSelectedLevel = 12 Then
+                If intSelectedLevel = 12 Then
                     func_FindNameTable = "popctr_p"
                 Else
                     func_FindNameTable = "popctr"
                 End If
 
             Case Label_POPCTR_RA
-                If strSelectedLevel = 12 Then
+                If intSelectedLevel = 12 Then
                     func_FindNameTable = Table_POPCTRRA_p
                 Else
                     func_FindNameTable = Table_POPCTRRA

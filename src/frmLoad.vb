@@ -271,8 +271,8 @@ Friend Class frmLoad
                 strSelectedProv = Trim(New String(EnrSave.FrmNS1_strSelectedProv))
                 strSelctedCode = Trim(New String(EnrSave.FrmNS1_strSelctedCode))
                 strSelectedName_niv1 = Trim(New String(EnrSave.FrmNS1_strSelectedName_niv1))
-                strSelectedLevel = EnrSave.FrmNS1_strSelectedLevel
-                strSelectedLowerLevel = Trim(EnrSave.FrmNs2_optSel)
+                intSelectedLevel = EnrSave.FrmNS1_strSelectedLevel
+                intSelectedLowerLevel = Trim(EnrSave.FrmNs2_optSel)
                 strSelectedName_niv2 = Trim(New String(EnrSave.frmNM2_strSelectTableName))
                 Proc_updateTabQueries()
 

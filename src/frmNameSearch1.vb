@@ -378,14 +378,14 @@ Friend Class frmNameSearch1
     Private Sub cmdNext_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNext.Click
 
         ' The chosen geography is stored, for step 2 and for a saved query, before step 2 opens.
-        strSelectedLevel = intLevel
+        intSelectedLevel = intLevel
         strSelctedCode = strCode
         strSelectedName = strName
         strSelectedProv = strProv
         strSelectedName_niv1 = Func_Find_LabelName_Table(strTable)
 
         EnrSave.strTitle = "Prirolix"
-        EnrSave.FrmNS1_strSelectedLevel = strSelectedLevel
+        EnrSave.FrmNS1_strSelectedLevel = intSelectedLevel
         EnrSave.FrmNS1_strSelctedCode = strSelctedCode
         EnrSave.FrmNS1_strSelectedName = strSelectedName
         EnrSave.FrmNS1_strSelectedProv = strSelectedProv

@@ -17,10 +17,10 @@ Friend Class frmNameSearch2
             optLevel(intComp).Font = VB6.FontChangeBold(optLevel(intComp).Font, True)
             intComp = intComp + 1
         Loop
-        ' Cases run from strSelectedLevel minus 1, so level 1 is case 0 and level 12 is case 11.
+        ' Cases run from intSelectedLevel minus 1, so level 1 is case 0 and level 12 is case 11.
         ' Lookups go by caption text, so Proc_LabelEnglish or Proc_LabelFrancais must already have
         ' run.
-        Select Case strSelectedLevel - 1
+        Select Case intSelectedLevel - 1
             Case 0 'CAN
                 intComp = 0
                 Do Until intComp > 15
@@ -101,11 +101,11 @@ Friend Class frmNameSearch2
 		cmdNext.Text = "Next"
 		cmdBack.Text = "Back"
 		
-		If strSelectedLevel = 1 Then
+		If intSelectedLevel = 1 Then
 			lblLoc.Visible = False
 			txtLoc.Visible = False
 			txtNameselected.Text = Trim(strSelectedName)
-		ElseIf strSelectedLevel = 12 Then 
+		ElseIf intSelectedLevel = 12 Then 
 			lblLoc.Visible = False
 			txtLoc.Visible = False
 			txtNameselected.Text = Trim(strSelectedProv) & ", a Province/Territory in Canada"
@@ -133,7 +133,7 @@ Friend Class frmNameSearch2
 		optLevel(6).Text = Label_DA
 		optLevel(7).Text = Label_REFMAPS
 		' The caption order here differs from the French order. A given index therefore names a
-		' different level in each language, and strSelectedLowerLevel depends on the language in
+		' different level in each language, and intSelectedLowerLevel depends on the language in
 		' use.
 		optLevel(8).Text = Label_CB
 		
@@ -153,12 +153,12 @@ Friend Class frmNameSearch2
 		cmdNext.Text = "Suivant"
 		cmdBack.Text = "Précédent"
 		
-		If strSelectedLevel = 1 Then
+		If intSelectedLevel = 1 Then
 			lblLoc.Visible = False
 			txtLoc.Visible = False
 			txtNameselected.Text = Trim(strSelectedName)
 			
-		ElseIf strSelectedLevel = 12 Then 
+		ElseIf intSelectedLevel = 12 Then 
 			lblLoc.Visible = False
 			txtLoc.Visible = False
 			txtNameselected.Text = Trim(strSelectedProv) & ", une Province/Territoire du Canada"
@@ -248,7 +248,7 @@ Friend Class frmNameSearch2
 		' On a return through Back, the earlier strSelectedName_niv1 is kept rather than rebuilt
 		' from the level.
 		If BolBack <> True Then
-			Select Case strSelectedLevel - 1
+			Select Case intSelectedLevel - 1
 				Case 0
 					strSelectedName_niv1 = Label_Can2
 				Case 1
@@ -360,7 +360,7 @@ Friend Class frmNameSearch2
 
         Do Until intComp > 15
             If optLevel(intComp).Checked = True Then
-                strSelectedLowerLevel = intComp
+                intSelectedLowerLevel = intComp
 
                 ' The field list of frmNameSearch3 is cleared only when the chosen index differs
                 ' from the saved one. Choosing the same level again keeps the fields.

@@ -446,7 +446,7 @@ Friend Class frmNameSearch3
 		
 		' Each case lists the levels offered for that lower-level code and preselects one. For
 		' example, case 4 selects index 3, which is Label_CSD.
-		Select Case strSelectedLowerLevel
+		Select Case intSelectedLowerLevel
 			Case 0 ' Lowest level available
 				With cmbLevel1
 					.Items.Add(Label_CB) 
@@ -619,7 +619,7 @@ Friend Class frmNameSearch3
 		strSelctedCode = EnrSave.FrmNS1_strSelctedCode
 		strSelectedName = EnrSave.FrmNS1_strSelectedName
 		strSelectedProv = EnrSave.FrmNS1_strSelectedProv
-		strSelectedLevel = EnrSave.FrmNS1_strSelectedLevel
+		intSelectedLevel = EnrSave.FrmNS1_strSelectedLevel
         frmNameSearch2.optLevel.Item(EnrSave.FrmNs2_optSel).Checked = True
 		Proc_afficheFenêtre(frmNameSearch2)
 		

@@ -202,7 +202,7 @@ Friend Class frmNameSearch4
                 strQuer_NameSearsh = " Select  "
             End If
 
-            If strSelectedLevel = 1 Then
+            If intSelectedLevel = 1 Then
 
                 If strname = "refmaps" Then
                     If InStr(1, strFrom, "da", CompareMethod.Text) = 0 Then
@@ -233,13 +233,13 @@ Friend Class frmNameSearch4
                 If strname = "refmaps" Then
                     If InStr(1, strFrom, "da", CompareMethod.Text) = 0 Then
 
-                        strQuer_NameSearsh = strQuer_NameSearsh + strSelect + " from " + strFrom + ", da where " + gen_sql_code_NS(strSelectedLevel, strSelctedCode, strname) + " and refmaps.da_uid=da.da_uid"
+                        strQuer_NameSearsh = strQuer_NameSearsh + strSelect + " from " + strFrom + ", da where " + gen_sql_code_NS(intSelectedLevel, strSelctedCode, strname) + " and refmaps.da_uid=da.da_uid"
                     Else
-                        strQuer_NameSearsh = strQuer_NameSearsh + strSelect + " from " + strFrom + " where " + gen_sql_code_NS(strSelectedLevel, strSelctedCode, strname) + " and refmaps.da_uid=da.da_uid"
+                        strQuer_NameSearsh = strQuer_NameSearsh + strSelect + " from " + strFrom + " where " + gen_sql_code_NS(intSelectedLevel, strSelctedCode, strname) + " and refmaps.da_uid=da.da_uid"
                     End If
                     If strwhere <> "" Then strQuer_NameSearsh = strQuer_NameSearsh + strwhere
                 Else
-                    strQuer_NameSearsh = strQuer_NameSearsh + strSelect + " from " + strFrom + " where " + gen_sql_code_NS(strSelectedLevel, strSelctedCode, strname)
+                    strQuer_NameSearsh = strQuer_NameSearsh + strSelect + " from " + strFrom + " where " + gen_sql_code_NS(intSelectedLevel, strSelctedCode, strname)
                     If strwhere <> "" Then strQuer_NameSearsh = strQuer_NameSearsh + strwhere
                 End If
 
@@ -284,7 +284,7 @@ Friend Class frmNameSearch4
 
         If table2 = "refmaps" Then
             table2 = "da"
-            Table = strSelectedLevel
+            Table = intSelectedLevel
 
         End If
 
@@ -393,7 +393,7 @@ Friend Class frmNameSearch4
 
 
         If table1 <> table2 Then
-            If strSelectedLevel = 1 And FirstWhere = False Then
+            If intSelectedLevel = 1 And FirstWhere = False Then
                 md = " Where "
                 FirstWhere = True
             Else
