@@ -204,7 +204,7 @@ Friend Class frmReport
 		
 		Dim rec As ADODB.Recordset
 		Dim rec1 As ADODB.Recordset
-        Dim strTabCode As String = ""
+        Dim strPrcode As String = ""
 		
 		proc_play()
 		
@@ -299,9 +299,9 @@ Friend Class frmReport
                     " where POPCTR_RA_code = '" & SqlValue(rec00.Fields("POPCTR_RA_code").Value) & "'", ConnZensanix)
 
                 If intRow = 0 Then
-                    ' strTabCode is taken from the first row only. It is reused as the PRCODE
+                    ' strPrcode is taken from the first row only. It is reused as the PRCODE
                     ' in the report header.
-                    strTabCode = rec00.Fields("PRCODE").Value
+                    strPrcode = rec00.Fields("PRCODE").Value
                     TabValRep(intRow, 0) = rec00.Fields("ctname").Value
                     TabValRep(intRow, 1) = strcsdName
                     TabValRep(intRow, 2) = strCsdtype
@@ -384,11 +384,11 @@ Friend Class frmReport
                 ' Example: 1, 2, 3, 5 gives tabCb1 = 1, -, 3, 5.
                 For intCol = 1 To intnumCb - 1
                     If tabCbDisc(intCol) <> "" And tabCbDisc(intCol - 1) <> "" And tabCbDisc(intCol + 1) <> "" Then
-                        Dim strCbdisc1, strCbdisc2, strCbdisc3 As Short
-                        strCbdisc1 = tabCbDisc(intCol)
-                        strCbdisc2 = tabCbDisc(intCol - 1)
-                        strCbdisc3 = tabCbDisc(intCol + 1)
-                        If strCbdisc1 = strCbdisc2 + 1 And strCbdisc1 = strCbdisc3 - 1 Then
+                        Dim intCbCur, intCbPrev, intCbNext As Short
+                        intCbCur = tabCbDisc(intCol)
+                        intCbPrev = tabCbDisc(intCol - 1)
+                        intCbNext = tabCbDisc(intCol + 1)
+                        If intCbCur = intCbPrev + 1 And intCbCur = intCbNext - 1 Then
                             tabCb1(intCol) = "-"
                         Else
                             tabCb1(intCol) = tabCbDisc(intCol)
@@ -458,7 +458,7 @@ Friend Class frmReport
             txtObject = rptReport.ReportDefinition.ReportObjects.Item("lblCodeOffname")
             ' The header reads PRCODE, the met code, eight spaces and the name, e.g. "12" & "345"
             ' gives "12345        Name".
-            txtObject.Text = strTabCode & strMetcode & "        " & strMetName
+            txtObject.Text = strPrcode & strMetcode & "        " & strMetName
 
             FrmRepViewer.CrystalRepViewer.ReportSource = rptReport
             FrmRepViewer.Text = strMetName
@@ -478,7 +478,7 @@ Friend Class frmReport
 		Proc_AfficheMessage_WaitMinutes()
 
         Dim rptReport As CrystalReport2
-		Dim strTabCode As String
+		Dim strPrcode As String
 		Dim tabCb1() As String
 		
 		Dim rec As ADODB.Recordset
@@ -535,7 +535,7 @@ Friend Class frmReport
             Proc_messageNoCT()
         Else
             ' The header PRCODE is read from the first row.
-            strTabCode = rec00.Fields("PRCODE").Value
+            strPrcode = rec00.Fields("PRCODE").Value
             rec00.MoveFirst()
 
             ReDim TabValRep(intnumret, 8)
@@ -639,11 +639,11 @@ Friend Class frmReport
                 ' Same range collapse as in Proc_GenReport01.
                 For intCol = 1 To intnumCb - 1
                     If tabCbDisc(intCol) <> "" And tabCbDisc(intCol - 1) <> "" And tabCbDisc(intCol + 1) <> "" Then
-                        Dim strCbdisc1, strCbdisc2, strCbdisc3 As Short
-                        strCbdisc1 = tabCbDisc(intCol)
-                        strCbdisc2 = tabCbDisc(intCol - 1)
-                        strCbdisc3 = tabCbDisc(intCol + 1)
-                        If strCbdisc1 = strCbdisc2 + 1 And strCbdisc1 = strCbdisc3 - 1 Then
+                        Dim intCbCur, intCbPrev, intCbNext As Short
+                        intCbCur = tabCbDisc(intCol)
+                        intCbPrev = tabCbDisc(intCol - 1)
+                        intCbNext = tabCbDisc(intCol + 1)
+                        If intCbCur = intCbPrev + 1 And intCbCur = intCbNext - 1 Then
                             tabCb1(intCol) = "-"
                         Else
                             tabCb1(intCol) = tabCbDisc(intCol)
@@ -702,7 +702,7 @@ Friend Class frmReport
             rptReport.SetDataSource(DataRep.Tables("Table"))
             Dim txtObject As CrystalDecisions.CrystalReports.Engine.TextObject
             txtObject = rptReport.ReportDefinition.ReportObjects.Item("lblCodeOffname")
-            txtObject.Text = strTabCode & strMetcode & "        " & strMetName
+            txtObject.Text = strPrcode & strMetcode & "        " & strMetName
 
             FrmRepViewer.CrystalRepViewer.ReportSource = rptReport
             FrmRepViewer.Text = strMetName
@@ -719,25 +719,25 @@ Friend Class frmReport
     Sub Proc_GenReport03()
 
         Dim rptReport As CrystalReport3
-        ' Parallel arrays. The PRCODE at an index of intTabLangue selects the English and French
+        ' Parallel arrays. The PRCODE at an index of tabPrCode selects the English and French
         ' rural-area names at the same index of strcdranname and strcdfranname. All three must
         ' keep the same order and 13 entries.
-        Dim intTabLangue(13) As String
+        Dim tabPrCode(13) As String
         Dim strcdranname(13) As String
         Dim strcdfranname(13) As String
-        intTabLangue(0) = 10
-        intTabLangue(1) = 11
-        intTabLangue(2) = 12
-        intTabLangue(3) = 13
-        intTabLangue(4) = 24
-        intTabLangue(5) = 35
-        intTabLangue(6) = 46
-        intTabLangue(7) = 47
-        intTabLangue(8) = 48
-        intTabLangue(9) = 59
-        intTabLangue(10) = 60
-        intTabLangue(11) = 61
-        intTabLangue(12) = 62
+        tabPrCode(0) = 10
+        tabPrCode(1) = 11
+        tabPrCode(2) = 12
+        tabPrCode(3) = 13
+        tabPrCode(4) = 24
+        tabPrCode(5) = 35
+        tabPrCode(6) = 46
+        tabPrCode(7) = 47
+        tabPrCode(8) = 48
+        tabPrCode(9) = 59
+        tabPrCode(10) = 60
+        tabPrCode(11) = 61
+        tabPrCode(12) = 62
         strcdranname(0) = "Newfoundland and Labrador Rural Area"
         strcdranname(1) = "Prince Edward Island Rural Area"
         strcdranname(2) = "Nova Scotia Rural Area"
@@ -809,18 +809,18 @@ Friend Class frmReport
         rec5.Open(strsql5, ConnZensanix)
 
         Dim strPrv As String
-        Dim strMetcode As String
-        Dim strMetName As String
+        Dim strCdCode As String
+        Dim strCdName As String
         strPrv = rec5.Fields("prcode").Value
-        strMetcode = rec5.Fields("cdCODE").Value
-        strMetName = rec5.Fields("Offname").Value
+        strCdCode = rec5.Fields("cdCODE").Value
+        strCdName = rec5.Fields("Offname").Value
         rec5.Close()
 
         Dim intnumret As Short
         Dim intnumCb As Short
         Dim intCol As Short
 
-        strsql5 = " Select  distinct PRCODE, CDCODE, CSDCODE, CCScode, POPCTR_RA_code, DACODE " & " from db where cdcode = " & "'" & SqlValue(strMetcode) & "' and prcode =" & "'" & SqlValue(strPrv) & "' order by csdcode"
+        strsql5 = " Select  distinct PRCODE, CDCODE, CSDCODE, CCScode, POPCTR_RA_code, DACODE " & " from db where cdcode = " & "'" & SqlValue(strCdCode) & "' and prcode =" & "'" & SqlValue(strPrv) & "' order by csdcode"
         Dim rec00 As ADODB.Recordset
         rec00 = New ADODB.Recordset
         rec00.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -835,9 +835,9 @@ Friend Class frmReport
             Dim strcsdName As String
             Dim strCsdtype As String
             Dim strOffname As String
-            Dim strOffenglish, strOffFrançais As String
+            Dim strPrevPopCtrCode, strOffFrançais As String
             strPRCSDName = ""
-            strOffenglish = ""
+            strPrevPopCtrCode = ""
 
             If Language = "francais" Then
                 strOffname = "FRENAME"
@@ -867,7 +867,7 @@ Friend Class frmReport
                 ' the matching PRCODE in the current language instead of offname. Setting pass to
                 ' 12 ends the loop after the first match.
                 For pass = 0 To 12
-                    If intTabLangue(pass) = rec00.Fields("prcode").Value Then
+                    If tabPrCode(pass) = rec00.Fields("prcode").Value Then
                         If Language = "francais" Then
                             rec1.Open("select iif(MID(POPCTR_RA_code,1,2)= '99', '" & strcdfranname(pass) & "',offname) as offname from " & Table_POPCTRRA_p & _
                                 " where POPCTR_RA_code = '" & SqlValue(rec00.Fields("POPCTR_RA_code").Value) & "'", ConnZensanix)
@@ -888,14 +888,14 @@ Friend Class frmReport
                     TabValRep(intRow, 5) = rec1.Fields("offname").Value.ToString
                     strPRCSDName = rec00.Fields("PRCODE").Value & " " & rec00.Fields("CDCODE").Value & " " & rec00.Fields("CSDCODE").Value
                     strOffFrançais = strcsdName
-                    ' strOffenglish holds the previous row's POPCTR_RA_code and strPRCSDName its
+                    ' strPrevPopCtrCode holds the previous row's POPCTR_RA_code and strPRCSDName its
                     ' "PR CD CSD" string. Both drive the repeat test below.
-                    strOffenglish = rec00.Fields("POPCTR_RA_code").Value
+                    strPrevPopCtrCode = rec00.Fields("POPCTR_RA_code").Value
 
                 Else
                     ' Rows come ordered by csdcode. A repeat of both the CSD and the population
                     ' centre code blanks columns 0 to 5.
-                    If strPRCSDName = rec00.Fields("PRCODE").Value & " " & rec00.Fields("CDCODE").Value & " " & rec00.Fields("CSDCODE").Value And strOffenglish = rec00.Fields("POPCTR_RA_code").Value Then
+                    If strPRCSDName = rec00.Fields("PRCODE").Value & " " & rec00.Fields("CDCODE").Value & " " & rec00.Fields("CSDCODE").Value And strPrevPopCtrCode = rec00.Fields("POPCTR_RA_code").Value Then
                         TabValRep(intRow, 0) = ""
                         TabValRep(intRow, 1) = ""
                         TabValRep(intRow, 3) = ""
@@ -912,7 +912,7 @@ Friend Class frmReport
 
                         strPRCSDName = rec00.Fields("PRCODE").Value & " " & rec00.Fields("CDCODE").Value & " " & rec00.Fields("CSDCODE").Value
                         strOffFrançais = strcsdName
-                        strOffenglish = rec00.Fields("POPCTR_RA_code").Value
+                        strPrevPopCtrCode = rec00.Fields("POPCTR_RA_code").Value
                     End If
                 End If
                 TabValRep(intRow, 6) = rec00.Fields("DACODE").Value
@@ -957,11 +957,11 @@ Friend Class frmReport
                 ' Same range collapse as in Proc_GenReport01.
                 For intCol = 1 To intnumCb - 1
                     If tabCbDisc(intCol) <> "" And tabCbDisc(intCol - 1) <> "" And tabCbDisc(intCol + 1) <> "" Then
-                        Dim strCbdisc1, strCbdisc2, strCbdisc3 As Short
-                        strCbdisc1 = tabCbDisc(intCol)
-                        strCbdisc2 = tabCbDisc(intCol - 1)
-                        strCbdisc3 = tabCbDisc(intCol + 1)
-                        If strCbdisc1 = strCbdisc2 + 1 And strCbdisc1 = strCbdisc3 - 1 Then
+                        Dim intCbCur, intCbPrev, intCbNext As Short
+                        intCbCur = tabCbDisc(intCol)
+                        intCbPrev = tabCbDisc(intCol - 1)
+                        intCbNext = tabCbDisc(intCol + 1)
+                        If intCbCur = intCbPrev + 1 And intCbCur = intCbNext - 1 Then
                             tabCb1(intCol) = "-"
                         Else
                             tabCb1(intCol) = tabCbDisc(intCol)
@@ -1014,10 +1014,10 @@ Friend Class frmReport
             rptReport.SetDataSource(DataRep.Tables("Table"))
             Dim txtObject As CrystalDecisions.CrystalReports.Engine.TextObject
             txtObject = rptReport.ReportDefinition.ReportObjects.Item("lblCodeOffname")
-            txtObject.Text = strPrv & strMetcode & "        " & strMetName
+            txtObject.Text = strPrv & strCdCode & "        " & strCdName
 
             FrmRepViewer.CrystalRepViewer.ReportSource = rptReport
-            FrmRepViewer.Text = strMetName
+            FrmRepViewer.Text = strCdName
             FrmRepViewer.Show()
             proc_stop()
             MDIMain.StatusBar1.Panels(1).Text = ""
@@ -1093,7 +1093,7 @@ Friend Class frmReport
         Dim rec10 As ADODB.Recordset
         Dim strFedCode As String
         Dim strFedName As String
-        Dim strPrcode1 As String
+        Dim strPrcode As String
 
 
         Dim intRow As Short
@@ -1111,11 +1111,11 @@ Friend Class frmReport
 
         strFedCode = rec5.Fields("fedcode").Value
         strFedName = rec5.Fields("Offname").Value
-        strPrcode1 = rec5.Fields("PRCODE").Value
+        strPrcode = rec5.Fields("PRCODE").Value
         rec5.Close()
 
         strsql5 = " Select distinct PRCODE, CDCODE, CSDCODE" & _
-            " from db where prcode ='" & SqlValue(strPrcode1) & "' and fedcode = '" & SqlValue(strFedCode) & "'"
+            " from db where prcode ='" & SqlValue(strPrcode) & "' and fedcode = '" & SqlValue(strFedCode) & "'"
 
         rec00 = New ADODB.Recordset
         rec00.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -1175,7 +1175,7 @@ Friend Class frmReport
         rptReport.SetDataSource(DataRep.Tables("Table"))
         Dim txtObject As CrystalDecisions.CrystalReports.Engine.TextObject
         txtObject = rptReport.ReportDefinition.ReportObjects.Item("lblCodeOffname")
-        txtObject.Text = strPrcode1 & strFedCode & "        " & strFedName
+        txtObject.Text = strPrcode & strFedCode & "        " & strFedName
 
         FrmRepViewer.CrystalRepViewer.ReportSource = rptReport
         FrmRepViewer.Text = strFedName
@@ -1218,8 +1218,8 @@ Friend Class frmReport
         End If
 
         Dim strCsdName As String
-        Dim strPrcode1 As String
-        Dim strpop As String
+        Dim strPrcode As String
+        Dim strMetCode As String
         Dim strcdcode As String
         Dim strcsdcode As String
         Dim strcsduid As String
@@ -1236,18 +1236,18 @@ Friend Class frmReport
         rec5.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         rec5.Open(strsql5, ConnZensanix)
 
-        strpop = rec5.Fields("met_nmet_code").Value
+        strMetCode = rec5.Fields("met_nmet_code").Value
         strcsdcode = rec5.Fields("csdcode").Value
         strCsdName = rec5.Fields("Offname").Value
-        strPrcode1 = rec5.Fields("PRCODE").Value
+        strPrcode = rec5.Fields("PRCODE").Value
         strcsduid = rec5.Fields("CSD_UID").Value
         strcdcode = rec5.Fields("cdcode").Value
         strsdtype = rec5.Fields("off_csdtype").Value
         rec5.Close()
-        Dim strEng As String
+        Dim strNameColumn As String
         ' The name column follows Table_Nmet: engname for "met_nmet", frename for any other table.
-        If Table_Nmet = "met_nmet" Then strEng = "engname" Else strEng = "frename"
-        strsql5 = " Select " & strEng & " from " & Table_Nmet & " where MET_NMET_CODE = '" & SqlValue(strpop) & "'"
+        If Table_Nmet = "met_nmet" Then strNameColumn = "engname" Else strNameColumn = "frename"
+        strsql5 = " Select " & strNameColumn & " from " & Table_Nmet & " where MET_NMET_CODE = '" & SqlValue(strMetCode) & "'"
 
 
         Dim strnmet As String
@@ -1255,12 +1255,12 @@ Friend Class frmReport
         rec5.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         rec5.Open(strsql5, ConnZensanix)
 
-        strnmet = rec5.Fields(strEng).Value.ToString
+        strnmet = rec5.Fields(strNameColumn).Value.ToString
         rec5.Close()
         ' Rows with ct_pct_code '0000' are excluded, and intnumret counts the distinct tracts
         ' left.
         strsql5 = " Select distinct ctname, CT_PCT_CODE from db " & _
-            "where prcode ='" & SqlValue(strPrcode1) & "' and cdcode = '" & SqlValue(strcdcode) & _
+            "where prcode ='" & SqlValue(strPrcode) & "' and cdcode = '" & SqlValue(strcdcode) & _
             "' and csdcode = '" & SqlValue(strcsdcode) & "' and ct_pct_code <> '0000'"
 
         rec00 = New ADODB.Recordset
@@ -1369,7 +1369,7 @@ Friend Class frmReport
                 ' Column 2 counts the tract's DAs across the whole met area. Column 3 below counts
                 ' only those in this CSD.
                 rec10.Open("select distinct count(dacode) from da " & _
-                    "where met_nmet_code ='" & SqlValue(strpop) & "' and ctname" & _
+                    "where met_nmet_code ='" & SqlValue(strMetCode) & "' and ctname" & _
                      " ='" & SqlValue(strtabCTCsd(intRow - 1, 0)) & "' group by ctname", ConnZensanix)
 
                 TabValRep(intRow, 2) = rec10.Fields(0).Value
@@ -1379,7 +1379,7 @@ Friend Class frmReport
                 rec10.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
                 rec10.Open("select distinct count(dacode) from da " & _
-                    "where met_nmet_code ='" & SqlValue(strpop) & "' and cdcode = '" & SqlValue(strcdcode) & _
+                    "where met_nmet_code ='" & SqlValue(strMetCode) & "' and cdcode = '" & SqlValue(strcdcode) & _
                     "' and csdcode = '" & SqlValue(strcsdcode) & "' and ctname ='" & SqlValue(strtabCTCsd(intRow - 1, 0)) & "' group by ctname", ConnZensanix)
                 TabValRep(intRow, 3) = rec10.Fields(0).Value
                 rec10.Close()
@@ -1398,13 +1398,13 @@ Friend Class frmReport
                     rec10.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     rec10.Open("select distinct count(dacode) from da " & _
                         "where met_nmet_code ='" & _
-                        SqlValue(strpop) & "' and ctname ='" & SqlValue(strTabCTSDR(intRow - NumCTBimpl - 2, 0)) & "' group by ctname", ConnZensanix)
+                        SqlValue(strMetCode) & "' and ctname ='" & SqlValue(strTabCTSDR(intRow - NumCTBimpl - 2, 0)) & "' group by ctname", ConnZensanix)
                     TabValRep(intRow, 2) = rec10.Fields(0).Value
                     rec10.Close()
                     rec10.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
                     rec10.Open("select distinct count(dacode) from da " & _
-                        "where met_nmet_code ='" & SqlValue(strpop) & "' and cdcode = '" & SqlValue(strcdcode) & _
+                        "where met_nmet_code ='" & SqlValue(strMetCode) & "' and cdcode = '" & SqlValue(strcdcode) & _
                         "' and csdcode = '" & SqlValue(strcsdcode) & "' and ctname ='" & SqlValue(strTabCTSDR(intRow - NumCTBimpl - 2, 0)) & "' group by ctname", ConnZensanix)
                     TabValRep(intRow, 3) = rec10.Fields(0).Value
                     rec10.Close()
@@ -1433,7 +1433,7 @@ Friend Class frmReport
                     rec10.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
                     rec10.Open("select distinct count(dacode) from da " & _
-                            "where met_nmet_code ='" & SqlValue(strpop) & "' and ctname ='" & _
+                            "where met_nmet_code ='" & SqlValue(strMetCode) & "' and ctname ='" & _
                             SqlValue(strTabCtBimplWithCsdOthe(intRow - NumCTBimpl - NumCTTotCSD - 4, 0)) & "' group by ctname", ConnZensanix)
 
                     ' An empty count result in the other-CSD group is shown as "0".
@@ -1448,7 +1448,7 @@ Friend Class frmReport
                     rec10.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
                     rec10.Open("select distinct count(dacode) from da " & _
-                      "where met_nmet_code ='" & SqlValue(strpop) & "' and cdcode = '" & SqlValue(strcdcode) & _
+                      "where met_nmet_code ='" & SqlValue(strMetCode) & "' and cdcode = '" & SqlValue(strcdcode) & _
                       "' and csdcode = '" & SqlValue(strTabCtBimplWithCsdOthe(intRow - NumCTBimpl - NumCTTotCSD - 4, 2)) & "' and ctname ='" & _
                       SqlValue(strTabCtBimplWithCsdOthe(intRow - NumCTBimpl - NumCTTotCSD - 4, 0)) & "' group by ctname", ConnZensanix)
 
@@ -1465,7 +1465,7 @@ Friend Class frmReport
 
                     ' Column 4 names the other CSD and its type, or holds a single space when no
                     ' csd row matches.
-                    rec10.Open("select offname, off_csdtype from csd where prcode ='" & SqlValue(strPrcode1) & "' and cdcode = '" & SqlValue(strcdcode) & "' and csdcode = '" & SqlValue(strTabCtBimplWithCsdOthe(intRow - NumCTBimpl - NumCTTotCSD - 4, 2)) & "'", ConnZensanix)
+                    rec10.Open("select offname, off_csdtype from csd where prcode ='" & SqlValue(strPrcode) & "' and cdcode = '" & SqlValue(strcdcode) & "' and csdcode = '" & SqlValue(strTabCtBimplWithCsdOthe(intRow - NumCTBimpl - NumCTTotCSD - 4, 2)) & "'", ConnZensanix)
                     If rec10.EOF And rec10.BOF Then
                         TabValRep(intRow, 4) = " "
                     Else
@@ -1500,7 +1500,7 @@ Friend Class frmReport
             txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label8")
             txtObject.Text = strcsduid
             txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label9")
-            txtObject.Text = strpop
+            txtObject.Text = strMetCode
             txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label12")
             txtObject.Text = strnmet
             txtObject = rptReport.ReportDefinition.ReportObjects.Item("Label11")
