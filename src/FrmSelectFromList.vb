@@ -57,23 +57,23 @@ Friend Class FrmSelectFromList
     Private Sub txtField_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtField.TextChanged
         Dim I As Short
         Dim J As Integer
-        Dim strTem As String
+        Dim strEscaped As String
         Dim strLook4 As String
         Dim lngIndex As Integer
 
 
-        strTem = ""
+        strEscaped = ""
         strLook4 = txtField.Text
 
         For I = 1 To Len(strLook4)
             If Mid(strLook4, I, 1) = "'" Then
-                strTem = strTem + "''"
+                strEscaped = strEscaped + "''"
             Else
-                strTem = strTem + Mid(strLook4, I, 1)
+                strEscaped = strEscaped + Mid(strLook4, I, 1)
             End If
         Next
         'Search for text into column 1 of the grid
-        If strTem <> "" Then
+        If strEscaped <> "" Then
             For J = 0 To DataGridView1.Rows.Count - 1
                 If DataGridView1.Item(0, J).Value.ToString.ToLower.StartsWith(strLook4.ToLower) Then
                     lngIndex = J

@@ -141,7 +141,7 @@ Friend Class frmChart
 			End If
 		End If
 		
-		Dim i, Test As Short
+		Dim i, intTabIndex As Short
 		
 		If Value = 1 Then
 			
@@ -151,25 +151,25 @@ Friend Class frmChart
 			If formOptionChart.tabOption.Tabs.Count > 0 Then
 				For i = 1 To formOptionChart.tabOption.Tabs.Count
 					If Language = "francais" Then 
-						' The last matching tab wins. Test stays 0 when no caption matches.
-						If TabCas(num, 3) = formOptionChart.tabOption.Tabs.Item(i).Caption Then Test = i
+						' The last matching tab wins. intTabIndex stays 0 when no caption matches.
+						If TabCas(num, 3) = formOptionChart.tabOption.Tabs.Item(i).Caption Then intTabIndex = i
 					Else
-						If TabCas(num, 1) = formOptionChart.tabOption.Tabs.Item(i).Caption Then Test = i
+						If TabCas(num, 1) = formOptionChart.tabOption.Tabs.Item(i).Caption Then intTabIndex = i
 					End If
 				Next i
 			End If
 			
 			' Tables from the changed tab's position onward are marked stale. Table 1 is then
 			' marked current.
-			For Me.intComp = Test To 6
+			For Me.intComp = intTabIndex To 6
 				EtatTable(intComp) = False
 			Next 
-			If Test = 1 Then Proc_disp_first_tab()
+			If intTabIndex = 1 Then Proc_disp_first_tab()
 			EtatTable(1) = True
-			Add_table(Test)
+			Add_table(intTabIndex)
 			
 			If formOptionChart.tabOption.Tabs.Count > 0 Then
-				formOptionChart.tabOption.Tabs.Item(Test).Selected = True
+				formOptionChart.tabOption.Tabs.Item(intTabIndex).Selected = True
 			End If
 		Else
 			
@@ -178,27 +178,27 @@ Friend Class frmChart
 				For i = 1 To formOptionChart.tabOption.Tabs.Count
 					If Language = "francais" Then 
 						If TabCas(num, 3) = formOptionChart.tabOption.Tabs.Item(i).Caption Then
-							Test = i
+							intTabIndex = i
 							Exit For
 						End If
 						
 					Else
 						If TabCas(num, 1) = formOptionChart.tabOption.Tabs.Item(i).Caption Then
-							Test = i
+							intTabIndex = i
 							Exit For
 						End If
 						
 					End If
 				Next i
 			End If
-			If Test > 0 Then
-				For Me.intComp = Test To 6
+			If intTabIndex > 0 Then
+				For Me.intComp = intTabIndex To 6
 					EtatTable(intComp) = False
 				Next 
 			End If
 			
 			add_tab()
-			If Test = 1 Then Proc_disp_first_tab()
+			If intTabIndex = 1 Then Proc_disp_first_tab()
 			EtatTable(1) = True
 			
 			
@@ -212,8 +212,8 @@ Friend Class frmChart
 				Next
 			End If
 			
-			If Test > 0 Then
-				Add_table(Test)
+			If intTabIndex > 0 Then
+				Add_table(intTabIndex)
                 
 				If formOptionChart.tabOption.Tabs.Count > 0 Then
 					formOptionChart.tabOption.Tabs.Item(1).Selected = True
@@ -319,7 +319,7 @@ Friend Class frmChart
 	End Sub
 	
 	Sub Proc_FindAgain()
-		Dim CmptPosition, Lenpos, Comp As Short
+		Dim CmptPosition, intPrevPosition, Comp As Short
 		Dim fieldName As String
 		
 		Try
@@ -343,28 +343,28 @@ Friend Class frmChart
 					
 				End Try
 				' Keeps the previous position so it can be restored if nothing is found.
-				Lenpos = intPosition_Find
+				intPrevPosition = intPosition_Find
 				intPosition_Find = TablRec(Comp).AbsolutePosition
 				fieldName = TablRec(Comp).Fields(NameField_Find).Name
 				fieldName = Func_Find_headName(fieldName, Func_Vrif_Name(TabCas(Comp, 0)))
 				' Numeric columns compare with "=" and no quotes. Text columns use LIKE, as a
 				' contains match or a prefix match.
 				If Func_find_Type_column(fieldName) = "N" Then
-					TablRec(Comp).Find(TablRec(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, Lenpos, , intPosition_Find)
+					TablRec(Comp).Find(TablRec(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, intPrevPosition, , intPosition_Find)
 				ElseIf Search_within = True Then 
-					TablRec(Comp).Find(TablRec(Comp).Fields(NameField_Find).Name & " like '%" & textcondition_Find & "%'", Lenpos, , intPosition_Find)
+					TablRec(Comp).Find(TablRec(Comp).Fields(NameField_Find).Name & " like '%" & textcondition_Find & "%'", intPrevPosition, , intPosition_Find)
 				Else
-					TablRec(Comp).Find(TablRec(Comp).Fields(NameField_Find).Name & " like '" & textcondition_Find & "%'", Lenpos, , intPosition_Find)
+					TablRec(Comp).Find(TablRec(Comp).Fields(NameField_Find).Name & " like '" & textcondition_Find & "%'", intPrevPosition, , intPosition_Find)
 				End If
 				intPosition_Find = TablRec(Comp).AbsolutePosition
 				' ADO reports BOF or EOF as a negative AbsolutePosition. A saved position below 1
 				' (negative, or 0 before any match) is clamped to 1 before it is restored.
 				If intPosition_Find < 0 Then
-					If Lenpos < 1 Then
-						Lenpos = 1
+					If intPrevPosition < 1 Then
+						intPrevPosition = 1
 					End If
 					Call Proc_messageNotFound()
-					TablRec(Comp).AbsolutePosition = Lenpos
+					TablRec(Comp).AbsolutePosition = intPrevPosition
 					TablRec(Comp).Close()
 					Exit Sub
 				End If
@@ -377,23 +377,23 @@ Friend Class frmChart
 				End Try
                 fieldName = TabRecChart(Comp).Fields(NameField_Find).Name
                 fieldName = Func_Find_headName(fieldName, Func_Vrif_Name(TabCas(Comp, 0)))
-                Lenpos = intPosition_Find
+                intPrevPosition = intPosition_Find
                 intPosition_Find = TabRecChart(Comp).AbsolutePosition
                 If Func_find_Type_column(fieldName) = "N" Then
-                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, Lenpos, , intPosition_Find)
-                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, Lenpos, , intPosition_Find)
+                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, intPrevPosition, , intPosition_Find)
+                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, intPrevPosition, , intPosition_Find)
                 ElseIf Search_within = True Then
-                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " like '%" & textcondition_Find & "%'", Lenpos, , intPosition_Find)
+                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " like '%" & textcondition_Find & "%'", intPrevPosition, , intPosition_Find)
                 Else
-                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " like '" & textcondition_Find & "%'", Lenpos, , intPosition_Find)
+                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " like '" & textcondition_Find & "%'", intPrevPosition, , intPosition_Find)
                 End If
                 intPosition_Find = TabRecChart(Comp).AbsolutePosition
                 If intPosition_Find < 0 Then
-                    If Lenpos < 1 Then
-                        Lenpos = 1
+                    If intPrevPosition < 1 Then
+                        intPrevPosition = 1
                     End If
                     Call Proc_messageNotFound()
-                    TabRecChart(Comp).AbsolutePosition = Lenpos
+                    TabRecChart(Comp).AbsolutePosition = intPrevPosition
                     TabRecChart(Comp).Close()
                     Exit Sub
                 End If
@@ -412,9 +412,9 @@ Friend Class frmChart
 			' Any failure is reported as not found, and the saved position is put back.
 			Call Proc_messageNotFound()
 			If formOptionChart.tabOption.SelectedItem.Index = 1 Then
-				TablRec(Comp).AbsolutePosition = Lenpos
+				TablRec(Comp).AbsolutePosition = intPrevPosition
 			Else
-                TabRecChart(Comp).AbsolutePosition = Lenpos
+                TabRecChart(Comp).AbsolutePosition = intPrevPosition
 				
 			End If
 		End Try

@@ -26,21 +26,21 @@ Friend Class frmNameSearch3
 		cmdSetOrder.Text = "Set Sort Order..."
 		CmdSetCondi.Text = "Set Conditions..."
 		
-		Dim Strtmp As String
-		Strtmp = strSelectedName_niv2
-		strtmp = Func_Find_LabelName_Table(UCase(Strtmp))
+		Dim strTableLabel As String
+		strTableLabel = strSelectedName_niv2
+		strTableLabel = Func_Find_LabelName_Table(UCase(strTableLabel))
 		' The label is stored in EnrSave before the display substitution below. The saved value
 		' keeps the unreplaced label.
-		EnrSave.frmNM2_strName = strtmp
+		EnrSave.frmNM2_strName = strTableLabel
 		
 		' Only "CMA" and "DAM" are replaced for display. Every other label is shown as returned.
-		If strtmp = "CMA" Then
-			Strtmp = Label_met2
-		ElseIf strtmp = "DAM" Then 
-			Strtmp = "REFMAPS"
+		If strTableLabel = "CMA" Then
+			strTableLabel = Label_met2
+		ElseIf strTableLabel = "DAM" Then 
+			strTableLabel = "REFMAPS"
 		End If
 		
-		lblChose.Text = "You have chosen to view " & Strtmp
+		lblChose.Text = "You have chosen to view " & strTableLabel
 		lblChose.Text = lblChose.Text & " Data for the " & Trim(strSelectedName_niv1) & " " & Trim(strSelectedName)
 		lblChose.Text = lblChose.Text & ". Please select fields you wish to include:"
 		lblTable.Text = "Select fields from table:"
@@ -57,21 +57,21 @@ Friend Class frmNameSearch3
 		cmdNext.Text = "Suivant"
 		cmdSetOrder.Text = "Ordre de tri..."
 		CmdSetCondi.Text = "Conditions..."
-		Dim Strtmp As String
+		Dim strTableLabel As String
 		
-		Strtmp = strSelectedName_niv2
-		strtmp = Func_Find_LabelName_Table(UCase(Strtmp))
-		EnrSave.frmNM2_strName = strtmp
+		strTableLabel = strSelectedName_niv2
+		strTableLabel = Func_Find_LabelName_Table(UCase(strTableLabel))
+		EnrSave.frmNM2_strName = strTableLabel
 		
 		' French counterpart of the English substitution: "RMR" and "ADC" are replaced for display
 		' only.
-		If strtmp = "RMR" Then
-			Strtmp = Label_met2
-		ElseIf strtmp = "ADC" Then 
-			Strtmp = "ADCartes"
+		If strTableLabel = "RMR" Then
+			strTableLabel = Label_met2
+		ElseIf strTableLabel = "ADC" Then 
+			strTableLabel = "ADCartes"
 		End If
 		
-		lblChose.Text = "Vous avez choisi de voir les données des " & Strtmp
+		lblChose.Text = "Vous avez choisi de voir les données des " & strTableLabel
 		lblChose.Text = lblChose.Text & " pour " & Trim(strSelectedName_niv1) & " " & Trim(strSelectedName)
 		lblChose.Text = lblChose.Text & ". Veuillez sélectionner les champs que vous désirez inclure:"
 		lblTable.Text = "Sélectionner les champs du tableau:"

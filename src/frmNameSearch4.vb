@@ -133,8 +133,8 @@ Friend Class frmNameSearch4
         Dim strSelect As String
         Dim strFrom As String
         Dim strwhere As String
-        Dim NumField As Short
-        Dim Bool As Boolean
+        Dim NumTable As Short
+        Dim bolListed As Boolean
         Dim table(30) As String
 
         strFrom = ""
@@ -144,7 +144,7 @@ Friend Class frmNameSearch4
         Try
             RecFmNS4 = New ADODB.Recordset
             RecFmNS4.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            NumField = 1
+            NumTable = 1
             table(1) = strSelectedName_niv2
             For intcomp = 0 To frmNameSearch3.listselctfields2.Items.Count - 1
                 table2 = LCase(Func_Find_Name_Table(frmNameSearch3.listselctfields2.Items.Item(intcomp).SubItems(1).Text))
@@ -157,28 +157,28 @@ Friend Class frmNameSearch4
                 End If
                 Proc_VerifDuplicateAlias(strSelect)
 
-                Bool = False
-                For i = 1 To NumField
-                    If table(i) = table2 Then Bool = True
+                bolListed = False
+                For i = 1 To NumTable
+                    If table(i) = table2 Then bolListed = True
                 Next
-                If Not Bool Then
-                    NumField = NumField + 1
-                    table(NumField) = table2
+                If Not bolListed Then
+                    NumTable = NumTable + 1
+                    table(NumTable) = table2
                 End If
 
             Next
             For intcomp = 0 To 25
-                Bool = False
-                For i = 1 To NumField
-                    If table(i) = LCase(tabNameCond(intcomp)) Then Bool = True
+                bolListed = False
+                For i = 1 To NumTable
+                    If table(i) = LCase(tabNameCond(intcomp)) Then bolListed = True
                 Next
-                If Not Bool Then
-                    NumField = NumField + 1
-                    table(NumField) = LCase(tabNameCond(intcomp))
+                If Not bolListed Then
+                    NumTable = NumTable + 1
+                    table(NumTable) = LCase(tabNameCond(intcomp))
                 End If
             Next intcomp
 
-            For intcomp = 1 To NumField
+            For intcomp = 1 To NumTable
                 If strFrom = "" Then
                     strFrom = table(intcomp)
                 Else
@@ -187,8 +187,8 @@ Friend Class frmNameSearch4
             Next
             strname = strSelectedName_niv2
 
-            If NumField > 0 Then
-                For intcomp = 1 To NumField
+            If NumTable > 0 Then
+                For intcomp = 1 To NumTable
                     If strwhere = "" Then
                         strwhere = Func_Add(table(1), table(intcomp), strSelctedCode)
                     Else
@@ -277,18 +277,18 @@ Friend Class frmNameSearch4
     End Sub
 
 
-    Public Function gen_sql_code_NS(ByRef Table As Short, ByRef id As String, ByRef table2 As String) As String
+    Public Function gen_sql_code_NS(ByRef intLevel As Short, ByRef id As String, ByRef table2 As String) As String
 
         Dim tbl_id(4) As String
         id = Trim(id)
 
         If table2 = "refmaps" Then
             table2 = "da"
-            Table = intSelectedLevel
+            intLevel = intSelectedLevel
 
         End If
 
-        Select Case Table
+        Select Case intLevel
 
             Case 12
                 gen_sql_code_NS = table2 + ".prcode = '" + id + "'"
@@ -389,15 +389,15 @@ Friend Class frmNameSearch4
 
         Dim tbl_id(2) As String
         Dim result As String
-        Dim md As String
+        Dim strJoin As String
 
 
         If table1 <> table2 Then
             If intSelectedLevel = 1 And FirstWhere = False Then
-                md = " Where "
+                strJoin = " Where "
                 FirstWhere = True
             Else
-                md = " and "
+                strJoin = " and "
             End If
 
             If LCase(table1) = "refmaps" Then
@@ -406,73 +406,73 @@ Friend Class frmNameSearch4
             Select Case table2
 
                 Case "db"
-                    Func_Add = md + table1 + ".prcode= " + Table_Pr + ".prcode"
+                    Func_Add = strJoin + table1 + ".prcode= " + Table_Pr + ".prcode"
 
                 Case Table_Pr
 
-                    Func_Add = md + table1 + ".prcode= " + Table_Pr + ".prcode"
+                    Func_Add = strJoin + table1 + ".prcode= " + Table_Pr + ".prcode"
 
                 Case "fed"
-                    Func_Add = md + table1 + ".prcode +" + table1 + ".fedcode =fed.fed_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".fedcode =fed.fed_uid"
 
                 Case Table_Er
-                    Func_Add = md + table1 + ".prcode +" + table1 + ".ercode = " + Table_Er + ".er_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".ercode = " + Table_Er + ".er_uid"
 
                 Case "cd"
-                    Func_Add = md + table1 + ".prcode +" + table1 + ".cdcode =cd.cd_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".cdcode =cd.cd_uid"
 
                 Case "ccs"
-                    Func_Add = md + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".ccscode =ccs.ccs_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".ccscode =ccs.ccs_uid"
 
                 Case "csd"
-                    Func_Add = md + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".csdcode =csd.csd_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".csdcode =csd.csd_uid"
 
                 Case "loc"
 
                 Case "dpl"
-                    Func_Add = md + table1 + ".prcode +" + table1 + ".dplcode =dpl.dpl_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".dplcode =dpl.dpl_uid"
                 Case "da"
-                    Func_Add = md + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".dacode =da.da_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".dacode =da.da_uid"
 
                 Case "cb"
-                    Func_Add = md + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".dacode+ " + table1 + ".cb_discode= cb.cb_id"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".dacode+ " + table1 + ".cb_discode= cb.cb_id"
                 Case "met"
-                    Func_Add = md + CStr(table1) + ".met_nmet_code= met.met_nmet_code"
+                    Func_Add = strJoin + CStr(table1) + ".met_nmet_code= met.met_nmet_code"
 
                 Case "met_p"
-                    Func_Add = md + table1 + ".prcode +" + table1 + ".met_nmet_code= met_p.met_nmet_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".met_nmet_code= met_p.met_nmet_uid"
 
                 Case Table_Nmet
                     tbl_id(0) = Microsoft.VisualBasic.Left(id, 2)
                     tbl_id(1) = Mid(id, 3, 3)
                     If CDbl(tbl_id(1)) >= 996 Or tbl_id(1) = "000" Then
-                        Func_Add = md + CStr(table1) + ".prcode +" + CStr(table1) + ".met_nmet_code= " + Table_Nmet + ".met_nmet_uid"
+                        Func_Add = strJoin + CStr(table1) + ".prcode +" + CStr(table1) + ".met_nmet_code= " + Table_Nmet + ".met_nmet_uid"
                     Else
-                        Func_Add = md + CStr(table1) + ".met_nmet_code=" + Table_Nmet + ".met_nmet_code"
+                        Func_Add = strJoin + CStr(table1) + ".met_nmet_code=" + Table_Nmet + ".met_nmet_code"
                     End If
 
                 Case Table_Nmet_p
-                    Func_Add = md + CStr(table1) + ".prcode +" + CStr(table1) + ".met_nmet_code= " + Table_Nmet_p + ".met_nmet_uid"
+                    Func_Add = strJoin + CStr(table1) + ".prcode +" + CStr(table1) + ".met_nmet_code= " + Table_Nmet_p + ".met_nmet_uid"
 
                 Case "ct_pct"
-                    Func_Add = md + CStr(table1) + ".ct_pct_code= ct_pct.ct_pct_code"
+                    Func_Add = strJoin + CStr(table1) + ".ct_pct_code= ct_pct.ct_pct_code"
 
                 Case "popctr"
-                    Func_Add = md + CStr(table1) + ".popctr_ra_code= popctr.popctr_ra_code"
+                    Func_Add = strJoin + CStr(table1) + ".popctr_ra_code= popctr.popctr_ra_code"
 
                 Case "popctr_p"
-                    Func_Add = md + CStr(table1) + ".prcode +" + CStr(table1) + ".popctr_ra_code= popctr_p.popctr_ra_uid"
+                    Func_Add = strJoin + CStr(table1) + ".prcode +" + CStr(table1) + ".popctr_ra_code= popctr_p.popctr_ra_uid"
 
                 Case Table_POPCTRRA
-                    Func_Add = md + CStr(table1) + ".popctr_ra_code= " + Table_POPCTRRA + ".popctr_ra_code"
+                    Func_Add = strJoin + CStr(table1) + ".popctr_ra_code= " + Table_POPCTRRA + ".popctr_ra_code"
 
                 Case Table_POPCTRRA_p
-                    Func_Add = md + CStr(table1) + ".prcode +" + CStr(table1) + ".popctr_ra_code= " + Table_POPCTRRA_p + ".popctr_ra_uid"
+                    Func_Add = strJoin + CStr(table1) + ".prcode +" + CStr(table1) + ".popctr_ra_code= " + Table_POPCTRRA_p + ".popctr_ra_uid"
 
             End Select
 
         End If
-        result = md + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".dacode =da.da_uid"
+        result = strJoin + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".dacode =da.da_uid"
 
 
     End Function
@@ -673,7 +673,7 @@ Friend Class frmNameSearch4
 
     End Sub
     Public Sub proc_back()
-        Dim frmLoad As System.Windows.Forms.Form
+        Dim frm As System.Windows.Forms.Form
 
         StrBack = True
         frmNameSearch3.listselctfields2.Items.Clear()
@@ -702,9 +702,9 @@ Friend Class frmNameSearch4
         Me.Close()
         RecFmNS4 = Nothing
 
-        frmLoad = frmNameSearch3
-        Call Proc_afficheFenêtre(frmLoad)
-        frmNameSearch3 = frmLoad
+        frm = frmNameSearch3
+        Call Proc_afficheFenêtre(frm)
+        frmNameSearch3 = frm
 
     End Sub
     Public Sub Proc_FindAgain()

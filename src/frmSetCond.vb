@@ -116,7 +116,7 @@ Friend Class frmSetCond
 		strOr = "Ou"
 	End Sub
 	
-	Private Sub cmbAnd0r_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAndOr.SelectedIndexChanged
+	Private Sub cmbAndOr_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAndOr.SelectedIndexChanged
 		If MSFlexGrid1.RowSel > 1 Then
 			MSFlexGrid1.Col = 1
 			MSFlexGrid1.Row = MSFlexGrid1.RowSel
@@ -263,7 +263,7 @@ Friend Class frmSetCond
 	End Sub
 	
 	Private Sub cmdClear_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdClear.Click
-		Dim y As Short
+		Dim intLastRow As Short
 		
 		If StrFenCondition = "NameSearch" Then
 			strCondiCancel = frmNameSearch3.TxtCondition.Text
@@ -304,8 +304,8 @@ Friend Class frmSetCond
 				MSFlexGrid1.Text = ""
 			End If
 		End If
-		y = CShort(MSFlexGrid1.Rows - 1)
-		MSFlexGrid1.Row = y
+		intLastRow = CShort(MSFlexGrid1.Rows - 1)
+		MSFlexGrid1.Row = intLastRow
 		MSFlexGrid1.Col = 4
 		If MSFlexGrid1.Text = strNull Or MSFlexGrid1.Text = strNotNull Then
 			txtValue.Text = ""
@@ -313,7 +313,7 @@ Friend Class frmSetCond
 			txtValue.Text = MSFlexGrid1.Text
 		End If
 		MSFlexGrid1.Col = 1
-		If y > 1 Then
+		If intLastRow > 1 Then
 			cmbAndOr.Enabled = True
 			For intcomp = 0 To cmbAndOr.Items.Count - 1
 				If VB6.GetItemString(cmbAndOr, intcomp) = MSFlexGrid1.Text Then
@@ -365,10 +365,10 @@ Friend Class frmSetCond
 		Dim strFieldValue As Object
 		Dim strSqlValue As String
 		Dim strNumValue As String
-		Dim strField2, strField3 As String
+		Dim strField2, strTableName As String
 		Dim Clause As String
 		Dim strOperator As String
-		Dim intcompmax, strintcomp As Short
+		Dim intcompmax, intRow As Short
 		
 		'===================condition button Ok ===========================
 		
@@ -453,8 +453,8 @@ Friend Class frmSetCond
 		rsFieldFind = New ADODB.Recordset
 		rsFieldFind.Open("select * from columnname_labels", ConnZensanix)
 		rsFieldFind.MoveFirst()
-		For strintcomp = 1 To MSFlexGrid1.Rows - 1
-			MSFlexGrid1.Row = strintcomp
+		For intRow = 1 To MSFlexGrid1.Rows - 1
+			MSFlexGrid1.Row = intRow
 			Call proc_FindType()
 			MSFlexGrid1.Col = 4
 			strFieldValue = MSFlexGrid1.Text & " "
@@ -480,15 +480,15 @@ Friend Class frmSetCond
 			'gives Table Name
 			MSFlexGrid1.Col = 5
 			strField2 = MSFlexGrid1.Text
-			strField3 = Func_Find_Name_Table(strField2)
+			strTableName = Func_Find_Name_Table(strField2)
 			
 			If strSelectedName_niv2 <> "met" And strSelectedName_niv2 <> Table_Nmet Then
 				If strSelectedName_niv1 <> Label_met2 And strSelectedName_niv1 <> Label_nmet2 Then
-					If strField3 = "met" Then
-						strField3 = "met_p"
+					If strTableName = "met" Then
+						strTableName = "met_p"
 					Else
-						If strField3 = Table_Nmet Then
-							strField3 = Table_Nmet_p
+						If strTableName = Table_Nmet Then
+							strTableName = Table_Nmet_p
 						End If
 					End If
 				End If
@@ -496,11 +496,11 @@ Friend Class frmSetCond
 
 			If strSelectedName_niv2 <> "popctr" And strSelectedName_niv2 <> Table_POPCTRRA Then
 				If strSelectedName_niv1 <> Label_PopCtr2 And strSelectedName_niv1 <> Label_PopCtr_Ra2 Then
-					If strField3 = "popctr" Then
-						strField3 = "popctr_p"
+					If strTableName = "popctr" Then
+						strTableName = "popctr_p"
 					Else
-						If strField3 = Table_POPCTRRA Then
-							strField3 = Table_POPCTRRA_p
+						If strTableName = Table_POPCTRRA Then
+							strTableName = Table_POPCTRRA_p
 						End If
 					End If
 				End If
@@ -514,14 +514,14 @@ Friend Class frmSetCond
 			
 			Do Until rsFieldFind.EOF
 				If Language = "francais" Then
-					If rsFieldFind.Fields("FRENCHLABEL").Value = MSFlexGrid1.Text And rsFieldFind.Fields("TABLENAME").Value = strField3 Then
+					If rsFieldFind.Fields("FRENCHLABEL").Value = MSFlexGrid1.Text And rsFieldFind.Fields("TABLENAME").Value = strTableName Then
 						Clause = Clause & rsFieldFind.Fields("TABLENAME").Value & "." & rsFieldFind.Fields("COLUMNNAME").Value & " "
 						'check all headers if a table has been select
 						Call Proc_AddTable(rsFieldFind.Fields("TABLENAME").Value)
 						Exit Do
 					End If
 				Else
-					If rsFieldFind.Fields("ENGLISHLABEL").Value = MSFlexGrid1.Text And rsFieldFind.Fields("TABLENAME").Value = strField3 Then
+					If rsFieldFind.Fields("ENGLISHLABEL").Value = MSFlexGrid1.Text And rsFieldFind.Fields("TABLENAME").Value = strTableName Then
 						Clause = Clause & rsFieldFind.Fields("TABLENAME").Value & "." & rsFieldFind.Fields("COLUMNNAME").Value & " "
 						'check all headers if a table has been select
 						Call Proc_AddTable(rsFieldFind.Fields("TABLENAME").Value)
@@ -583,7 +583,7 @@ Friend Class frmSetCond
 			Else
 				strItemValue = strItemValue & MSFlexGrid1.Text & " "
 			End If
-		Next strintcomp
+		Next intRow
 		If StrFenCondition = "NameSearch" Then
 			strCondition = " (" & Clause & ")"
 			'Save the condition in enrsave forsearch except frmnamesearch3_cmdsearch
@@ -876,7 +876,7 @@ Friend Class frmSetCond
 
 	Public Sub Proc_updateFields()
 		Dim rs As ADODB.Recordset
-		Dim z, i, s, t As Short
+		Dim z, i, intFieldRow, intSavedLevel As Short
 		Dim intTabIndex As Short
 
 
@@ -899,21 +899,21 @@ Friend Class frmSetCond
 			Do Until rs.EOF
 				If Language = "francais" Then
 					Me.cmbFields.Items.Add(rs.Fields("FRENCHLABEL").Value)
-					TablFields(s, 0) = ColNameFields
-					TablFields(s, 1) = rs.Fields("TYPE").Value
-					s = s + 1
+					TablFields(intFieldRow, 0) = ColNameFields
+					TablFields(intFieldRow, 1) = rs.Fields("TYPE").Value
+					intFieldRow = intFieldRow + 1
 				Else
 					Me.cmbFields.Items.Add(rs.Fields("ENGLISHLABEL").Value)
-					TablFields(s, 0) = ColNameFields
-					TablFields(s, 1) = rs.Fields("TYPE").Value
-					s = s + 1
+					TablFields(intFieldRow, 0) = ColNameFields
+					TablFields(intFieldRow, 1) = rs.Fields("TYPE").Value
+					intFieldRow = intFieldRow + 1
 				End If
 				rs.MoveNext()
 			Loop
 			rs.Close()
 			For intcomp = 0 To frmNameSearch3.cmbLevel1.Items.Count - 1
 				If frmNameSearch3.cmbLevel1.SelectedIndex = intcomp Then
-					t = CShort(intcomp)
+					intSavedLevel = intcomp
 					Exit For
 				End If
 			Next intcomp
@@ -937,14 +937,14 @@ Friend Class frmSetCond
 					Do Until rs.EOF
 						If Language = "francais" Then
 							Me.cmbFields.Items.Add(rs.Fields("FRENCHLABEL").Value)
-							TablFields(s, 0) = ColNameFields
-							TablFields(s, 1) = rs.Fields("TYPE").Value
-							s = s + 1
+							TablFields(intFieldRow, 0) = ColNameFields
+							TablFields(intFieldRow, 1) = rs.Fields("TYPE").Value
+							intFieldRow = intFieldRow + 1
 						Else
 							Me.cmbFields.Items.Add(rs.Fields("ENGLISHLABEL").Value)
-							TablFields(s, 0) = ColNameFields
-							TablFields(s, 1) = rs.Fields("TYPE").Value
-							s = s + 1
+							TablFields(intFieldRow, 0) = ColNameFields
+							TablFields(intFieldRow, 1) = rs.Fields("TYPE").Value
+							intFieldRow = intFieldRow + 1
 						End If
 						rs.MoveNext()
 					Loop
@@ -952,7 +952,7 @@ Friend Class frmSetCond
 				End If
 			Next intcomp
 			Me.cmbFields.SelectedIndex = 0
-			frmNameSearch3.cmbLevel1.SelectedIndex = t
+			frmNameSearch3.cmbLevel1.SelectedIndex = intSavedLevel
 		ElseIf StrFenCondition = "ChartSearch" Then
 			'if it is chartSearch
 			intTabIndex = formOptionChart.tabOption.SelectedItem.Index
@@ -968,12 +968,12 @@ Friend Class frmSetCond
 			Do Until rs.EOF
 				If Language = "francais" Then
 					Me.cmbFields.Items.Add(rs.Fields("FRENCHLABEL").Value)
-					TablFields(s, 0) = Func_Vrif_Name(TabCas(i, 0))
-					s = s + 1
+					TablFields(intFieldRow, 0) = Func_Vrif_Name(TabCas(i, 0))
+					intFieldRow = intFieldRow + 1
 				Else
 					Me.cmbFields.Items.Add(rs.Fields("ENGLISHLABEL").Value)
-					TablFields(s, 0) = Func_Vrif_Name(TabCas(i, 0))
-					s = s + 1
+					TablFields(intFieldRow, 0) = Func_Vrif_Name(TabCas(i, 0))
+					intFieldRow = intFieldRow + 1
 				End If
 				rs.MoveNext()
 			Loop

@@ -46,46 +46,46 @@ Friend Class frmSetOrd
 	''' keeps its previous value.
 	''' </summary>
 	Private Sub cmdOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
-        Dim Tableresult, TabTableresult As String
-        Dim field_name As String
-		field_name = ""
-		TabTableresult = ""
+        Dim strColumnName, strTableName As String
+        Dim strDirection As String
+		strDirection = ""
+		strTableName = ""
 		
 		frmNameSearch3.txtOrder.Text = ""
 		strOrder = ""
 		
 		For intComp = 1 To ListSelctFields.ListItems.Count
 			
-			TabTableresult = Func_Find_Name_Table(ListSelctFields.ListItems.Item(intComp).SubItems(1))
+			strTableName = Func_Find_Name_Table(ListSelctFields.ListItems.Item(intComp).SubItems(1))
 			' With no table name found, the column is looked up from the display text alone;
 			' otherwise that table narrows the lookup.
-			If TabTableresult = "" Then
-                Tableresult = Func_find_name_column(ListSelctFields.ListItems.Item(intComp).Default)
+			If strTableName = "" Then
+                strColumnName = Func_find_name_column(ListSelctFields.ListItems.Item(intComp).Default)
             Else
-                Tableresult = Func_find_name_column2(ListSelctFields.ListItems.Item(intComp).Default, TabTableresult)
+                strColumnName = Func_find_name_column2(ListSelctFields.ListItems.Item(intComp).Default, strTableName)
             End If
 
             ' For the Label_CT2 table, the CTNAME column is sorted by offname instead.
-            If ListSelctFields.ListItems.Item(intComp).SubItems(1) = Label_CT2 And Tableresult = "CTNAME" Then
-                Tableresult = "offname"
+            If ListSelctFields.ListItems.Item(intComp).SubItems(1) = Label_CT2 And strColumnName = "CTNAME" Then
+                strColumnName = "offname"
             End If
 
             ' Descending puts " Desc" after every field; ascending adds nothing per field. Where
             ' the lookups give T1.colA and T2.colB with Descending checked, strOrder becomes "
             ' order by T1.colA Desc, T2.colB Desc" and the summary "A, B desc".
             If optDescend.Checked = True Then
-                field_name = " Desc"
+                strDirection = " Desc"
             Else
-                field_name = ""
+                strDirection = ""
             End If
 			
 			
 			If frmNameSearch3.txtOrder.Text = "" Then
                 frmNameSearch3.txtOrder.Text = ListSelctFields.ListItems.Item(intComp).Default
-                strOrder = Func_Find_Name_Table(ListSelctFields.ListItems.Item(intComp).SubItems(1)) & "." & Tableresult & field_name
+                strOrder = Func_Find_Name_Table(ListSelctFields.ListItems.Item(intComp).SubItems(1)) & "." & strColumnName & strDirection
             Else
                 frmNameSearch3.txtOrder.Text = frmNameSearch3.txtOrder.Text & ", " & ListSelctFields.ListItems.Item(intComp).Default
-                strOrder = strOrder & ", " & Func_Find_Name_Table(ListSelctFields.ListItems.Item(intComp).SubItems(1)) & "." & Tableresult & field_name
+                strOrder = strOrder & ", " & Func_Find_Name_Table(ListSelctFields.ListItems.Item(intComp).SubItems(1)) & "." & strColumnName & strDirection
             End If
 			
 		Next 
