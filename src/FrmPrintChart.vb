@@ -174,8 +174,7 @@ Friend Class FrmPrintChart
                     Exit For
                 End If
             Next
-            Dim Str_namePPT As String = Func_Vrif_Name(TabCas(intcomp, 0))
-            Str_find = Func_Find_LabelName_Table(Str_namePPT)
+            Str_find = Func_Find_LabelName_Table(Func_Vrif_Name(TabCas(intcomp, 0)))
             Proc_afficheFenêtre(frmSetFieldsChart)
             frmSetFieldsChart.listAvaibleFields2.Items.Clear()
             frmSetFieldsChart.listSelctFields2.Items.Clear()
@@ -287,10 +286,7 @@ Friend Class FrmPrintChart
         Dim RecSet As Recordset = Func_RecChart()
         If RecSet Is Nothing Then Exit Sub
         If bolChampsChoisie = True Or strCondChart <> "" Then
-            Dim StrOrderNumber As String = ""
-            Dim StrOrderAlpha As String = ""
-            Dim strOrder As String = ""
-            Proc_Print(RecSet, strOrder, StrOrderNumber, StrOrderAlpha, Intcopie)
+            Proc_Print(RecSet, "", "", "", Intcopie)
             RecSet.Close()
         Else
             Proc_Print(RecSet, "", "", "", Intcopie)

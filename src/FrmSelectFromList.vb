@@ -20,9 +20,7 @@ Friend Class FrmSelectFromList
 		' Finally also runs after Exit Sub or an error, so the form always closes and help goes
 		' back to frmSetCond.
 		Try
-			Dim CurRow As Double
-			CurRow = DataGridView1.CurrentCell.RowIndex
-            If CurRow < 0 Then
+            If DataGridView1.CurrentCell.RowIndex < 0 Then
                 Exit Sub
             End If
             frmSetCond.txtValue.Text = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value.ToString

@@ -394,10 +394,8 @@ Friend Class MDIMain
 
     Public Sub menuToggle()
 
-        Dim intX, intWidth As Integer
+        Dim intWidth As Integer
         Dim intHeight As Integer
-        Dim intXPos As Integer
-        Dim intYPos As Integer
         Dim pPoint As Point
 
         If Toolbar1.Buttons.Item(6).Image <> 9 Then
@@ -416,11 +414,8 @@ Friend Class MDIMain
                     ' with width 675 - 30 = 645 and height frame - 130.
                     intWidth = Me.Width - (formChart.Width + 5)
                     intHeight = Me.Height
-                    intXPos = formChart.Width + 5
-                    intYPos = 0
-
-                    pPoint.X = intXPos
-                    pPoint.Y = intYPos
+                    pPoint.X = formChart.Width + 5
+                    pPoint.Y = 0
                     formOptionChart.Height = intHeight - 130 'Condition du bouton ! 
                     formOptionChart.Width = intWidth - 30
                     formOptionChart.Location = pPoint
@@ -508,10 +503,8 @@ Friend Class MDIMain
     End Sub
 
     Public Sub Proc_find()
-        Dim intX, intWidth As Integer
+        Dim intWidth As Integer
         Dim intHeight As Integer
-        Dim intXPos As Integer
-        Dim intYPos As Integer
         Dim pPoint As Point
 
         If Toolbar1.Buttons.Item(7).Image <> 17 Then Exit Sub
@@ -524,11 +517,8 @@ Friend Class MDIMain
 
                 intWidth = Me.Width
                 intHeight = Me.Height
-                intXPos = 0
-                intYPos = 0
-
-                pPoint.X = intXPos
-                pPoint.Y = intYPos
+                pPoint.X = 0
+                pPoint.Y = 0
                 frmNameSearch4.Height = intHeight - 130 'Condition du bouton ! 
                 frmNameSearch4.Width = intWidth - 30
                 frmNameSearch4.Location = pPoint
@@ -552,11 +542,8 @@ Friend Class MDIMain
 
                 intWidth = Me.Width - (formChart.Width + 5)
                 intHeight = Me.Height
-                intXPos = formChart.Width + 5
-                intYPos = 0
-
-                pPoint.X = intXPos
-                pPoint.Y = intYPos
+                pPoint.X = formChart.Width + 5
+                pPoint.Y = 0
                 formOptionChart.Height = intHeight - 130 'Condition du bouton ! 
                 formOptionChart.Width = intWidth - 30
                 formOptionChart.Location = pPoint

@@ -228,13 +228,11 @@ Module ModChart
 	''' later levels come from Gen_table_tab. If no row is flagged, nothing is shown.
 	''' </summary>
 	Sub Proc_disp_first_tab()
-		Dim s As String
 		Dim dataGridTemp As DataGridView
 		formOptionChart.Activate()
 		For I As Short = 0 To maxTabCas
 			If TabCas(I, 2) = "1" Then
-				s = LCase(TabCas(I, 0))
-				add_first_recordset(I, s)
+				add_first_recordset(I, LCase(TabCas(I, 0)))
 				' When add_first_recordset skips the load, this reuses the DataSet from the
 				' earlier one.
 				dgvRecords(I) = TablRecDatSet(I).Tables("Table")

@@ -702,11 +702,12 @@ Module ModGlobal
 
     End Sub
     ''' <summary>
-    ''' Prints the rows of rs under a title made of s1, s2 and s3 and a line of field names, one
-    ''' line per row in columns, on the printer chosen in File > Print Setup, copies times. Like
-    ''' Proc_export_rec it reads a Clone, opening a closed rs for the time of the clone.
+    ''' Prints the rows of rs under a title made of strLevel, strName and strCode and a line of
+    ''' field names, one line per row in columns, on the printer chosen in File > Print Setup,
+    ''' copies times. Like Proc_export_rec it reads a Clone, opening a closed rs for the time of
+    ''' the clone.
     ''' </summary>
-    Public Sub Proc_Print(ByRef rs As ADODB.Recordset, ByVal s1 As String, ByVal s2 As String, ByVal s3 As String, ByVal copies As Short)
+    Public Sub Proc_Print(ByRef rs As ADODB.Recordset, ByVal strLevel As String, ByVal strName As String, ByVal strCode As String, ByVal copies As Short)
         Dim rec As ADODB.Recordset
         Dim rows As New List(Of String())
         Dim cells() As String
@@ -749,7 +750,7 @@ Module ModGlobal
         doc.PrinterSettings = MDIMain.cdlOnePrint.PrinterSettings
         doc.PrinterSettings.Copies = copies
         doc.DefaultPageSettings.Landscape = True
-        doc.DocumentName = Join(New String() {s1, s2, s3}, " ").Trim()
+        doc.DocumentName = Join(New String() {strLevel, strName, strCode}, " ").Trim()
         AddHandler doc.PrintPage, Sub(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
                                       ' Drawn in points (Mono prints text in points whatever the unit); the margins
                                       ' come in hundredths of an inch. The font shrinks from 8 points until a line

@@ -312,7 +312,7 @@ Friend Class frmLoad
             End If
         Else
             'Always sort new column in ascending order.
-            lvwColumnSorter.SortColumn = CType(e.Column, System.Int32)
+            lvwColumnSorter.SortColumn = e.Column
             lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
         End If
 

@@ -81,7 +81,7 @@ Friend Class frmMain
 
         formNameSearch1 = New frmNameSearch1
         ChoixMenu = "NameSearch"
-		EnrSave.strFonction = CStr(ChoixMenu)
+		EnrSave.strFonction = ChoixMenu
 
         ' Clears all 26 entries (0 to 25), so a new name search starts with no recordset marked.
         For intcomp = 0 To 25

@@ -304,17 +304,14 @@ Friend Class frmNameSearch2
 	End Sub
 	Private Sub optLevel_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optLevel.CheckedChanged
 		
-		Dim indexec As Short
-		
 		' CheckedChanged fires for the button losing its check as well as the one gaining it. Only
 		' the checked one is handled.
 		If eventSender.Checked Then
 			Dim Index As Short = optLevel.GetIndex(eventSender)
 			
-			indexec = Index
 			cmdNext.Enabled = True
 			
-			strSelectedName_niv2 = func_FindNameTable((optLevel(indexec).Text))
+			strSelectedName_niv2 = func_FindNameTable((optLevel(Index).Text))
 			
 			' Only a change of table clears the saved conditions and order. It also closes the
 			' later forms so their state is not kept.

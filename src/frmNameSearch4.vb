@@ -59,10 +59,6 @@ Friend Class frmNameSearch4
     Private Sub frmNameSearch4_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Try
             Dim position As Point
-            Dim MyHeight As Integer
-            Dim MyWidth As Integer
-            Dim PosX As Integer
-            Dim Posy As Integer
 
             Me.Visible = False
             Me.MdiParent = MDIMain
@@ -70,14 +66,10 @@ Friend Class frmNameSearch4
             Me.Height = VB6.TwipsToPixelsY(6225)
             position = New Point
 
-            MyWidth = MDIMain.Width
-            MyHeight = MDIMain.Height
-            PosX = 0
-            Posy = 0
-            position.X = PosX
-            position.Y = Posy
-            Me.Height = MyHeight - 130
-            Me.Width = MyWidth - 30
+            position.X = 0
+            position.Y = 0
+            Me.Height = MDIMain.Height - 130
+            Me.Width = MDIMain.Width - 30
 
             Me.Location = position
 
@@ -437,7 +429,7 @@ Friend Class frmNameSearch4
                 Case "cb"
                     Func_Add = strJoin + table1 + ".prcode +" + table1 + ".cdcode+ " + table1 + ".dacode+ " + table1 + ".cb_discode= cb.cb_id"
                 Case "met"
-                    Func_Add = strJoin + CStr(table1) + ".met_nmet_code= met.met_nmet_code"
+                    Func_Add = strJoin + table1 + ".met_nmet_code= met.met_nmet_code"
 
                 Case "met_p"
                     Func_Add = strJoin + table1 + ".prcode +" + table1 + ".met_nmet_code= met_p.met_nmet_uid"
@@ -446,28 +438,28 @@ Friend Class frmNameSearch4
                     tbl_id(0) = Microsoft.VisualBasic.Left(id, 2)
                     tbl_id(1) = Mid(id, 3, 3)
                     If CDbl(tbl_id(1)) >= 996 Or tbl_id(1) = "000" Then
-                        Func_Add = strJoin + CStr(table1) + ".prcode +" + CStr(table1) + ".met_nmet_code= " + Table_Nmet + ".met_nmet_uid"
+                        Func_Add = strJoin + table1 + ".prcode +" + table1 + ".met_nmet_code= " + Table_Nmet + ".met_nmet_uid"
                     Else
-                        Func_Add = strJoin + CStr(table1) + ".met_nmet_code=" + Table_Nmet + ".met_nmet_code"
+                        Func_Add = strJoin + table1 + ".met_nmet_code=" + Table_Nmet + ".met_nmet_code"
                     End If
 
                 Case Table_Nmet_p
-                    Func_Add = strJoin + CStr(table1) + ".prcode +" + CStr(table1) + ".met_nmet_code= " + Table_Nmet_p + ".met_nmet_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".met_nmet_code= " + Table_Nmet_p + ".met_nmet_uid"
 
                 Case "ct_pct"
-                    Func_Add = strJoin + CStr(table1) + ".ct_pct_code= ct_pct.ct_pct_code"
+                    Func_Add = strJoin + table1 + ".ct_pct_code= ct_pct.ct_pct_code"
 
                 Case "popctr"
-                    Func_Add = strJoin + CStr(table1) + ".popctr_ra_code= popctr.popctr_ra_code"
+                    Func_Add = strJoin + table1 + ".popctr_ra_code= popctr.popctr_ra_code"
 
                 Case "popctr_p"
-                    Func_Add = strJoin + CStr(table1) + ".prcode +" + CStr(table1) + ".popctr_ra_code= popctr_p.popctr_ra_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".popctr_ra_code= popctr_p.popctr_ra_uid"
 
                 Case Table_POPCTRRA
-                    Func_Add = strJoin + CStr(table1) + ".popctr_ra_code= " + Table_POPCTRRA + ".popctr_ra_code"
+                    Func_Add = strJoin + table1 + ".popctr_ra_code= " + Table_POPCTRRA + ".popctr_ra_code"
 
                 Case Table_POPCTRRA_p
-                    Func_Add = strJoin + CStr(table1) + ".prcode +" + CStr(table1) + ".popctr_ra_code= " + Table_POPCTRRA_p + ".popctr_ra_uid"
+                    Func_Add = strJoin + table1 + ".prcode +" + table1 + ".popctr_ra_code= " + Table_POPCTRRA_p + ".popctr_ra_uid"
 
             End Select
 

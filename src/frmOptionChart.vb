@@ -104,11 +104,8 @@ Friend Class frmOptionChart
         ' MDIMain 1200 px wide and formChart 400 px wide give X = 405 and Width = 795 - 30 = 765.
         width1 = MDIMain.Width - (formChart.Width + 5)
         height1 = MDIMain.Height
-        Dim poiX, poiY As Integer
-        poiX = formChart.Width + 5
-        poiY = 0
-        point.X = poiX
-        point.Y = poiY
+        point.X = formChart.Width + 5
+        point.Y = 0
         Me.Height = height1 - 130
         Me.Width = width1 - 30
         Me.Location = point
