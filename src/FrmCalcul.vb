@@ -100,7 +100,7 @@ Friend Class FrmCalcul
             If BoolLargTxt = True Then cmdDone.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 
             ' Any language value other than "francais" gets English labels.
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 Proc_lablFrancais()
             Else
                 Proc_lablEnglish()

@@ -87,8 +87,8 @@ Friend Class FrmPrintChart
         If formOptionChart.tabOption.Tabs.Count > 0 Then
             intIndex = formOptionChart.tabOption.SelectedItem.Index
             intcomp = 0
-            For intcomp = 0 To 14
-                If Language = "francais" Then
+            For intcomp = 0 To maxTabCas
+                If Language = CstFrancais Then
                     If formOptionChart.tabOption.Tabs.Item(intIndex).Caption = TabCas(intcomp, 3) Or formOptionChart.tabOption.Tabs.Item(intIndex).Caption = TabCas(intcomp, 3) Then
                         Exit For
                     End If
@@ -139,7 +139,7 @@ Friend Class FrmPrintChart
 
             End If
             StrExportSeparateur = Separateur
-            If Check1.CheckState = 1 Then
+            If Check1.CheckState = CheckState.Checked Then
                 bolTextQualifier = True
             Else
                 bolTextQualifier = False
@@ -169,7 +169,7 @@ Friend Class FrmPrintChart
             Dim IntcompA As Short
             IntcompA = formOptionChart.tabOption.SelectedItem.Index
             intcomp = 0
-            For intcomp = 0 To 14
+            For intcomp = 0 To maxTabCas
                 If formOptionChart.tabOption.Tabs.Item(IntcompA).Caption = TabCas(intcomp, 1) Or formOptionChart.tabOption.Tabs.Item(IntcompA).Caption = TabCas(intcomp, 3) Then
                     Exit For
                 End If
@@ -242,7 +242,7 @@ Friend Class FrmPrintChart
         formOptionChart.Enabled = False
         formChart.Enabled = False
         Proc_Active_desactive_FrmMain(False)
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             Proc_LabelFrancais()
         Else
             Proc_LabelEnglish()
@@ -323,7 +323,7 @@ Friend Class FrmPrintChart
                 RecSet.Open(StrQueryChart, ConnZensanix, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
             End If
             If RecSet.EOF And RecSet.BOF Then
-                If Language = "francais" Then
+                If Language = CstFrancais Then
                     MsgBox("Pas d'enregistrement pour cette requête!", MsgBoxStyle.Information)
                 Else
                     MsgBox("There are no data for this query!", MsgBoxStyle.Information)

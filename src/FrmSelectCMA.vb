@@ -113,7 +113,7 @@ Friend Class FrmSelectCMA
         DataGridView1.Columns(0).Width = CInt(Microsoft.VisualBasic.Compatibility.VB6.Support.TwipsToPixelsX(Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsX(DataGridView1.Width) - 550))
         DataGridView1.Refresh()
 
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             DataGridView1.Columns(0).HeaderText = "Choisir une RMR"
             Me.Text = "Choisir une RMR de la liste"
             cmdCancel.Text = "Annuler"

@@ -34,7 +34,7 @@ Friend Class FrmSelectFromList
     Private Sub FrmSelectFromList_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = MDIMain
 
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             Me.Text = "Choisir dans la liste "
             Me.cmdCancel.Text = "Annuler"
             Me.cmdOk.Text = "OK"

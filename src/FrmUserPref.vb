@@ -17,7 +17,7 @@ Friend Class FrmUserPref
             ' This preset name is also the marker tested after ShowDialog, so both strings must
             ' change together.
             CommonDialog1Open.FileName = My.Application.Info.DirectoryPath & "\Data" & "\" & "Prirolix"
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 CommonDialog1Open.Filter = " Base de données Prirolix|*.mdb"
             Else
                 CommonDialog1Open.Filter = " Data Base Prirolix|*.mdb"
@@ -47,14 +47,14 @@ Friend Class FrmUserPref
         Dim FileNumber As Short
 
         ' We will change language
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             If ActuelLanguageEng Then
-                Language = "english"
+                Language = CstEnglish
                 Proc_changeLangueEnglich()
             End If
         Else
             If Not ActuelLanguageEng Then
-                Language = "francais"
+                Language = CstFrancais
                 Proc_changeLangueFrancais()
             End If
         End If
@@ -151,7 +151,7 @@ Friend Class FrmUserPref
 
         Dim FileNumber As Short
 
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             LblDataLocation.Text = "Emplacement des données:"
             cmdBrowse.Text = "Parcourir"
             lblLang.Text = "Langue:"

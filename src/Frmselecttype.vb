@@ -72,7 +72,7 @@ Friend Class FrmSelectType
 	
     Private Sub FrmSelectType_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = MDIMain
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             Proc_LabelFrancais()
         Else
             Proc_LabelEnglish()

@@ -287,7 +287,7 @@ Friend Class MDIMain
                     If formOptionChart.lblcount.Visible = False Then Exit Sub
 
                     If formOptionChart.tabOption.Tabs.Count = 0 Then
-                        If Language = "francais" Then
+                        If Language = CstFrancais Then
                             MsgBox("Un niveau géographique doit être sélectionné!", MsgBoxStyle.Information, "SVP Essayer une autre requête")
                         Else
                             MsgBox("A Geography Level must be selected! ", MsgBoxStyle.Information, "Please try another query")
@@ -367,7 +367,7 @@ Friend Class MDIMain
 
         ' Clears all 51 rows and 6 columns of the saved conditions before the search forms are
         ' dropped.
-        For intcomp = 0 To 50
+        For intcomp = 0 To MAX_condition
             EnrSave.frmSetCond_Tabcond(intcomp, 0) = ""
             EnrSave.frmSetCond_Tabcond(intcomp, 1) = ""
             EnrSave.frmSetCond_Tabcond(intcomp, 2) = ""
@@ -436,7 +436,7 @@ Friend Class MDIMain
 
         Try
 
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 With frmYesNo
                     .cmdNo.Text = "Non"
                     .cmdYes.Text = "Oui"
@@ -469,7 +469,7 @@ Friend Class MDIMain
 
     Public Sub Proc_mnuSearch()
 
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             ' Only the French branch opens a help file, taken from the application folder.
             Help.ShowHelp(Nothing, My.Application.Info.DirectoryPath & "\Geohlf.hlp")
         Else
@@ -488,7 +488,7 @@ Friend Class MDIMain
                 TablRec(intComp) = Nothing
             Next intComp
 
-            For intComp = 0 To 14
+            For intComp = 0 To maxTabCas
                 TabRecChart(intComp) = Nothing
             Next intComp
 

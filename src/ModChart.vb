@@ -32,9 +32,9 @@ Module ModChart
 	Public strFenetre As String
 	Public StrQueryChart As String
 	Public StrQueryChartFirtTable As String
-	Public tabValChek(226, 1) As String
+	Public tabValChek(MAX_optcheck, 1) As String
 	''' <summary>
-	''' Equals the upper bound of tabValChek; keep the two in step.
+	''' The upper bound of tabValChek.
 	''' </summary>
 	Public Const MAX_optcheck As Short = 226
 	Public Const MAX_Level As Short = 13
@@ -505,7 +505,7 @@ Module ModChart
 		Dim rstTemp As New ADODB.Recordset
 		Dim strSql As String
 		strSql = "select COLUMNNAME from columnname_labels where UCASE("
-		strSql = strSql & IIf(Language = "francais", "FRENCHLABEL", "ENGLISHLABEL") & ") = UCASE('" & Replace(HeadName, "'", "''") & "')"
+		strSql = strSql & IIf(Language = CstFrancais, "FRENCHLABEL", "ENGLISHLABEL") & ") = UCASE('" & Replace(HeadName, "'", "''") & "')"
 		rstTemp.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 		rstTemp.Open(strSql, ConnZensanix)
 		Func_find_name_column = rstTemp.Fields(0).Value
@@ -520,7 +520,7 @@ Module ModChart
 		Dim rstTemp As New ADODB.Recordset
 		Dim strSql As String
 		strSql = "select COLUMNNAME from columnname_labels where UCASE("
-		strSql = strSql & IIf(Language = "francais", "FRENCHLABEL", "ENGLISHLABEL") & ") = UCASE('" & Replace(HeadName, "'", "''") & "') AND TABLENAME = '" & Replace(TableName, "'", "''") & "'"
+		strSql = strSql & IIf(Language = CstFrancais, "FRENCHLABEL", "ENGLISHLABEL") & ") = UCASE('" & Replace(HeadName, "'", "''") & "') AND TABLENAME = '" & Replace(TableName, "'", "''") & "'"
 		rstTemp.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 		rstTemp.Open(strSql, ConnZensanix)
 		Func_find_name_column2 = rstTemp.Fields(0).Value
@@ -535,7 +535,7 @@ Module ModChart
 		Dim rstTemp As New ADODB.Recordset
 		Dim strSql As String
 		strSql = "select TYPE from columnname_labels where "
-		strSql = strSql & IIf(Language = "francais", "FRENCHLABEL", "ENGLISHLABEL") & " = '" & Replace(Replace(HeadName, Chr(185), ""), "'", "''") & "'"
+		strSql = strSql & IIf(Language = CstFrancais, "FRENCHLABEL", "ENGLISHLABEL") & " = '" & Replace(Replace(HeadName, Chr(185), ""), "'", "''") & "'"
 		rstTemp.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 		rstTemp.Open(strSql, ConnZensanix)
 		Func_find_Type_column = rstTemp.Fields(0).Value

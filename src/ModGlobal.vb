@@ -92,10 +92,10 @@ Module ModGlobal
     Public VerifTabRecordeset(25) As Boolean ' will be used to cheak the datagrid filed .
     Public TabDataSet(25) As DataSet
     Public TabRecordset(25) As ADODB.Recordset
-    Public tabNameCond(25) As String ' We use this array to define the name of fields in the sql
+    Public tabNameCond(MAX_table) As String ' We use this array to define the name of fields in the sql
     '==============================================================================================
     'Call window
-    Public tabTableName(25, 5) As String  'Take the name table of each level
+    Public tabTableName(MAX_table, 5) As String  'Take the name table of each level
     Public TabCancelCond(20, 5) As String  'Save all condition that we want remove (delete)
     'In this array
     Public formStart As New frmStrt
@@ -106,7 +106,7 @@ Module ModGlobal
     Public formSelectCMA As New FrmSelectCMA
     Public formChart As New frmChart
 
-    Public dgvRecords(14) As DataTable ' This table will be used to display datagrid in option component.
+    Public dgvRecords(maxTabCas) As DataTable ' This table will be used to display datagrid in option component.
     Public QueriesSave As Enregistrement1
     Public EnrSave As Enregistrement ' will be used to define the type Save. 
     Private strQuery As String
@@ -125,7 +125,7 @@ Module ModGlobal
     Public strOrder As String
 
     Public strSqlCondiCancel As String
-    Public tabNameCondCancel(25) As String
+    Public tabNameCondCancel(MAX_table) As String
     Public strCondiCancel As String
 
     Public textcondition_Find As String

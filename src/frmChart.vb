@@ -15,10 +15,10 @@ Friend Class frmChart
 	Private Sub Check1_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check1.CheckStateChanged
 		Dim Index As Short = Check1.GetIndex(eventSender)
 		IntindexTable = Index
-		For intComp = 0 To 13
+		For intComp = 0 To MAX_Level
 			' Checked buttons are drawn in OLE colour &HFF (red). The others use &H80000007, an
 			' OLE system colour.
-			If Check1(intComp).CheckState = 1 Then
+			If Check1(intComp).CheckState = System.Windows.Forms.CheckState.Checked Then
 				Check1(intComp).ForeColor = System.Drawing.ColorTranslator.FromOle(&HFF)
 			Else
 				Check1(intComp).ForeColor = System.Drawing.ColorTranslator.FromOle(&H80000007)
@@ -70,11 +70,11 @@ Friend Class frmChart
 		Me.MdiParent = MDIMain
 		
 		If BoolLargTxt = True Then
-			For intComp = 0 To 13
+			For intComp = 0 To MAX_Level
 				Check1(intComp).Font = New System.Drawing.Font("Tahoma", 6.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 			Next 
 		End If
-		If Language = "francais" Then
+		If Language = CstFrancais Then
 			Proc_LabelFrancais()
 		Else
 			Proc_LabelEnglish()
@@ -86,7 +86,7 @@ Friend Class frmChart
 		Me.Top = 32
 		Me.Left = 0
 		' TabCas has 15 rows (0 to 14), one more than the 14 buttons. All rows start unselected.
-		For intComp = 0 To 14
+		For intComp = 0 To maxTabCas
             formOptionChart.Panel1.Controls.Item(intComp).Visible = False
 			TabCas(intComp, 6) = "0"
 			TabCas(intComp, 2) = "0"
@@ -112,12 +112,12 @@ Friend Class frmChart
         ' not the click order.
         formOptionChart.tabOption.Tabs.Clear()
 
-        For Index = 0 To 14
+        For Index = 0 To maxTabCas
             ' Column 2 set to "1" marks a level as shown. Column 3 holds the French caption and
             ' column 1 the English one.
             If TabCas(Index, 2) = "1" Then
                 formOptionChart.tabOption.Tabs.Add()
-                If Language = "francais" Then
+                If Language = CstFrancais Then
                     ' The tab collection is 1-based, so Count is the index of the tab just added.
                     formOptionChart.tabOption.Tabs.Item(formOptionChart.tabOption.Tabs.Count).Caption = TabCas(Index, 3)
                 Else
@@ -150,7 +150,7 @@ Friend Class frmChart
 			add_tab()
 			If formOptionChart.tabOption.Tabs.Count > 0 Then
 				For i = 1 To formOptionChart.tabOption.Tabs.Count
-					If Language = "francais" Then 
+					If Language = CstFrancais Then 
 						' The last matching tab wins. intTabIndex stays 0 when no caption matches.
 						If TabCas(num, 3) = formOptionChart.tabOption.Tabs.Item(i).Caption Then intTabIndex = i
 					Else
@@ -176,7 +176,7 @@ Friend Class frmChart
 			TabCas(num, 2) = "0"
 			If formOptionChart.tabOption.Tabs.Count > 0 Then
 				For i = 1 To formOptionChart.tabOption.Tabs.Count
-					If Language = "francais" Then 
+					If Language = CstFrancais Then 
 						If TabCas(num, 3) = formOptionChart.tabOption.Tabs.Item(i).Caption Then
 							intTabIndex = i
 							Exit For
@@ -228,21 +228,21 @@ Friend Class frmChart
 		chaine = ""
 		' Builds one digit per button, button 0 first. For example, only PROV/TERR checked gives
 		' "10000000000000".
-		For Me.intComp = 0 To 13
-			If Check1(intComp).CheckState = 1 Then
+		For Me.intComp = 0 To MAX_Level
+			If Check1(intComp).CheckState = System.Windows.Forms.CheckState.Checked Then
 				chaine = chaine & "1"
 			Else
 				chaine = chaine & "0"
 			End If
 		Next 
 		' tabValChek has 227 rows. With no match, NumCheck stays 0 and row 0's mask is used.
-		For Me.intComp = 0 To 226
+		For Me.intComp = 0 To MAX_optcheck
 			If tabValChek(intComp, 0) = chaine Then
 				NumCheck = intComp
 				Exit For
 			End If
 		Next 
-		For Me.intComp = 0 To 13
+		For Me.intComp = 0 To MAX_Level
 			If Mid(tabValChek(NumCheck, 1), intComp + 1, 1) = 1 Then
 				Check1(intComp).Enabled = True
 			Else
@@ -271,18 +271,18 @@ Friend Class frmChart
 		Dim Number As Short
 		Number = 0
 		' Button 13 is kept checked only while at least one of buttons 0 to 12 is checked.
-		If Check1(13).CheckState = 1 Then
+		If Check1(13).CheckState = System.Windows.Forms.CheckState.Checked Then
 			For Me.intComp = 0 To 12
-				If Check1(intComp).CheckState = 1 Then
+				If Check1(intComp).CheckState = System.Windows.Forms.CheckState.Checked Then
 					Number = Number + 1
 				End If
 			Next 
 		End If
 		If Number = 0 Then
-			Check1(13).CheckState = 0
+			Check1(13).CheckState = System.Windows.Forms.CheckState.Unchecked
 			Proc_Displ_Checked(13, 0)
 		Else
-			Check1(13).CheckState = 1
+			Check1(13).CheckState = System.Windows.Forms.CheckState.Checked
 		End If
 	End Sub
 	
@@ -294,7 +294,7 @@ Friend Class frmChart
 		Else
 			' The enabled set is recomputed before the tab is removed.
 			Proc_check_bouton()
-			If Check1(13).CheckState = 1 Then Proc_VeriTable_CB()
+			If Check1(13).CheckState = System.Windows.Forms.CheckState.Checked Then Proc_VeriTable_CB()
 			Proc_Displ_Checked(Numbr, 0)
 
 			' Drops the recordset of the level that was just removed.
@@ -326,7 +326,7 @@ Friend Class frmChart
 			
             CmptPosition = formOptionChart.tabOption.SelectedItem.Index
 			' The tab caption is matched against both languages. With no match, Comp stays 0.
-			For intComp = 0 To 14
+			For intComp = 0 To maxTabCas
                 If formOptionChart.tabOption.Tabs.Item(CmptPosition).Caption = TabCas(intComp, 1) Or formOptionChart.tabOption.Tabs.Item(CmptPosition).Caption = TabCas(intComp, 3) Then
 					Comp = intComp
 					Exit For

@@ -96,7 +96,7 @@ Friend Class frmFind
             cmdFind.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
             cmdClose.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         End If
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             Proc_LabelFrancais()
         Else
             Proc_LabelEnglish()
@@ -118,7 +118,7 @@ Friend Class frmFind
                 j = formOptionChart.tabOption.SelectedItem.Index
                 ' Only rows 0 to 14 of TabCas are scanned, and the first caption match in column 1
                 ' or 3 wins.
-                For g = 0 To 14
+                For g = 0 To maxTabCas
                     If formOptionChart.tabOption.Tabs(j).Caption = TabCas(g, 1) Or formOptionChart.tabOption.Tabs(j).Caption = TabCas(g, 3) Then
                         numtab = g
                         Exit For

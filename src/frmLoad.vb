@@ -148,7 +148,7 @@ Friend Class frmLoad
             cmdCancel.Font = New Font("Tahoma", 7, FontStyle.Regular Or FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             cmdOk.Font = New Font("Tahoma", 7, FontStyle.Regular Or FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
         End If
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             Proc_LabelFrancais()
         Else
             Proc_LabelEnglish()
@@ -158,7 +158,7 @@ Friend Class frmLoad
         c = FreeFile()
         b = 1
 
-        objStream = New System.IO.FileStream(My.Application.Info.DirectoryPath & "\Queries_Geo.dat", System.IO.FileMode.Open)
+        objStream = New System.IO.FileStream(My.Application.Info.DirectoryPath & PathQuery, System.IO.FileMode.Open)
         objFFormat = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
         QueriesSave = CType(objFFormat.Deserialize(objStream), Enregistrement1)
 
@@ -242,7 +242,7 @@ Friend Class frmLoad
             objStream.Close()
             If Not Trim(New String(EnrSave.strTitle)) = "Prirolix" Then
 
-                If Language = "francais" Then
+                If Language = CstFrancais Then
                     MsgBox("SVP Verifier le chemin d'accés", MsgBoxStyle.Critical)
                 Else
                     MsgBox("Please Check Access Path", MsgBoxStyle.Critical)
@@ -258,7 +258,7 @@ Friend Class frmLoad
                 Proc_AfficheMessage_Wait()
                 OpenQuery = True
 
-                If Trim(New String(EnrSave.strLangue)) = "francais" Then
+                If Trim(New String(EnrSave.strLangue)) = CstFrancais Then
                     Proc_changeLangueFrancais()
                     Proc_labelTable_Fra()
                 Else

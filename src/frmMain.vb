@@ -104,7 +104,7 @@ Friend Class frmMain
 		
         ' Only the exact value "francais" selects French. Any other Language value falls back to
         ' English, here and in every other branch of this form.
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             frmYesNo.cmdNo.Text = "Non"
             frmYesNo.cmdYes.Text = "Oui"
             frmYesNo.Label1.Text = "Êtes-vous certain de vouloir quitter?"
@@ -160,7 +160,7 @@ Friend Class frmMain
         End If
         Cursor = System.Windows.Forms.Cursors.Arrow
 
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             Proc_LabelFrancais()
         Else
             Proc_LabelEnglish()
@@ -294,7 +294,7 @@ Friend Class frmMain
         Try
 
             Dim Refguide As String
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 Refguide = My.Application.Info.DirectoryPath & "\freguide.pdf"
             Else
                 Refguide = My.Application.Info.DirectoryPath & "\engguide.pdf"
@@ -306,7 +306,7 @@ Friend Class frmMain
                 ' file.
                 Process.Start(Refguide)
             Else
-                If Language = "francais" Then
+                If Language = CstFrancais Then
                     MsgBox("Guide de référence non trouvé!", MsgBoxStyle.Critical)
                 Else
                     MsgBox("Reference Guide not found", MsgBoxStyle.Critical)
@@ -314,7 +314,7 @@ Friend Class frmMain
             End If
 
         Catch ex As Exception
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 MsgBox("Must download/install Adobe Reader to open Reference Guide", MsgBoxStyle.Critical)
             Else
                 MsgBox("Must download/install Adobe Reader to open Reference Guide", MsgBoxStyle.Critical)

@@ -17,7 +17,7 @@ Friend Class frmMisegarde
             Me.Close()
             Proc_afficheFenêtre(frmMain)
         Else
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 MsgBox("SVP Lisez les termes de la  licence", MsgBoxStyle.Information)
             Else
                 MsgBox("Please read the licence agreement", MsgBoxStyle.Information)
@@ -55,7 +55,7 @@ Friend Class frmMisegarde
         Me.MdiParent = MDIMain
 
         Try
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 Me.cmdAccept.Text = "Accepter"
                 Me.cmdRefusal.Text = " Refuser"
                 strPath = My.Application.Info.DirectoryPath

@@ -111,7 +111,7 @@ Friend Class frmNameSearch1
         tabOption.Tabs.Add()
         tabOption.Tabs.Add()
 
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             Proc_labelTable_Fra()
             Proc_LabelFrancais()
         Else

@@ -12,7 +12,7 @@ Friend Class frmNameSearch2
         ' All 16 buttons start disabled and bold, so each case below only has to enable the levels
         ' that are valid.
         intComp = 0
-        Do Until intComp > 15
+        Do Until intComp > MAX_optionFNS2
             optLevel(intComp).Enabled = False
             optLevel(intComp).Font = VB6.FontChangeBold(optLevel(intComp).Font, True)
             intComp = intComp + 1
@@ -23,7 +23,7 @@ Friend Class frmNameSearch2
         Select Case intSelectedLevel - 1
             Case 0 'CAN
                 intComp = 0
-                Do Until intComp > 15
+                Do Until intComp > MAX_optionFNS2
                     optLevel(intComp).Enabled = True
                     intComp = intComp + 1
                 Loop
@@ -80,7 +80,7 @@ Friend Class frmNameSearch2
                 ' The province case enables every level and then turns off the province level
                 ' itself.
                 intComp = 0
-                Do Until intComp > 15
+                Do Until intComp > MAX_optionFNS2
                     optLevel(intComp).Enabled = True
                     intComp = intComp + 1
                 Loop
@@ -281,7 +281,7 @@ Friend Class frmNameSearch2
 					strSelectedName_niv1 = Label_DA2
 			End Select
 		End If
-		If Language = "francais" Then
+		If Language = CstFrancais Then
 			Proc_labelTable_Fra()
 			Proc_LabelFrancais()
 			
@@ -291,7 +291,7 @@ Friend Class frmNameSearch2
 			
 		End If
 		
-		If Language = "francais" Then
+		If Language = CstFrancais Then
 			Proc_LabelFrancais()
 		Else
 			Proc_LabelEnglish()
@@ -330,7 +330,7 @@ Friend Class frmNameSearch2
 				
 				' Clears condition rows 0 through 50 inclusive, six columns each.
 				intComp = 0
-				Do Until intComp > 50
+				Do Until intComp > MAX_condition
 					EnrSave.frmSetCond_Tabcond(intComp, 0) = ""
 					EnrSave.frmSetCond_Tabcond(intComp, 1) = ""
 					EnrSave.frmSetCond_Tabcond(intComp, 2) = ""
@@ -341,7 +341,7 @@ Friend Class frmNameSearch2
 				Loop
 				' Clears entries 0 through 25 inclusive.
 				intComp = 0
-				Do Until intComp > 25
+				Do Until intComp > MAX_table
 					tabNameCond(intComp) = ""
 					intComp = intComp + 1
 				Loop
@@ -355,7 +355,7 @@ Friend Class frmNameSearch2
 	Sub proc_next()
         intComp = 0
 
-        Do Until intComp > 15
+        Do Until intComp > MAX_optionFNS2
             If optLevel(intComp).Checked = True Then
                 intSelectedLowerLevel = intComp
 
@@ -386,7 +386,7 @@ Friend Class frmNameSearch2
 
         intCompTemp = 0
         intComp = 0
-        Do Until intComp > 15
+        Do Until intComp > MAX_optionFNS2
             If optLevel(intComp).Text = strCaption Then
                 intCompTemp = intComp
                 Exit Do

@@ -710,7 +710,7 @@ Friend Class frmNameSearch3
 		
 		' Reloads up to 50 saved conditions and stops at the first row whose column 2 is blank.
 		' Grid row 0 is the header, so condition n goes to row n and Rows becomes n + 1.
-		For intcomp = 1 To 50
+		For intcomp = 1 To MAX_condition
 			If Trim(EnrSave.frmSetCond_Tabcond(intcomp, 2)) = "" Then Exit For
 			frmSetCond.MSFlexGrid1.Rows = intcomp + 1
 			frmSetCond.MSFlexGrid1.Row = intcomp
@@ -857,7 +857,7 @@ Friend Class frmNameSearch3
 			cmdNext.Font = New System.Drawing.Font("Tahoma", 7, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, 0)
 		End If
 		' Any value of Language other than "francais" gives the English screens.
-		If Language = "francais" Then
+		If Language = CstFrancais Then
 			Proc_LabelFrancais()
 			Proc_showLevel_Francais()
 		Else
@@ -912,7 +912,7 @@ Friend Class frmNameSearch3
 		End If
 		' Looks up the row of tabTableName for the chosen table in rows 0 to 25. If no row
 		' matches, intcpt keeps 0 and the query below uses row 0's table name.
-		For intcomp = 0 To 25
+		For intcomp = 0 To MAX_table
 			If tabTableName(intcomp, 0) = strSelectTableName Then
 				intcpt = intcomp
 				Exit For
@@ -935,7 +935,7 @@ Friend Class frmNameSearch3
 			
 			' Only the label for the current language is listed. The table column is added later,
 			' when a field is moved to the selected list.
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				itm = listavaiblefields2.Items.Add(rs.Fields("FRENCHLABEL").Value)
 				
 			Else
@@ -958,7 +958,7 @@ Friend Class frmNameSearch3
 		
 		' All 501 rows are cleared first, so no field from an earlier pass remains beyond the
 		' current selection count.
-		For intcomp = 0 To 500
+		For intcomp = 0 To MAX_ligne
 			EnrSave.FrmNS3_table_col(intcomp, 0) = ""
 			EnrSave.FrmNS3_table_col(intcomp, 1) = ""
 		Next 

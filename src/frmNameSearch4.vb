@@ -89,7 +89,7 @@ Friend Class frmNameSearch4
                 cmdSave.Font = New System.Drawing.Font("Tahoma", 7, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             End If
 
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 Proc_LabelFrancais()
             Else
                 Proc_LabelEnglish()
@@ -99,7 +99,7 @@ Friend Class frmNameSearch4
 
             If datGridResult.RowCount = 0 Then
                 Me.Hide()
-                If Language = "francais" Then
+                If Language = CstFrancais Then
                     MsgBox("Pas d'enregistrement pour cette requête!", MsgBoxStyle.Information)
                 Else
                     MsgBox("There are no data for this query!", MsgBoxStyle.Information)
@@ -159,7 +159,7 @@ Friend Class frmNameSearch4
                 End If
 
             Next
-            For intcomp = 0 To 25
+            For intcomp = 0 To MAX_table
                 bolListed = False
                 For i = 1 To NumTable
                     If table(i) = LCase(tabNameCond(intcomp)) Then bolListed = True
@@ -358,7 +358,7 @@ Friend Class frmNameSearch4
 
 
         Do While Not rec.EOF
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 If rec.Fields("FRENCHLABEL").Value = HeadName And rec.Fields("TABLENAME").Value = UCase(tname) Then
                     strColumnName = rec.Fields("COLUMNNAME").Value
                     Exit Do
@@ -593,7 +593,7 @@ Friend Class frmNameSearch4
 
         If strQueryName <> "" Then
 
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 strDescription = InputBox("Entrer une description de l'interrogation " & strQueryName & ":", "Description")
             Else
                 strDescription = InputBox("Enter an optional description for the query " + strQueryName + ":", "Description")
@@ -610,7 +610,7 @@ Friend Class frmNameSearch4
         formLoad.ListView2.Items.Clear()
 
         ' Open the file.
-        InStre = New System.IO.FileStream(My.Application.Info.DirectoryPath & "\Queries_Geo.dat", IO.FileMode.Open)
+        InStre = New System.IO.FileStream(My.Application.Info.DirectoryPath & PathQuery, IO.FileMode.Open)
 
         ' Format the object as Binary.
         BinFormat = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
@@ -671,7 +671,7 @@ Friend Class frmNameSearch4
         frmNameSearch3.listselctfields2.Items.Clear()
 
 
-        For intcomp = 0 To 500
+        For intcomp = 0 To MAX_ligne
             If EnrSave.FrmNS3_table_col(intcomp, 0) <> "" Then
                 With frmNameSearch3.listselctfields2.Items.Add(EnrSave.FrmNS3_table_col(intcomp, 0))
                     .SubItems.Add(EnrSave.FrmNS3_table_col(intcomp, 1))
@@ -756,7 +756,7 @@ Friend Class frmNameSearch4
 
         Try
             CommonDialog1Save.FileName = ""
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 CommonDialog1Save.Filter = " Fichier Prirolix|*.dat"
             Else
                 CommonDialog1Save.Filter = " File Prirolix|*.dat"

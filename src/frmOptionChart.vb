@@ -49,7 +49,7 @@ Friend Class frmOptionChart
     ''' Clicking the form reapplies the captions for the current Language value.
     ''' </summary>
     Private Sub frmOptionChart_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             Proc_LabelFrancais()
         Else
             Proc_LabelEnglish()
@@ -71,7 +71,7 @@ Friend Class frmOptionChart
             Me.cmdHelp.Font = New System.Drawing.Font("Tahoma", 8, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
             Me.cmdExport.Font = New System.Drawing.Font("Tahoma", 8, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         End If
-        If Language = "francais" Then
+        If Language = CstFrancais Then
             Proc_LabelFrancais()
         Else
             Proc_LabelEnglish()
@@ -122,7 +122,7 @@ Friend Class frmOptionChart
         If Not IsInitializing Then
 
             intcomp = 0
-            For intcomp = 0 To 14
+            For intcomp = 0 To maxTabCas
                 Panel1.Controls.Item(intcomp).Visible = False
             Next
 
@@ -214,7 +214,7 @@ Friend Class frmOptionChart
         lblNodata.Visible = False
         Panel1.Visible = False
         intcomp = 0
-        For intcomp = 0 To 14
+        For intcomp = 0 To maxTabCas
             Panel1.Controls.Item(intcomp).Visible = False
         Next
         For intcomp = 1 To tabOption.Tabs.Count
@@ -239,7 +239,7 @@ Friend Class frmOptionChart
             If tabOption.Tabs.Item(1).Selected = True Then
 
                 lblcountRel.Visible = False
-                For intcomp = 0 To 14
+                For intcomp = 0 To maxTabCas
 
                     If TabCas(intcomp, 2) = "1" Then
                         Panel1.Visible = True
@@ -260,7 +260,7 @@ Friend Class frmOptionChart
                 If EtatTable(idTabSel - 1) = False Then
                     lblNodata.Visible = True
                     Panel1.Visible = False
-                    If Language = "francais" Then
+                    If Language = CstFrancais Then
                         lblNodata.Text = "Pas d'enregistrement pour cette requête!"
                     Else
                         lblNodata.Text = "There are no data for this query!"
@@ -268,7 +268,7 @@ Friend Class frmOptionChart
                 Else
                     lblcountRel.Visible = False
                     lblcount.Visible = False
-                    For intcomp = 0 To 14
+                    For intcomp = 0 To maxTabCas
                         ' Uses the first grid whose TabCas key matches the selected tab's table.
                         ' The recordset is opened only to test for rows. The total comes from
                         ' TabCas column 5 and the relative count from the grid rows.
@@ -290,7 +290,7 @@ Friend Class frmOptionChart
                                     Panel1.Visible = False
                                     lblNodata.Visible = True
 
-                                    If Language = "francais" Then
+                                    If Language = CstFrancais Then
                                         lblNodata.Text = "Pas d'enregistrement pour cette requête!"
                                     Else
                                         lblNodata.Text = "There are no data for this query!"
@@ -303,7 +303,7 @@ Friend Class frmOptionChart
                                 Panel1.Visible = False
                                 lblNodata.Visible = True
 
-                                If Language = "francais" Then
+                                If Language = CstFrancais Then
                                     lblNodata.Text = "Pas d'enregistrement pour cette requête!"
                                 Else
                                     lblNodata.Text = "There are no data for this query!"
@@ -348,7 +348,7 @@ Friend Class frmOptionChart
         End If
 
         If tabOption.Tabs.Count = 0 Then
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 MsgBox("Un niveau géographique doit être sélectionné !", MsgBoxStyle.Information, "SVP Essayer une autre requête")
             Else
                 MsgBox("A Geography Level must be selected ! ", MsgBoxStyle.Information, "Please try another query")

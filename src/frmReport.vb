@@ -68,7 +68,7 @@ Friend Class frmReport
 			CmdMainmenu.Font = New System.Drawing.Font("Tahoma", 7, FontStyle.Bold, GraphicsUnit.Point, 0)
 			CmdPreview.Font = New System.Drawing.Font("Tahoma", 7, FontStyle.Bold, GraphicsUnit.Point, 0)
 		End If
-		If Language = "francais" Then
+		If Language = CstFrancais Then
 			Proc_LabelFrancais()
 		Else
 			Proc_LabelEnglish()
@@ -161,7 +161,7 @@ Friend Class frmReport
 	Sub Int_DataGrid1()
         Select Case strReport
             Case "report05"
-                If Language = "francais" Then
+                If Language = CstFrancais Then
                     DataGridView1.Columns.Item(0).HeaderText = "Nom"
                     DataGridView1.Columns.Item(1).HeaderText = "Genre"
                     DataGridView1.Columns.Item(2).HeaderText = "IDU"
@@ -174,7 +174,7 @@ Friend Class frmReport
                 ' here.
                 DataGridView1.Columns.Item(0).Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(DataGridView1.Width) - (VB6.PixelsToTwipsX(DataGridView1.Columns.Item(1).Width) + VB6.PixelsToTwipsX(DataGridView1.Columns.Item(2).Width) + 550))
             Case Else
-                If Language = "francais" Then
+                If Language = CstFrancais Then
                     DataGridView1.Columns.Item(0).HeaderText = "Nom"
                     DataGridView1.Columns.Item(1).HeaderText = "IDU"
                 Else
@@ -839,7 +839,7 @@ Friend Class frmReport
             strPRCSDName = ""
             strPrevPopCtrCode = ""
 
-            If Language = "francais" Then
+            If Language = CstFrancais Then
                 strOffname = "FRENAME"
             Else
                 strOffname = "ENGNAME"
@@ -868,7 +868,7 @@ Friend Class frmReport
                 ' 12 ends the loop after the first match.
                 For pass = 0 To 12
                     If tabPrCode(pass) = rec00.Fields("prcode").Value Then
-                        If Language = "francais" Then
+                        If Language = CstFrancais Then
                             rec1.Open("select iif(MID(POPCTR_RA_code,1,2)= '99', '" & strcdfranname(pass) & "',offname) as offname from " & Table_POPCTRRA_p & _
                                 " where POPCTR_RA_code = '" & SqlValue(rec00.Fields("POPCTR_RA_code").Value) & "'", ConnZensanix)
                         Else

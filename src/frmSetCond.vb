@@ -183,7 +183,7 @@ Friend Class frmSetCond
 		MSFlexGrid1.Col = 4
 		MSFlexGrid1.Row = MSFlexGrid1.Rows - 1
 		If MSFlexGrid1.Text = "" Then
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				MsgBox("SVP. Ajouter une valeur !", MsgBoxStyle.Information)
 			Else
 				MsgBox("Please add a Value ! ", MsgBoxStyle.Information)
@@ -194,7 +194,7 @@ Friend Class frmSetCond
 		MSFlexGrid1.Col = 3
 		MSFlexGrid1.Row = MSFlexGrid1.Rows - 1
 		If MSFlexGrid1.Text = "" Then
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				MsgBox("SVP. Compléter la condition !", MsgBoxStyle.Information)
 			Else
 				MsgBox("Please complete the Condition ! ", MsgBoxStyle.Information)
@@ -205,7 +205,7 @@ Friend Class frmSetCond
 		MSFlexGrid1.Col = 2
 		MSFlexGrid1.Row = MSFlexGrid1.Rows - 1
 		If MSFlexGrid1.Text = "" Then
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				MsgBox("SVP. Compléter la condition !", MsgBoxStyle.Information)
 			Else
 				MsgBox("Please complete the condition ! ", MsgBoxStyle.Information)
@@ -269,7 +269,7 @@ Friend Class frmSetCond
 			strCondiCancel = frmNameSearch3.TxtCondition.Text
 			strSqlCondiCancel = strCondition
 		End If
-		For intcomp = 0 To 25
+		For intcomp = 0 To MAX_table
 			tabNameCond(intcomp) = ""
 		Next intcomp
 		txtValue.Text = ""
@@ -414,7 +414,7 @@ Friend Class frmSetCond
 		MSFlexGrid1.Row = MSFlexGrid1.Rows - 1
 		'This will check to make sure that a value is typed in so not to have invalid sql
 		If MSFlexGrid1.Text = "" Then
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				MsgBox("SVP. Ajouter une valeur !", MsgBoxStyle.Information)
 			Else
 				MsgBox("Please add a Value ! ", MsgBoxStyle.Information)
@@ -426,7 +426,7 @@ Friend Class frmSetCond
 		MSFlexGrid1.Row = MSFlexGrid1.Rows - 1
 		'This will check to make sure that the rest of the line is completed
 		If MSFlexGrid1.Text = "" Then
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				MsgBox("SVP. Compléter la condition !", MsgBoxStyle.Information)
 			Else
 				MsgBox("Please complete the Condition ! ", MsgBoxStyle.Information)
@@ -438,7 +438,7 @@ Friend Class frmSetCond
 		MSFlexGrid1.Row = MSFlexGrid1.Rows - 1
 		'This will check to make sure that the rest of the line is completed
 		If MSFlexGrid1.Text = "" Then
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				MsgBox("SVP. Compléter la condition !", MsgBoxStyle.Information)
 			Else
 				MsgBox("Please complete the condition ! ", MsgBoxStyle.Information)
@@ -513,7 +513,7 @@ Friend Class frmSetCond
 			rsFieldFind.MoveFirst()
 			
 			Do Until rsFieldFind.EOF
-				If Language = "francais" Then
+				If Language = CstFrancais Then
 					If rsFieldFind.Fields("FRENCHLABEL").Value = MSFlexGrid1.Text And rsFieldFind.Fields("TABLENAME").Value = strTableName Then
 						Clause = Clause & rsFieldFind.Fields("TABLENAME").Value & "." & rsFieldFind.Fields("COLUMNNAME").Value & " "
 						'check all headers if a table has been select
@@ -588,7 +588,7 @@ Friend Class frmSetCond
 			strCondition = " (" & Clause & ")"
 			'Save the condition in enrsave forsearch except frmnamesearch3_cmdsearch
 			'********condition de recherche 1
-			For intcomp = 0 To 50
+			For intcomp = 0 To MAX_condition
 				If Not EnrSave.frmSetCond_Tabcond(intcomp, 2) = "" Then
 					EnrSave.frmSetCond_Tabcond(intcomp, 0) = ""
 					EnrSave.frmSetCond_Tabcond(intcomp, 1) = ""
@@ -617,10 +617,10 @@ Friend Class frmSetCond
 			If MSFlexGrid1.Text = "" Then
 				strCondition = ""
 				strItemValue = ""
-				For intcomp = 0 To 25
+				For intcomp = 0 To MAX_table
 					tabNameCond(intcomp) = ""
 				Next intcomp
-				For intcomp = 0 To 50
+				For intcomp = 0 To MAX_condition
 					If Not EnrSave.frmSetCond_Tabcond(intcomp, 2) = "" Then
 						EnrSave.frmSetCond_Tabcond(intcomp, 0) = ""
 						EnrSave.frmSetCond_Tabcond(intcomp, 1) = ""
@@ -685,7 +685,7 @@ Friend Class frmSetCond
 		rsSelectlist.Open("select * from columnname_labels", ConnZensanix)
 		rsSelectlist.MoveFirst()
 		While Not rsSelectlist.EOF
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				If rsSelectlist.Fields("FRENCHLABEL").Value = MSFlexGrid1.Text And rsSelectlist.Fields("TABLENAME").Value = strTableName Then
 					strFieldName = rsSelectlist.Fields("COLUMNNAME").Value & " "
 					Exit While
@@ -721,7 +721,7 @@ Friend Class frmSetCond
 			FrmSelectFromList.DataGridView1.Columns(1).Width = CInt(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(FrmSelectFromList.DataGridView1.Width) - 1250))
 			
 		ElseIf Trim(LCase(strFieldName)) = "popctr_ra_type" Then 
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				RecSelctField.Open("Select Distinct " & strFieldName & ", " & "POPCTR_RA_TYPE.FDESC" & " as description from " & strTableName & "," & "POPCTR_RA_TYPE where " & strTableName & ".POPCTR_RA_TYPE=POPCTR_RA_TYPE.type order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 			Else
 				RecSelctField.Open("Select Distinct " & strFieldName & ", " & "POPCTR_RA_TYPE.DESC as description from " & strTableName & "," & "POPCTR_RA_TYPE where " & strTableName & ".POPCTR_RA_TYPE=POPCTR_RA_TYPE.type order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
@@ -733,7 +733,7 @@ Friend Class frmSetCond
 			FrmSelectFromList.DataGridView1.Columns(1).Width = CInt(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(FrmSelectFromList.DataGridView1.Width) + 2000))
 			
 		ElseIf Trim(LCase(strFieldName)) = "sactype" Then 
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				RecSelctField.Open("Select Distinct " & strFieldName & ", " & "sactype.FDESC as description from " & strTableName & ",sactype where " & strTableName & ".sactype=sactype.type order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 			Else
 				RecSelctField.Open("Select Distinct " & strFieldName & ", " & "sactype.DESC as description from " & strTableName & ",sactype where " & strTableName & ".sactype=sactype.type order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
@@ -745,7 +745,7 @@ Friend Class frmSetCond
 			FrmSelectFromList.DataGridView1.Columns(1).Width = CInt(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(FrmSelectFromList.DataGridView1.Width) + 2000))
 			
 		ElseIf Trim(UCase(strFieldName)) = "LOCATOR_SOURCE" Then 
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				RecSelctField.Open("Select Distinct " & strTableName & "." & strFieldName & ", " & "LOCATOR_SOURCE_TYPE.FDESC as description from " & strTableName & ",LOCATOR_SOURCE_TYPE where " & strTableName & ".LOCATOR_SOURCE=LOCATOR_SOURCE_TYPE.LOCATOR_SOURCE order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 			Else
 				RecSelctField.Open("Select Distinct " & strTableName & "." & strFieldName & ", " & "LOCATOR_SOURCE_TYPE.DESC as description from " & strTableName & ",LOCATOR_SOURCE_TYPE where " & strTableName & ".LOCATOR_SOURCE=LOCATOR_SOURCE_TYPE.LOCATOR_SOURCE order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
@@ -757,7 +757,7 @@ Friend Class frmSetCond
 			FrmSelectFromList.DataGridView1.Columns(1).Width = CInt(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(FrmSelectFromList.DataGridView1.Width) + 2000))
 			
 		ElseIf Trim(UCase(strFieldName)) = "DISSOLVED_GA" Then 
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				RecSelctField.Open("Select Distinct " & strTableName & "." & strFieldName & ", " & "DISSOLVED_GA_TYPE.FDESC as description from " & strTableName & ",DISSOLVED_GA_TYPE where " & strTableName & ".DISSOLVED_GA=DISSOLVED_GA_TYPE.DISSOLVED_GA order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 			Else
 				RecSelctField.Open("Select Distinct " & strTableName & "." & strFieldName & ", " & "DISSOLVED_GA_TYPE.DESC as description from " & strTableName & ",DISSOLVED_GA_TYPE where " & strTableName & ".DISSOLVED_GA=DISSOLVED_GA_TYPE.DISSOLVED_GA order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
@@ -769,7 +769,7 @@ Friend Class frmSetCond
 			FrmSelectFromList.DataGridView1.Columns(1).Width = CInt(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(FrmSelectFromList.DataGridView1.Width) + 2000))
 			
 		ElseIf Trim(UCase(strFieldName)) = "DPLTYPE" Then 
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				RecSelctField.Open("Select Distinct " & strTableName & "." & strFieldName & ", " & "DPLTYPE.FDESC as description from " & strTableName & ",DPLTYPE" & " where " & strTableName & ".DPLTYPE=DPLTYPE.TYPE order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 			Else
 				RecSelctField.Open("Select Distinct " & strTableName & "." & strFieldName & ", " & "DPLTYPE.DESC as description from " & strTableName & ",DPLTYPE" & " where " & strTableName & ".DPLTYPE=DPLTYPE.TYPE order by 1", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
@@ -809,7 +809,7 @@ Friend Class frmSetCond
 			Width = 650
 		End If
 		
-		If Language = "francais" Then
+		If Language = CstFrancais Then
 			Call Proc_LabelFrancais()
 		Else
 			Call Proc_LabelEnglish()
@@ -883,7 +883,7 @@ Friend Class frmSetCond
 		Dim ColNameFields As String
 		If StrFenCondition = "NameSearch" Then
 			ColNameFields = strSelectedName_niv2
-			For i = 0 To 25
+			For i = 0 To MAX_table
 				If tabTableName(i, 0) = ColNameFields Then
 					z = i
 					Exit For
@@ -897,7 +897,7 @@ Friend Class frmSetCond
 			rs.Open(" Select * from  COLUMNNAME_LABELS where TABLENAME= '" & UCase(ColNameFields) & "' order by DISPLAY_ORDER", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 			rs.MoveFirst()
 			Do Until rs.EOF
-				If Language = "francais" Then
+				If Language = CstFrancais Then
 					Me.cmbFields.Items.Add(rs.Fields("FRENCHLABEL").Value)
 					TablFields(intFieldRow, 0) = ColNameFields
 					TablFields(intFieldRow, 1) = rs.Fields("TYPE").Value
@@ -921,7 +921,7 @@ Friend Class frmSetCond
 				frmNameSearch3.cmbLevel1.SelectedIndex = intcomp
 				ColNameFields = func_FindNameTable(frmNameSearch3.cmbLevel1.Text)
 				If ColNameFields <> strSelectedName_niv2 Then
-					For i = 0 To 25
+					For i = 0 To MAX_table
 						If tabTableName(i, 0) = ColNameFields Then
 							z = i
 							Exit For
@@ -935,7 +935,7 @@ Friend Class frmSetCond
 					rs.Open(" Select * from  COLUMNNAME_LABELS where TABLENAME= '" & UCase(ColNameFields) & "' order by DISPLAY_ORDER", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 					rs.MoveFirst()
 					Do Until rs.EOF
-						If Language = "francais" Then
+						If Language = CstFrancais Then
 							Me.cmbFields.Items.Add(rs.Fields("FRENCHLABEL").Value)
 							TablFields(intFieldRow, 0) = ColNameFields
 							TablFields(intFieldRow, 1) = rs.Fields("TYPE").Value
@@ -956,7 +956,7 @@ Friend Class frmSetCond
 		ElseIf StrFenCondition = "ChartSearch" Then
 			'if it is chartSearch
 			intTabIndex = formOptionChart.tabOption.SelectedItem.Index
-			For i = 0 To 14
+			For i = 0 To maxTabCas
 				If formOptionChart.tabOption.Tabs(intTabIndex).Caption = TabCas(i, 1) Or formOptionChart.tabOption.Tabs(intTabIndex).Caption = TabCas(i, 3) Then
 					Exit For
 				End If
@@ -966,7 +966,7 @@ Friend Class frmSetCond
 			rs.Open(" Select * from  COLUMNNAME_LABELS where TABLENAME= '" & UCase(Func_Vrif_Name(TabCas(i, 0))) & "' order by DISPLAY_ORDER", ConnZensanix, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 			rs.MoveFirst()
 			Do Until rs.EOF
-				If Language = "francais" Then
+				If Language = CstFrancais Then
 					Me.cmbFields.Items.Add(rs.Fields("FRENCHLABEL").Value)
 					TablFields(intFieldRow, 0) = Func_Vrif_Name(TabCas(i, 0))
 					intFieldRow = intFieldRow + 1
@@ -993,7 +993,7 @@ Friend Class frmSetCond
 	Public Sub Proc_AddTable(ByRef strTab As String)
 		Dim Add_ok As Boolean
 		Add_ok = False
-		For intcomp = 0 To 25
+		For intcomp = 0 To MAX_table
 			If tabNameCond(intcomp) = strTab Then Add_ok = True
 		Next intcomp
 		If Add_ok = False Then
@@ -1009,7 +1009,7 @@ Friend Class frmSetCond
 		MSFlexGrid1.Col = 4
 		MSFlexGrid1.Row = MSFlexGrid1.Rows - 1
 		If MSFlexGrid1.Text = "" Then
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				MsgBox("SVP. Ajouter une valeur !", MsgBoxStyle.Information)
 			Else
 				MsgBox("Please add a Value ! ", MsgBoxStyle.Information)
@@ -1019,7 +1019,7 @@ Friend Class frmSetCond
 		
 		MSFlexGrid1.Col = 3
 		If MSFlexGrid1.Text = "" Then
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				MsgBox("SVP. Compléter la condition !", MsgBoxStyle.Information)
 			Else
 				MsgBox("Please complete the Condition ! ", MsgBoxStyle.Information)
@@ -1029,7 +1029,7 @@ Friend Class frmSetCond
 		
 		MSFlexGrid1.Col = 2
 		If MSFlexGrid1.Text = "" Then
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				MsgBox("SVP. Compléter la condition !", MsgBoxStyle.Information)
 			Else
 				MsgBox("Please complete the condition ! ", MsgBoxStyle.Information)
@@ -1161,7 +1161,7 @@ Friend Class frmSetCond
 		rsFieldFind.Open("select * from columnname_labels", ConnZensanix)
 		rsFieldFind.MoveFirst()
 		Do Until rsFieldFind.EOF
-			If Language = "francais" Then
+			If Language = CstFrancais Then
 				If rsFieldFind.Fields("FRENCHLABEL").Value = MSFlexGrid1.Text And rsFieldFind.Fields("TABLENAME").Value = strTableName Then
 					TypeChamp = rsFieldFind.Fields("TYPE").Value
 					Exit Do

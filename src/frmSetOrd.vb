@@ -217,7 +217,7 @@ Friend Class frmSetOrd
 		End If
 		
 		' Any value other than "francais" gives English labels.
-		If Language = "francais" Then
+		If Language = CstFrancais Then
 			Call Proc_LabelFrancais()
 		Else
 			Call Proc_LabelEnglish()

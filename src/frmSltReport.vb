@@ -39,7 +39,7 @@ Friend Class frmSltReport
 		End If
 		
 		' Some buttons have no designer text, so one of these label routines must always run.
-		If Language = "francais" Then
+		If Language = CstFrancais Then
 			Call Proc_LabelFrancais()
 		Else
 			Call Proc_LabelEnglish()
