@@ -332,7 +332,6 @@ Module ModGlobal
     Public Function Func_Find_LabelName_Table(ByRef tableName As String) As Object
         Dim strSql As String
         Dim recloc As ADODB.Recordset
-        Dim strLabel As String
         Try
             recloc = New ADODB.Recordset
             ' The spaces padding the column name keep it apart from "select" and "from".
@@ -446,8 +445,6 @@ Module ModGlobal
     Public Sub Proc_export_rec(ByRef rec As ADODB.Recordset)
         Dim RecProcedure As ADODB.Recordset
         Dim i As Object
-        Dim ch As Object
-        Dim ch1 As Object
         Dim t As String
         Dim StrExp As String
         Dim StrJoin As Object
@@ -591,8 +588,6 @@ Module ModGlobal
     Public Sub Proc_export_rec_chart(ByRef rec As ADODB.Recordset, ByRef NameTab As String)
         Dim RecProcedure As ADODB.Recordset
         Dim i As Object
-        Dim ch As Object
-        Dim ch1 As Object
 
         Dim strCell As Object
         Dim StrJoin As Object
@@ -782,7 +777,6 @@ Module ModGlobal
     Public Function Func_Find_headName(ByRef HeadName As String, ByRef tableName As String) As String
         Dim strSql As String
         Dim recloc As ADODB.Recordset
-        Dim Nbr As Integer
         Dim StrName As String
         recloc = New ADODB.Recordset
 
@@ -793,7 +787,6 @@ Module ModGlobal
         recloc = New ADODB.Recordset
         recloc.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         recloc.Open(strSql, ConnZensanix, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
-        Nbr = recloc.RecordCount
         Try
             ' At EOF, or when the label is Null, this assignment raises and the upper-cased
             ' HeadName is returned instead.
@@ -1916,7 +1909,6 @@ Module ModGlobal
         Dim strchPath As String
         Dim objFS As Object
         Dim objFichier As Object
-        Dim strStartup As String
         ' FreeFile picks an unused file number, unlike the fixed number 2 used by the export
         ' procedures.
         intnumfile = FreeFile()
