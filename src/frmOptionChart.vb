@@ -227,8 +227,7 @@ Friend Class frmOptionChart
         lblcount.Visible = False
         lblcountRel.Visible = False
 
-        ' PixelsToTwipsX(0) is 0, so this sets TabIndex to 0.
-        tabOption.TabIndex = VB6.PixelsToTwipsX(0)
+        tabOption.TabIndex = 0
 
         Dim DataGridView As DataGridView
 
