@@ -285,12 +285,8 @@ Friend Class FrmPrintChart
 
         Dim RecSet As Recordset = Func_RecChart()
         If RecSet Is Nothing Then Exit Sub
-        If bolChampsChoisie = True Or strCondChart <> "" Then
-            Proc_Print(RecSet, "", "", "", Intcopie)
-            RecSet.Close()
-        Else
-            Proc_Print(RecSet, "", "", "", Intcopie)
-        End If
+        Proc_Print(RecSet, "", "", "", Intcopie)
+        If bolChampsChoisie = True Or strCondChart <> "" Then RecSet.Close()
         strCondChart = ""
         bolChampsChoisie = False
     End Sub

@@ -381,7 +381,6 @@ Friend Class frmChart
                 intPosition_Find = TabRecChart(Comp).AbsolutePosition
                 If Func_find_Type_column(fieldName) = "N" Then
                     TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, intPrevPosition, , intPosition_Find)
-                    TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " = " & textcondition_Find, intPrevPosition, , intPosition_Find)
                 ElseIf Search_within = True Then
                     TabRecChart(Comp).Find(TabRecChart(Comp).Fields(NameField_Find).Name & " like '%" & textcondition_Find & "%'", intPrevPosition, , intPosition_Find)
                 Else

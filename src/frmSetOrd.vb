@@ -82,10 +82,10 @@ Friend Class frmSetOrd
 			
 			If frmNameSearch3.txtOrder.Text = "" Then
                 frmNameSearch3.txtOrder.Text = ListSelctFields.ListItems.Item(intComp).Default
-                strOrder = Func_Find_Name_Table(ListSelctFields.ListItems.Item(intComp).SubItems(1)) & "." & strColumnName & strDirection
+                strOrder = strTableName & "." & strColumnName & strDirection
             Else
                 frmNameSearch3.txtOrder.Text = frmNameSearch3.txtOrder.Text & ", " & ListSelctFields.ListItems.Item(intComp).Default
-                strOrder = strOrder & ", " & Func_Find_Name_Table(ListSelctFields.ListItems.Item(intComp).SubItems(1)) & "." & strColumnName & strDirection
+                strOrder = strOrder & ", " & strTableName & "." & strColumnName & strDirection
             End If
 			
 		Next 
